@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 ''' <summary>
 ''' This runs the Glaser check on the wall split into sublayers, ordered from the outer side,

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Imports System.Data.OleDb
 Imports System.Data.SqlClient

@@ -33,8 +33,8 @@ Public Class frmAsciug
         Me.VAP.parete.indBagnato = 0
         Me.lblTempo.Visible = False
         Call grafCond()
-        modGraf.graficoCI(Me.picInterf, Me.VAP.parete)
-        Call modGraf.grafInterf(Me.picInterf, Me.VAP)
+        modGraf.graficoCI(Me.picInterf, Me.VAP.parete, 10, 10, 10, 20, "", 0, 0, 1)
+        Call modGraf.grafInterf(Me.picInterf, Me.VAP, 10, 10, 10, 20)
 
     End Sub
 
@@ -298,9 +298,9 @@ Public Class frmAsciug
                     Me.lblTempo.BackColor = Color.LightGreen
                 End If
                 Call grafCond()
-                modGraf.graficoCI(Me.picInterf, Me.VAP.parete)
-                Call modGraf.grafInterf(Me.picInterf, Me.VAP)
-                Call modGraf.grafBagnato(Me.picInterf, Me.VAP.parete)
+                modGraf.graficoCI(Me.picInterf, Me.VAP.parete, 10, 10, 10, 20, "", 0, 0, 1)
+                Call modGraf.grafInterf(Me.picInterf, Me.VAP, 10, 10, 10, 20)
+                Call modGraf.grafBagnato(Me.picInterf, Me.VAP.parete, 10, 10, 10, 20)
             End If
         End If
     End Sub

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 Imports System.Data.SQLite
 ''' <summary>
 ''' Screen bound to prog.clima: each control writes its value there and redraws the labels and grids
@@ -22,7 +22,7 @@ Public Class frmClima
         '
         ' Elenco province
         '
-        cmd = New SQLiteCommand("SELECT ID,sigla,prov FROM prov ORDER BY sigla", zenvozoIO.conn)
+        cmd = New SQLiteCommand("SELECT ID,sigla,prov FROM prov ORDER BY sigla", anitIO.conn)
         dtr = cmd.ExecuteReader
 
         If Not dtr.IsClosed Then
@@ -31,7 +31,7 @@ Public Class frmClima
             End While
         End If
         ' Inizializza la griglia clima
-        zenvozoForm.mesiGrd(grdCli, 0)
+        anitForm.mesiGrd(grdCli, 0)
 
         '
         ' Inizializza la griglia dei dati di insolazione di progetto
@@ -129,7 +129,7 @@ Public Class frmClima
         Dim itm As clsCboItem
         prog.clima.sigla = cboProv.SelectedItem.ToString.Substring(0, 2)
         scriviCoord()
-        Dim cmd As New SQLiteCommand("", zenvozoIO.conn)
+        Dim cmd As New SQLiteCommand("", anitIO.conn)
         Dim dtr As SQLiteDataReader
         cboComune.Items.Clear()
         cmd.CommandText = "SELECT ID, sigla, comune FROM comuni WHERE sigla = @sigla ORDER BY comune"
@@ -213,7 +213,7 @@ Public Class frmClima
 
     Private Sub txtAlt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAlt.TextChanged
         ' Val returns 0 for empty text, so clearing the box sets the altitude to 0.
-        prog.clima.alt = Val(zenvozoUtil.VirgPunto(txtAlt.Text))
+        prog.clima.alt = Val(anitUtil.VirgPunto(txtAlt.Text))
         scriviDatiStag()
         scriviMedieMese()
         scriviProgEst()
@@ -228,31 +228,31 @@ Public Class frmClima
     Private Sub lblZona_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblZona.TextChanged
         ' Column 0 of each grid shows index 0 of Urif/Ulim and column 1 shows index 1. Rows 0 to 2
         ' are Coperture, Pareti, Pavimenti.
-        zenvozoRif.defUrif(prog.clima.zc)
-        zenvozoRif.defUlim(prog.clima.zc, prog.clima.regione)
+        anitRif.defUrif(prog.clima.zc)
+        anitRif.defUlim(prog.clima.zc, prog.clima.regione)
         Dim intI As Integer
         With grdUrif
             For intI = 0 To 2
-                .Rows(intI).Cells(0).Value = zenvozoRif.Urif(0, intI).ToString("0.00")
+                .Rows(intI).Cells(0).Value = anitRif.Urif(0, intI).ToString("0.00")
             Next
         End With
 
         With grdUlim
             For intI = 0 To 2
-                .Rows(intI).Cells(0).Value = zenvozoRif.Ulim(0, intI).ToString("0.00")
+                .Rows(intI).Cells(0).Value = anitRif.Ulim(0, intI).ToString("0.00")
             Next
         End With
-        zenvozoRif.defUrif(prog.clima.zc)
+        anitRif.defUrif(prog.clima.zc)
 
         With grdUrif
             For intI = 0 To 2
-                .Rows(intI).Cells(1).Value = zenvozoRif.Urif(1, intI).ToString("0.00")
+                .Rows(intI).Cells(1).Value = anitRif.Urif(1, intI).ToString("0.00")
             Next
         End With
 
         With grdUlim
             For intI = 0 To 2
-                .Rows(intI).Cells(1).Value = zenvozoRif.Ulim(1, intI).ToString("0.00")
+                .Rows(intI).Cells(1).Value = anitRif.Ulim(1, intI).ToString("0.00")
             Next
         End With
 

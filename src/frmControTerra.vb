@@ -1,5 +1,5 @@
-Imports it.zenvozo.base
-Imports it.zenvozo.base.zenvozoUtil
+Imports it.anit.base
+Imports it.anit.base.anitUtil
 
 ''' <summary>
 ''' Edits the ground-contact data of the wall selected by IDpar. Every field writes straight into ct

@@ -1,5 +1,5 @@
-Imports it.zenvozo
-Imports it.zenvozo.base.zenvozoUtil
+Imports it.anit
+Imports it.anit.base.anitUtil
 Public Class frmConvLambda
     Public convLambda As New base.clsConvLambda
     Public Sub New()

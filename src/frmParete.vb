@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class frmParete
     Dim cat As String
@@ -39,7 +39,7 @@ Public Class frmParete
             grpDati.Visible = True
             ' Only sources with rows for this category in the SQLite catalogue get their radio
             ' button enabled, matched on the button Tag. User materials are always offered.
-            Dim cmdTemp As New SQLite.SQLiteCommand("SELECT DISTINCT norma FROM materiali WHERE cat=@cat", zenvozoIO.conn)
+            Dim cmdTemp As New SQLite.SQLiteCommand("SELECT DISTINCT norma FROM materiali WHERE cat=@cat", anitIO.conn)
             cmdTemp.Parameters.AddWithValue("@cat", cat)
             Dim rs As SQLite.SQLiteDataReader = cmdTemp.ExecuteReader
             Do While rs.Read
@@ -174,7 +174,7 @@ Public Class frmParete
             Dim SQL As String = "SELECT * FROM materiali WHERE cat = @cat AND norma=@norma ORDER BY ID"
             Dim cmd As New SQLite.SQLiteCommand
             Dim rs As SQLite.SQLiteDataReader
-            cmd.Connection = zenvozoIO.conn
+            cmd.Connection = anitIO.conn
             cmd.CommandText = SQL
             cmd.Parameters.AddWithValue("@cat", cat)
             cmd.Parameters.AddWithValue("@norma", provDato)
@@ -272,7 +272,7 @@ Public Class frmParete
                 cmd.Parameters.AddWithValue("@cat", cat)
                 cmd.Parameters.AddWithValue("@norma", provDato)
                 cmd.Parameters.AddWithValue("@ID", IDmat)
-                cmd.Connection = zenvozoIO.conn
+                cmd.Connection = anitIO.conn
                 Dim rs As SQLite.SQLiteDataReader = cmd.ExecuteReader
                 rs.Read()
                 txtSpess.Text = rs("spess").ToString
@@ -342,7 +342,7 @@ Public Class frmParete
         ElseIf provDato = "CI" Then
             mat = apriMateriale(cat, IDmat, connCI, Val(VirgPunto(txtSpess.Text)))
         Else
-            mat = zenvozoIO.apriMateriale(cat, IDmat, zenvozoIO.conn, provDato, "")
+            mat = anitIO.apriMateriale(cat, IDmat, anitIO.conn, provDato, "")
             mat(0).spess = Val(VirgPunto(txtSpess.Text))
         End If
         ' Removing first frees index nr - 1, which the insert below fills, so the new layer takes
@@ -722,6 +722,7 @@ Public Class frmParete
     End Sub
 
     Private Sub btnUterra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUterra.Click
+        frmControTerra.IDpar = IDpar
         frmControTerra.ShowDialog()
         lblUterra.Text = parete.condSup.controTerra.U(parete.orient).ToString("0.000")
 

@@ -152,11 +152,11 @@ Public Class frmPareti
                         .Nodes.RemoveAt(IDpar - 1)
                         ' Removing a node shifts the later ones down, so their Tags are renumbered
                         ' to stay equal to their 1-based position. When a node has children, its
-                        ' first two children get the same Tag.
+                        ' children all get the same Tag.
                         For j As Integer = IDpar - 1 To prog.pareti.Count - 1
                             .Nodes(j).Tag = j + 1
                             If .Nodes(j).Nodes.Count > 0 Then
-                                For k As Integer = 0 To 1
+                                For k As Integer = 0 To .Nodes(j).Nodes.Count - 1
                                     .Nodes(j).Nodes(k).Tag = j + 1
                                 Next
                             End If

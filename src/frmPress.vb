@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 Public Class frmPress
     Private bLoading As Boolean = True
     Private picLegendaStrati As Bitmap
@@ -137,7 +137,7 @@ Public Class frmPress
             For j = 0 To 22 Step 2
                 ' j is even, so j / 2 is exact. For example, j = 0 gives October and j = 22 gives
                 ' September, matching scriviPress.
-                .Rows(j).HeaderCell.Value = zenvozoUtil.mese((j / 2 + 9) Mod 12 + 1)
+                .Rows(j).HeaderCell.Value = anitUtil.mese((j / 2 + 9) Mod 12 + 1)
             Next j
         End With
         With grdPress
@@ -183,6 +183,7 @@ Public Class frmPress
     End Sub
     Private Sub btnAsciug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAsciug.Click
         Me.Hide()
+        frmAsciug.IDpar = IDpar
         frmAsciug.Show()
     End Sub
     Private Sub grdPress_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdPress.CellContentClick

@@ -10,9 +10,9 @@ Imports MigraDoc.Rendering.Forms
 Imports MigraDoc.Rendering.Printing
 Imports PdfSharp
 
-Imports it.zenvozo.base
-Imports it.zenvozo.base.zenvozoUtil
-Imports it.zenvozo.base.zenvozoRif
+Imports it.anit.base
+Imports it.anit.base.anitUtil
+Imports it.anit.base.anitRif
 
 ''' <summary>
 ''' MDI child form that builds the report as a MigraDoc document, shows it in a DocumentPreview, and
@@ -82,7 +82,7 @@ Public Class frmRtfRep
         tab.AddColumn("17cm")
         Dim r As Row = tab.AddRow()
         r.Shading.Color = Colors.White
-        r.Cells(0).AddImage(zenvozoIO.percorsoAppl & "\Resources\KI_PMS.jpg")
+        r.Cells(0).AddImage(anitIO.percorsoAppl & "\Resources\KI_PMS.jpg")
         r.Cells(0).AddParagraph("")
         r.Cells(0).Borders.Bottom.Width = 1
 
@@ -91,7 +91,7 @@ Public Class frmRtfRep
         tab1.AddColumn("8.5cm")
         r = tab1.AddRow()
         r.Shading.Color = Colors.White
-        r.Cells(0).AddImage(zenvozoIO.percorsoAppl & "\Resources\KI_PMS.jpg")
+        r.Cells(0).AddImage(anitIO.percorsoAppl & "\Resources\KI_PMS.jpg")
         r.Cells(1).Format.Alignment = ParagraphAlignment.Right
         Dim p As Paragraph
         p = r.Cells(1).AddParagraph("Azienda Esempio S.p.A.")
@@ -283,14 +283,14 @@ Public Class frmRtfRep
                 ' An unset bCond shows the passed icon. For mould, bMuffaSup = 0 passes and any
                 ' other value fails.
                 If Not .bCond Then
-                    qta.Cells(7).AddImage(zenvozoIO.percorsoAppl & "\Resources\verif.jpg")
+                    qta.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
                 Else
-                    qta.Cells(7).AddImage(zenvozoIO.percorsoAppl & "\Resources\Nverif.jpg")
+                    qta.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
                 End If
                 If .bMuffaSup = 0 Then
-                    qta.Cells(5).AddImage(zenvozoIO.percorsoAppl & "\Resources\verif.jpg")
+                    qta.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
                 Else
-                    qta.Cells(5).AddImage(zenvozoIO.percorsoAppl & "\Resources\Nverif.jpg")
+                    qta.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
                 End If
             End With
         Next
@@ -518,7 +518,7 @@ Public Class frmRtfRep
                 ' 12 months 1 to 9, so Gc and Ma are read by position in a year that starts in
                 ' October.
                 Dim indMese As Integer = IIf(mese <= 3, mese + 9, mese - 3)
-                cel.AddParagraph(zenvozoUtil.mese(indMese))
+                cel.AddParagraph(anitUtil.mese(indMese))
 
                 i1 = 0
 
@@ -624,7 +624,7 @@ Public Class frmRtfRep
                 ' rendered, so the file must stay in the temp folder until preview, export and
                 ' print are done.
                 grafGlaser(mese, pic, VAP, pathtmp & "\press" & mese & "-" & ind & ".jpg", 500, 250)
-                parg = sezione.AddParagraph(UCase(zenvozoUtil.mese(mese)))
+                parg = sezione.AddParagraph(UCase(anitUtil.mese(mese)))
                 parg.AddLineBreak()
                 parg.AddImage(pathtmp & "\press" & mese & "-" & ind & ".jpg")
                 parg.Format.Alignment = ParagraphAlignment.Center
@@ -636,7 +636,7 @@ Public Class frmRtfRep
             If VAP.parete.bGrafMese(mese) = 1 Then
                 pic = Nothing
                 grafGlaser(mese, pic, VAP, pathtmp & "\press" & mese & "-" & ind & ".jpg", 500, 250)
-                parg = sezione.AddParagraph(UCase(zenvozoUtil.mese(mese)))
+                parg = sezione.AddParagraph(UCase(anitUtil.mese(mese)))
                 parg.AddLineBreak()
                 parg.AddImage(pathtmp & "\press" & mese & "-" & ind & ".jpg")
                 parg.Format.Alignment = ParagraphAlignment.Center
@@ -778,7 +778,7 @@ Public Class frmRtfRep
 
             cel = rig.Cells(0)
             cel.Shading.Color = Colors.LightGray
-            cel.AddParagraph(zenvozoUtil.mese(i + 9))
+            cel.AddParagraph(anitUtil.mese(i + 9))
             cel = rig.Cells(1)
             cel.Format.Alignment = ParagraphAlignment.Right
             cel.AddParagraph(par.condSup.Te(i + 9).ToString("0.0"))
@@ -805,7 +805,7 @@ Public Class frmRtfRep
 
             cel = rig.Cells(0)
             cel.Shading.Color = Colors.LightGray
-            cel.AddParagraph(zenvozoUtil.mese(i - 3))
+            cel.AddParagraph(anitUtil.mese(i - 3))
             cel = rig.Cells(1)
             cel.Format.Alignment = ParagraphAlignment.Right
             cel.AddParagraph(par.condSup.Te(i - 3).ToString("0.0"))
@@ -875,7 +875,7 @@ Public Class frmRtfRep
                     qta.Cells(3).Shading.Color = Colors.LightYellow
                     qta.Cells(4).Shading.Color = Colors.LightYellow
                 End If
-                qta.Cells(0).AddParagraph(zenvozoUtil.mese(i + 9))
+                qta.Cells(0).AddParagraph(anitUtil.mese(i + 9))
                 qta.Cells(1).Format.Alignment = ParagraphAlignment.Right
                 qta.Cells(1).AddParagraph(par.condSup.TsupMin100(i + 9).ToString("0.0"))
                 qta.Cells(2).Format.Alignment = ParagraphAlignment.Right
@@ -899,7 +899,7 @@ Public Class frmRtfRep
                     qta.Cells(4).Shading.Color = Colors.LightYellow
                 End If
 
-                qta.Cells(0).AddParagraph(zenvozoUtil.mese(i - 3))
+                qta.Cells(0).AddParagraph(anitUtil.mese(i - 3))
                 qta.Cells(1).Format.Alignment = ParagraphAlignment.Right
                 qta.Cells(1).AddParagraph(par.condSup.TsupMin100(i - 3).ToString("0.0"))
                 qta.Cells(2).Format.Alignment = ParagraphAlignment.Right
@@ -928,10 +928,10 @@ Public Class frmRtfRep
         qta.Cells(0).AddParagraph("Mese critico")
         ' An index of 0 means no critical month, and the cell stays empty.
         If par.condSup.IndMese100 > 0 Then
-            qta.Cells(1).AddParagraph(zenvozoUtil.mese(par.condSup.IndMese100))
+            qta.Cells(1).AddParagraph(anitUtil.mese(par.condSup.IndMese100))
         End If
         If par.condSup.IndMese80 > 0 Then
-            qta.Cells(2).AddParagraph(zenvozoUtil.mese(par.condSup.IndMese80))
+            qta.Cells(2).AddParagraph(anitUtil.mese(par.condSup.IndMese80))
         End If
         qta = tabella.AddRow
         qta.Cells(0).Format.Font.Bold = True

@@ -1,5 +1,5 @@
 Imports System.Drawing.Drawing2D
-Imports it.zenvozo.base, Thermophon.modPan
+Imports it.anit.base, Thermophon.modPan
 
 Module modGraf
 
@@ -116,7 +116,7 @@ Module modGraf
                ' The temperature axis top is the smallest multiple of 5 that exceeds every
                ' interface value by more than 1, e.g. 18.3 gives 20. The pressure axis uses
                ' multiples of 500 with a 100 margin, e.g. 2337 gives 2500.
-               Do Until minmaxP > inter.valv(Index) + 1
+               Do Until minmaxP > inter.Temp(Index) + 1
                   minmaxP = minmaxP + 5
                Loop
                Do Until minmaxPS > inter.PressS(Index) + 100
@@ -143,7 +143,7 @@ Module modGraf
                xS = xS + mat.spess * ppfperc
             Next
 
-            Dim y0 As Single = (topGrid + hgrid) - interf.valv(Index) * hgrid / minmaxP
+            Dim y0 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / minmaxP
             Dim y0P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / minmaxPS
             Dim y0PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / minmaxPS
             ' Relative humidity Press/PressS maps 0–1 onto the grid height, so 50% plots at
@@ -154,7 +154,7 @@ Module modGraf
                interf = vap.interfacce(i - 1)
                ' Each interface carries the thickness from the previous one, so x accumulates.
                Dim xs1 As Single = xS + interf.spess * ppfperc
-               Dim y1 As Single = (topGrid + hgrid) - interf.valv(Index) * hgrid / minmaxP
+               Dim y1 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / minmaxP
                Dim y1P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / minmaxPS
                Dim y1PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / minmaxPS
                Dim y1PMax As Single
@@ -317,13 +317,13 @@ Module modGraf
       Case "CIS"
          coloreCI = colVerde
       Case Else
-         coloreCI = zenvozoGraf.colore(cat)
+         coloreCI = anitGraf.colore(cat)
       End Select
    End Function
 
 
    Public Sub colForm(ByRef frm As Form)
-      zenvozoForm.colForm(frm, My.Resources.bribevel, applCol)
+      anitForm.colForm(frm, My.Resources.bribevel, applCol)
    End Sub
 
    ''' <summary>
@@ -457,7 +457,7 @@ Module modGraf
          End If
          ' Labels run from month 10 at i = 0 (mese(10)) round to month 9 at the right edge,
          ' matching Ma(1)…Ma(12).
-         gr.DrawString(zenvozoUtil.mese(IIf(i < 3, i + 10, i - 2)).Substring(0, 3), fff, Brushes.Black, xP0Orig, topGrid + heightGrid, strFormat)
+         gr.DrawString(anitUtil.mese(IIf(i < 3, i + 10, i - 2)).Substring(0, 3), fff, Brushes.Black, xP0Orig, topGrid + heightGrid, strFormat)
      Next
 
       Dim xP0, yP0, xP1, yP1 As Integer

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Data.OleDb

@@ -65,6 +65,13 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property bribevel() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("bribevel", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property controterra() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("controterra", resourceCulture)
