@@ -1,14 +1,14 @@
 Imports System.Math
 Imports System.IO
 Imports MigraDoc
-Imports MigraDoc.DocumentObjectModel
-Imports MigraDoc.DocumentObjectModel.IO
+Imports MigraDocCore.DocumentObjectModel
+Imports MigraDocCore.DocumentObjectModel.IO
 Imports MigraDoc.RtfRendering
-Imports MigraDoc.DocumentObjectModel.Tables
-Imports MigraDoc.Rendering
+Imports MigraDocCore.DocumentObjectModel.Tables
+Imports MigraDocCore.Rendering
 Imports MigraDoc.Rendering.Forms
 Imports MigraDoc.Rendering.Printing
-Imports PdfSharp
+Imports PdfSharpCore
 
 Imports it.anit.base
 Imports it.anit.base.anitUtil
@@ -173,6 +173,10 @@ Public Class frmRtfRep
 
         ' Chiamata richiesta da Progettazione Windows Form.
         InitializeComponent()
+        ' MigraDocCore reads image files through ImageSourceImpl, and PdfSharpCore finds Arial and
+        ' Symbol through the font resolver.
+        MigraDocCore.DocumentObjectModel.MigraDoc.DocumentObjectModel.Shapes.ImageSource.ImageSourceImpl = New FileImageSource
+        PdfSharpCore.Fonts.GlobalFontSettings.FontResolver = LinuxFontResolver.istanza
         ' Come processo form mdi figlio
         Me.MdiParent = frmMainThermophon
 
@@ -1704,7 +1708,7 @@ Public Class frmRtfRep
         stFile = fd.FileName
         If stFile = "" Then Exit Sub
         ' The first argument, False, selects non-Unicode text output.
-        renderer = New PdfDocumentRenderer(False, PdfSharp.Pdf.PdfFontEmbedding.Default)
+        renderer = New PdfDocumentRenderer(False)
         renderer.Document = view.Document
         renderer.RenderDocument()
         ' Save the document...

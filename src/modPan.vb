@@ -2,15 +2,15 @@ Imports it.anit.base
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Data.OleDb
-Imports PdfSharp.Drawing
-Imports PdfSharp.Pdf
-Imports MigraDoc.Rendering
+Imports PdfSharpCore.Drawing
+Imports PdfSharpCore.Pdf
+Imports MigraDocCore.Rendering
 Imports Thermophon.File
-Imports MigraDoc.DocumentObjectModel
-Imports MigraDoc.DocumentObjectModel.Tables
-Imports MigraDoc.DocumentObjectModel.Visitors
+Imports MigraDocCore.DocumentObjectModel
+Imports MigraDocCore.DocumentObjectModel.Tables
+Imports MigraDocCore.DocumentObjectModel.Visitors
 Imports MigraDoc.RtfRendering
-Imports MigraDoc.DocumentObjectModel.Shapes.Charts
+Imports MigraDocCore.DocumentObjectModel.Shapes.Charts
 
 Module modPan
     Public prog As clsProgInvolucro

@@ -4,9 +4,11 @@
 ' Renderer and the page count are the real ones. It does not draw the pages (PdfSharpCore has no
 ' screen renderer): it paints a plain sheet naming the current page and the page count.
 Imports System.Drawing
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports MigraDocCore.DocumentObjectModel
 Imports MigraDocCore.DocumentObjectModel.IO
+Imports MigraDocCore.DocumentObjectModel.Tables
 Imports MigraDocCore.Rendering
 
 Namespace Global.MigraDoc.Rendering.Forms
@@ -32,10 +34,18 @@ Namespace Global.MigraDoc.Rendering.Forms
         Private zoomDoc As Zoom = Zoom.BestFit
         Private pag As Integer = 1
 
+        Private doc As Document
+
         ''' <summary>
-        ''' The document read from Ddl; Nothing until Ddl is set.
+        ''' A copy of the document read from Ddl; Nothing until Ddl is set. A PdfDocumentRenderer
+        ''' binds the document it renders for good, so each export gets its own copy.
         ''' </summary>
         Public ReadOnly Property Document As Document
+            Get
+                If doc Is Nothing Then Return Nothing
+                Return doc.Clone()
+            End Get
+        End Property
 
         ''' <summary>
         ''' The prepared renderer of Document; Nothing until a document is rendered.
@@ -49,6 +59,8 @@ Namespace Global.MigraDoc.Rendering.Forms
 
         ''' <summary>
         ''' The document as DDL. Setting it parses the text, lays out the pages and shows page 1.
+        ''' MigraDocCore 1.3.67's DdlReader fails on MergeRight and MergeDown (nullable fields), so
+        ''' they are read as the cell's Comment and set back after reading.
         ''' </summary>
         Public Property Ddl As String
             Get
@@ -56,8 +68,18 @@ Namespace Global.MigraDoc.Rendering.Forms
             End Get
             Set(ByVal value As String)
                 ddlDoc = value
-                _Document = DdlReader.DocumentFromString(value)
-                _Renderer = New DocumentRenderer(_Document)
+                Dim testo As String = Regex.Replace(value, "Merge(Right|Down) = \d+(\s+Merge(Right|Down) = \d+)?",
+                                                    Function(m) "Comment = " & Chr(34) & Regex.Replace(m.Value, "\s+Merge", " Merge") & Chr(34))
+                doc = DdlReader.DocumentFromString(testo)
+                For Each sez As Section In doc.Sections
+                    rimettiUnioni(sez.Elements)
+                    For Each hf As HeadersFooters In {sez.Headers, sez.Footers}
+                        For Each nome As String In {"Primary", "EvenPage", "FirstPage"}
+                            If Not hf.IsNull(nome) Then rimettiUnioni(CType(hf.GetValue(nome), HeaderFooter).Elements)
+                        Next
+                    Next
+                Next
+                _Renderer = New DocumentRenderer(doc)
                 _Renderer.PrepareDocument()
                 Page = 1
             End Set
@@ -100,6 +122,27 @@ Namespace Global.MigraDoc.Rendering.Forms
 
         Public Sub LastPage()
             Page = nPagine()
+        End Sub
+
+        ''' <summary>
+        ''' Sets MergeRight and MergeDown back from the Comment of each table cell, nested tables
+        ''' included.
+        ''' </summary>
+        Private Sub rimettiUnioni(ByVal elementi As DocumentElements)
+            For Each el As DocumentObject In elementi
+                If Not TypeOf el Is Table Then Continue For
+                For Each riga As Row In CType(el, Table).Rows
+                    For Each cel As Cell In riga.Cells
+                        If cel.Comment IsNot Nothing AndAlso cel.Comment.StartsWith("Merge") Then
+                            For Each m As Match In Regex.Matches(cel.Comment, "Merge(Right|Down) = (\d+)")
+                                If m.Groups(1).Value = "Right" Then cel.MergeRight = CInt(m.Groups(2).Value) Else cel.MergeDown = CInt(m.Groups(2).Value)
+                            Next
+                            cel.Comment = ""
+                        End If
+                        rimettiUnioni(cel.Elements)
+                    Next
+                Next
+            Next
         End Sub
 
         ''' <summary>

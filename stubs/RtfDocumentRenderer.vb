@@ -167,8 +167,8 @@ Namespace Global.MigraDoc.RtfRendering
         End Sub
 
         ''' <summary>
-        ''' Escapes \, { and }; a character past ASCII goes as \uN? (N signed 16-bit), so accented
-        ''' letters and ² survive any code page.
+        ''' Escapes \, { and }; a Latin-1 letter such as à goes as \'e0 (code page 1252), any other
+        ''' character past ASCII as \uN? (N signed 16-bit).
         ''' </summary>
         Private Function escape(ByVal testo As String) As String
             Dim sb As New StringBuilder
@@ -178,6 +178,8 @@ Namespace Global.MigraDoc.RtfRendering
                     sb.Append("\" & ch)
                 ElseIf n >= 32 AndAlso n < 128 Then
                     sb.Append(ch)
+                ElseIf n >= 160 AndAlso n < 256 Then
+                    sb.Append("\'" & Hex(n).ToLower)
                 ElseIf n >= 128 Then
                     sb.Append("\u" & If(n > 32767, n - 65536, n) & "?")
                 End If

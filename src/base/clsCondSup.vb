@@ -34,7 +34,7 @@ Public Class clsCondSup
     Private Const RsiVer As Double = 0.25
     ''' <summary>Gas constant of water vapour, J/kgK.</summary>
     Private Const Rv As Double = 461.5
-    ''' <summary>btr for the unheated spaces of UNI/TS 11300-1, in cboAmbConf's order (1 to 11).</summary>
+    ''' <summary>btr for the unheated spaces of UNI/TS 11300-1, by tipoAmbNrisc 1 to 11 (cboAmbConf's order; 0 unused).</summary>
     Private Shared ReadOnly btrAmb() As Double = {1, 1, 0.9, 0.7, 0.4, 0.5, 0.6, 0.8, 0.5, 0.8, 0, 1}
 
     Public Sub New(ByVal clima As clsClima)

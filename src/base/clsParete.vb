@@ -147,8 +147,14 @@ Public Class clsParete
             Return m_condSup
         End Get
         Set(ByVal value As clsCondSup)
+            ' The wall keeps its own ground data when it takes another set of conditions.
+            If m_condSup IsNot Nothing AndAlso value IsNot Nothing Then
+                value.controTerra = m_condSup.controTerra
+                value.controTerra.cs = value
+            End If
             m_condSup = value
             If value Is Nothing Then Exit Property
+            value.controTerra.Upar = U
             value.bSupE = m_bSupE
             value.bSupI = m_bSupI
             value.orient = m_orient
@@ -368,6 +374,7 @@ Public Class clsParete
             massaSup += mat.massaSup
         Next
         U = 1 / resTot(m_Rsi, m_Rse)
+        m_condSup.controTerra.Upar = U
         Dim rsiE, rseE As Double
         rsEst(rsiE, rseE)
         m_Uest = 1 / resTot(rsiE, rseE)
