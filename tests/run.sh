@@ -5,8 +5,9 @@ set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Thermophon.Tests.vbproj -nologo -v q || exit 1
 out=$(mktemp)
+export HOME=$(mktemp -d)
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
-    mono tests/bin/Debug/runner/xunit.console.exe tests/bin/Debug/Thermophon.Tests.dll -parallel none -noshadow 2>&1 | tee "$out"
+    mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Thermophon.Tests.dll -parallel none -noshadow -noappdomain 2>&1 | tee "$out"
 line=$(grep -E "Total: [0-9]+" "$out" | tail -n 1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
 failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")

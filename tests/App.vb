@@ -1,0 +1,63 @@
+Imports System.Threading
+Imports it.anit.base
+Imports Thermophon
+
+''' <summary>
+''' Starts the program's own parts once for the tests, as My.Application does (the databases
+''' through modIO.impostaDBci, then the main window through modCom.avviaSoftware), on one UI
+''' thread with its message loop. Message boxes the code shows are answered by a timer that
+''' records their text.
+''' </summary>
+Public Module App
+    Public messaggi As New List(Of String)
+    Public risposta As DialogResult = DialogResult.Cancel
+    Private ctl As Control
+    Private WithEvents tmr As System.Windows.Forms.Timer
+
+    Public ReadOnly Property main As frmMainThermophon
+        Get
+            Return Thermophon.My.MyProject.Forms.frmMainThermophon
+        End Get
+    End Property
+
+    ''' <summary>Runs a on the UI thread and hands back its exception, if any.</summary>
+    Public Sub ui(ByVal a As Action)
+        If ctl Is Nothing Then
+            Dim pronto As New ManualResetEvent(False)
+            Dim t As New Thread(Sub()
+                                    ctl = New Control
+                                    ctl.CreateControl()
+                                    Dim h = ctl.Handle
+                                    tmr = New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                                    modIO.impostaDBci()
+                                    modCom.avviaSoftware(0)
+                                    pronto.Set()
+                                    Application.Run()
+                                End Sub)
+            t.IsBackground = True
+            t.SetApartmentState(ApartmentState.STA)
+            t.Start()
+            pronto.WaitOne()
+        End If
+        Dim errore As Exception = Nothing
+        ctl.Invoke(Sub()
+                       Try
+                           a()
+                       Catch ex As Exception
+                           errore = ex
+                       End Try
+                   End Sub)
+        If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
+        For Each f As Form In Application.OpenForms
+            If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim fi = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                messaggi.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                f.DialogResult = risposta
+                Exit For
+            End If
+        Next
+    End Sub
+End Module
