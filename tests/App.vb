@@ -10,6 +10,7 @@ Imports Thermophon
 ''' </summary>
 Public Module App
     Public messaggi As New List(Of String)
+    Public messaggiAvvio As String()
     Public risposta As DialogResult = DialogResult.Cancel
     Private ctl As Control
     Private WithEvents tmr As System.Windows.Forms.Timer
@@ -31,6 +32,7 @@ Public Module App
                                     tmr = New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
                                     modIO.impostaDBci()
                                     modCom.avviaSoftware(0)
+                                    messaggiAvvio = messaggi.ToArray
                                     pronto.Set()
                                     Application.Run()
                                 End Sub)
@@ -48,6 +50,12 @@ Public Module App
                        End Try
                    End Sub)
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    ''' <summary>A click on a node of the main window's tree, through its handler.</summary>
+    Public Sub clic(ByVal nd As TreeNode)
+        Dim m = GetType(frmMainThermophon).GetMethod("trvProg_NodeMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        m.Invoke(main, {main.trvProg, New TreeNodeMouseClickEventArgs(nd, MouseButtons.Left, 1, 0, 0)})
     End Sub
 
     Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick

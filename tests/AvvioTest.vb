@@ -9,7 +9,7 @@ Public Class AvvioTest
                    Assert.Equal(ConnectionState.Open, modIO.connUte.State)
                    Assert.Equal(ConnectionState.Open, modIO.connCI.State)
                    Assert.True(IO.File.Exists(anitIO.percorsoUte & "/norvezaU.mdb"))
-                   Assert.Empty(App.messaggi)
+                   Assert.Empty(App.messaggiAvvio)
                    Dim nd As TreeNode = App.main.trvProg.Nodes(0)
                    Assert.Equal("Dati del progetto", nd.Text)
                    Assert.Equal({"Dati climatici esterni", "Dati climatici interni", "Elenco strutture", "Relazione progetto"}, nd.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
