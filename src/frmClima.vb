@@ -190,6 +190,7 @@ Public Class frmClima
             grdUrif.Columns(1).HeaderCell.Value = "Dal 1°gennaio 2017"
             grdUlim.Columns(1).HeaderCell.Value = "Dal 1°gennaio 2017"
         End If
+        lblZona_TextChanged(sender, e)
     End Sub
 
     Private Sub cboProv2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProv2.SelectedIndexChanged
@@ -340,6 +341,7 @@ Public Class frmClima
             prog.clima.indNorma = CByte(rdb.Tag)
             scriviDatiStag()
             scriviMedieMese()
+            scriviProgEst()
             If prog.clima.indNorma = 1 Then
                 grpGG.Visible = True
             Else
@@ -353,6 +355,7 @@ Public Class frmClima
 
     Private Sub frmClima_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         ' frmClimaInt is closed and disposed whenever this form loses activation.
+        Console.Error.WriteLine("DBG frmClima_Deactivate active=" & If(frmMainThermophon.ActiveMdiChild Is Nothing, "-", frmMainThermophon.ActiveMdiChild.Name) & " vis=" & frmClimaInt.Visible & " h=" & frmClimaInt.IsHandleCreated)
         If frmClimaInt IsNot Nothing Then
             frmClimaInt.Close()
             frmClimaInt.Dispose()

@@ -662,7 +662,7 @@ Public Class frmParete
         End If
         If IDstrato < parete.materiali.Count Then
             btnGiu.Enabled = True
-            btnGiu.Image = My.Resources.Resources.frecciaGiuN
+            btnGiu.Image = My.Resources.Resources.frecciaGiu
         End If
 
         ' Surface rows have no material behind them.

@@ -106,7 +106,7 @@ Public Class frmPosiz
 
         ' Hiding instead of closing keeps the instance alive, so the caller can still read the
         ' fields.
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub frmPosiz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -2,7 +2,8 @@
 ' preview control, which MigraDocCore does not ship. It reads the document from DDL with
 ' MigraDocCore's DdlReader and lays it out with MigraDocCore's DocumentRenderer, so Document,
 ' Renderer and the page count are the real ones. It does not draw the pages (PdfSharpCore has no
-' screen renderer): it paints a plain sheet naming the current page and the page count.
+' screen renderer): it paints a plain sheet naming the current page and the page count. It also
+' carries merged cells past a gap of MigraDocCore's DdlReader (see Ddl).
 Imports System.Drawing
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
@@ -154,7 +155,7 @@ Namespace Global.MigraDoc.Rendering.Forms
         End Function
 
         ''' <summary>
-        ''' Paints an A4-shaped white sheet, fitted by Zoom, with "Pagina n di N" in its middle.
+        ''' Paints an A4-shaped white sheet, fitted by Zoom, with "Pagina n di N" at its top.
         ''' </summary>
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
@@ -165,13 +166,12 @@ Namespace Global.MigraDoc.Rendering.Forms
                 alt = Height - 2 * margine
                 larg = alt * 210 / 297
             End If
-            If larg <= 0 OrElse alt <= 0 Then Exit Sub
             Dim foglio As New RectangleF((Width - larg) / 2, margine, larg, alt)
             e.Graphics.FillRectangle(Brushes.White, foglio)
             e.Graphics.DrawRectangle(Pens.Gray, foglio.X, foglio.Y, foglio.Width, foglio.Height)
             Dim testo As String = "Pagina " & pag & " di " & nPagine()
             Using fmt As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
-                e.Graphics.DrawString(testo, Font, Brushes.Black, foglio, fmt)
+                e.Graphics.DrawString(testo, Font, Brushes.Black, New RectangleF(foglio.X, foglio.Y, foglio.Width, 60), fmt)
             End Using
         End Sub
     End Class

@@ -1,6 +1,6 @@
 ' Stand-in for MigraDoc.RtfRendering.RtfDocumentRenderer, MigraDoc's RTF writer, which MigraDocCore
 ' does not ship. It is a small RTF writer: the paragraphs of each section (text, formatted text with
-' bold, italic, font and sub/superscript, line breaks and tabs, alignment and size) and its tables
+' bold, italic, font and sub/superscript, line breaks, alignment and size) and its tables
 ' (one RTF row per row, the cells' paragraphs, merged cells). Images, headers, footers, fields and
 ' borders are left out.
 Imports System.IO
@@ -43,8 +43,8 @@ Namespace Global.MigraDoc.RtfRendering
         End Sub
 
         ''' <summary>
-        ''' Writes the paragraphs and tables of a section or a cell; inCella ends each paragraph of a
-        ''' cell with \intbl, and the caller closes the last one with \cell.
+        ''' Writes the paragraphs and tables of a section or a cell. In a cell (inCella) paragraphs are
+        ''' marked \intbl and separated by \par, and the caller closes the last one with \cell.
         ''' </summary>
         Private Sub scriviElementi(ByVal sb As StringBuilder, ByVal elementi As DocumentElements, ByVal inCella As Boolean)
             Dim primo As Boolean = True
@@ -102,22 +102,9 @@ Namespace Global.MigraDoc.RtfRendering
                     sb.Append("}")
                 ElseIf TypeOf el Is Character Then
                     Dim c As Character = CType(el, Character)
-                    Dim n As Integer = Math.Max(1, c.Count)
-                    Dim s As String
-                    Select Case c.SymbolName
-                        Case SymbolName.LineBreak : s = "\line "
-                        Case SymbolName.Tab : s = "\tab "
-                        Case SymbolName.ParaBreak : s = "\par "
-                        Case SymbolName.Euro : s = escape(ChrW(&H20AC))
-                        Case SymbolName.Bullet : s = escape(ChrW(&H2022))
-                        Case SymbolName.EmDash : s = escape(ChrW(&H2014))
-                        Case SymbolName.EnDash : s = escape(ChrW(&H2013))
-                        Case SymbolName.Copyright : s = escape(ChrW(&HA9))
-                        Case SymbolName.NonBreakableBlank, SymbolName.HardBlank : s = "\~"
-                        Case 0 : s = escape(c.Char.ToString)
-                        Case Else : s = " "
-                    End Select
-                    For i As Integer = 1 To n
+                    Dim s As String = " "
+                    If c.SymbolName = SymbolName.LineBreak Then s = "\line "
+                    For i As Integer = 1 To Math.Max(1, c.Count)
                         sb.Append(s)
                     Next
                 End If

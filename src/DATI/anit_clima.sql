@@ -1,5 +1,5 @@
 -- Climate part of the application database DATI/anit.db (read by clsClima and frmClima).
--- Five provinces in different climate zones (BZ, MI, BO, RM, PA), two municipalities each.
+-- Six provinces in different climate zones (BZ, MI, BO, RM, PA, and TN beside BZ), two municipalities each.
 -- Sources, from memory (check them against the published tables before you rely on them):
 --   degree days and zones: DPR 412/93, Allegato A (the capitals are the published values; the
 --     other municipalities are approximate);
@@ -25,6 +25,7 @@ INSERT INTO prov VALUES (2, 'BZ', 'Bolzano', 'TRENTINO-ALTO ADIGE', 262, 46, 30,
 INSERT INTO prov VALUES (3, 'MI', 'Milano',  'LOMBARDIA', 122, 45, 28,  9, 11, 2404, 'E');
 INSERT INTO prov VALUES (4, 'PA', 'Palermo', 'SICILIA',    14, 38,  7, 13, 22,  751, 'B');
 INSERT INTO prov VALUES (5, 'RM', 'Roma',    'LAZIO',      20, 41, 54, 12, 29, 1415, 'D');
+INSERT INTO prov VALUES (6, 'TN', 'Trento',  'TRENTINO-ALTO ADIGE', 194, 46, 4, 11, 7, 2567, 'E');
 
 CREATE TABLE comuni (
     ID INTEGER PRIMARY KEY,
@@ -45,17 +46,23 @@ INSERT INTO comuni VALUES (7,  'PA', 'Palermo',       14, 38,  7, 13, 22,  751, 
 INSERT INTO comuni VALUES (8,  'PA', 'Monreale',     310, 38,  5, 13, 17, 1219, 'C');
 INSERT INTO comuni VALUES (9,  'RM', 'Roma',          20, 41, 54, 12, 29, 1415, 'D');
 INSERT INTO comuni VALUES (10, 'RM', 'Civitavecchia',  4, 42,  6, 11, 48, 1359, 'C');
+INSERT INTO comuni VALUES (11, 'TN', 'Trento',       194, 46,  4, 11,  7, 2567, 'E');
+INSERT INTO comuni VALUES (12, 'TN', 'Rovereto',     204, 45, 53, 11,  2, 2503, 'E');
 
--- Provinces whose climate data may be taken as reference (each province lists itself).
+-- Provinces whose climate data may be taken as reference (each province lists itself; BZ and
+-- TN, which border each other, list each other too).
 CREATE TABLE confProv (
     sigla VARCHAR(2) NOT NULL,
     siglaConf VARCHAR(2) NOT NULL
 );
 INSERT INTO confProv VALUES ('BO', 'BO');
 INSERT INTO confProv VALUES ('BZ', 'BZ');
+INSERT INTO confProv VALUES ('BZ', 'TN');
 INSERT INTO confProv VALUES ('MI', 'MI');
 INSERT INTO confProv VALUES ('PA', 'PA');
 INSERT INTO confProv VALUES ('RM', 'RM');
+INSERT INTO confProv VALUES ('TN', 'BZ');
+INSERT INTO confProv VALUES ('TN', 'TN');
 
 -- Provincial data of each standard (norma 0 = UNI 10349:1994, 1 = UNI 10349:2016): altitude
 -- the data refer to, vertical temperature gradient, winter design temperature, and the summer
@@ -74,11 +81,13 @@ INSERT INTO climaProv VALUES (0, 'BZ', 262, 1.0/178, -15, 32.0, 14.0);
 INSERT INTO climaProv VALUES (0, 'MI', 122, 1.0/178, -5, 32.0, 12.0);
 INSERT INTO climaProv VALUES (0, 'PA',  14, 1.0/200,  5, 31.0,  7.0);
 INSERT INTO climaProv VALUES (0, 'RM',  20, 1.0/200,  0, 31.0, 11.0);
+INSERT INTO climaProv VALUES (0, 'TN', 194, 1.0/178, -12, 32.0, 13.0);
 INSERT INTO climaProv VALUES (1, 'BO',  54, 1.0/178, -5, 34.0, 11.5);
 INSERT INTO climaProv VALUES (1, 'BZ', 262, 1.0/178, -15, 33.5, 13.0);
 INSERT INTO climaProv VALUES (1, 'MI', 122, 1.0/178, -5, 33.0, 11.0);
 INSERT INTO climaProv VALUES (1, 'PA',  14, 1.0/200,  5, 33.0,  8.0);
 INSERT INTO climaProv VALUES (1, 'RM',  20, 1.0/200,  0, 32.0, 10.5);
+INSERT INTO climaProv VALUES (1, 'TN', 194, 1.0/178, -12, 33.5, 12.5);
 
 -- Monthly means of each standard: outdoor temperature, vapour pressure, daily global
 -- irradiation on the horizontal, wind speed (UNI 10349:1994 gives one yearly wind speed).
@@ -112,6 +121,10 @@ INSERT INTO climaMese VALUES
  (0,'RM',4,14.6,1140,18.9,2.7),(0,'RM',5,18.4,1470,22.5,2.7),(0,'RM',6,22.8,1820,24.5,2.7),
  (0,'RM',7,25.6,2040,25.9,2.7),(0,'RM',8,25.5,2080,22.4,2.7),(0,'RM',9,22.4,1850,17.8,2.7),
  (0,'RM',10,17.6,1530,12.4,2.7),(0,'RM',11,12.6,1140,8.0,2.7),(0,'RM',12,8.9, 880, 6.2,2.7),
+ (0,'TN',1, 0.4, 520, 4.6,1.7),(0,'TN',2, 3.2, 560, 7.9,1.7),(0,'TN',3, 8.1, 720,12.0,1.7),
+ (0,'TN',4,12.4, 940,15.9,1.7),(0,'TN',5,16.4,1270,18.9,1.7),(0,'TN',6,20.2,1590,20.7,1.7),
+ (0,'TN',7,22.4,1810,21.3,1.7),(0,'TN',8,21.5,1830,17.9,1.7),(0,'TN',9,18.3,1560,14.0,1.7),
+ (0,'TN',10,12.6,1170,9.5,1.7),(0,'TN',11,6.2,790, 5.4,1.7),(0,'TN',12,1.6, 570, 3.9,1.7),
  (1,'BO',1, 3.0, 650, 5.0,2.0),(1,'BO',2, 5.2, 680, 8.2,2.3),(1,'BO',3,10.1, 850,12.8,2.6),
  (1,'BO',4,14.5,1100,16.9,2.7),(1,'BO',5,19.3,1460,20.7,2.5),(1,'BO',6,23.7,1850,23.0,2.4),
  (1,'BO',7,26.3,2030,24.3,2.4),(1,'BO',8,25.8,2080,20.7,2.2),(1,'BO',9,20.8,1750,15.2,2.1),
@@ -131,4 +144,8 @@ INSERT INTO climaMese VALUES
  (1,'RM',1, 8.4, 830, 7.5,2.8),(1,'RM',2, 9.2, 840,10.6,3.0),(1,'RM',3,11.9, 960,15.2,3.2),
  (1,'RM',4,14.8,1160,19.4,3.3),(1,'RM',5,19.1,1490,23.3,3.1),(1,'RM',6,23.2,1850,25.4,3.0),
  (1,'RM',7,25.9,2060,26.5,3.1),(1,'RM',8,26.0,2130,23.2,3.0),(1,'RM',9,21.9,1820,17.8,2.8),
- (1,'RM',10,17.8,1550,12.6,2.6),(1,'RM',11,13.1,1170,8.3,2.7),(1,'RM',12,9.3, 900, 6.6,2.7);
+ (1,'RM',10,17.8,1550,12.6,2.6),(1,'RM',11,13.1,1170,8.3,2.7),(1,'RM',12,9.3, 900, 6.6,2.7),
+ (1,'TN',1, 1.3, 560, 4.9,1.2),(1,'TN',2, 3.9, 590, 8.3,1.4),(1,'TN',3, 8.9, 730,12.6,1.7),
+ (1,'TN',4,12.9, 950,16.4,1.8),(1,'TN',5,17.3,1280,19.7,1.8),(1,'TN',6,21.2,1620,21.6,1.7),
+ (1,'TN',7,23.2,1830,22.0,1.7),(1,'TN',8,22.5,1850,18.6,1.6),(1,'TN',9,18.0,1530,14.3,1.4),
+ (1,'TN',10,12.8,1180,9.8,1.2),(1,'TN',11,6.8,820, 5.6,1.1),(1,'TN',12,2.1, 600, 4.2,1.1);
