@@ -87,7 +87,7 @@ Public Class clsControTerra
     ''' <summary>
     ''' Transmittance to the ground, W/m²K. Crawl space: 1/U = 1/Upar + 1/(Ug + Ux) with
     ''' Ux = 2 h Upav / B' + Hv / A. Basement wall (orient 1): 2λ/(πz) (1 + 0.5 dt/(dt + z))
-    ''' ln(z/dw + 1), dw = λ/Upar. Floor: Ubf of the depth z (z = 0 is the floor on the ground).
+    ''' ln(z/dw + 1), dw = λ (1/Upar + Rse). Floor: Ubf of the depth z (z = 0 is the floor on the ground).
     ''' </summary>
     Public ReadOnly Property U(ByVal orient As Integer) As Double
         Get
@@ -95,7 +95,7 @@ Public Class clsControTerra
                 Dim Ux As Double = 2 * h * Upav / B + Hv / area
                 Return 1 / (1 / Upar + 1 / (Ubf(dtOr(orient) + 0.5 * z) + Ux))
             ElseIf orient = 1 Then
-                Dim dw As Double = lambda / Upar
+                Dim dw As Double = lambda * (1 / Upar + 0.04)
                 Dim d As Double = Math.Min(dtOr(orient), dw)
                 Return 2 * lambda / (Math.PI * z) * (1 + 0.5 * d / (d + z)) * Math.Log(z / dw + 1)
             End If
@@ -109,12 +109,13 @@ Public Class clsControTerra
 
     ''' <summary>
     ''' dt = w + λ (Rsi + Rf + Rse): the crawl-space ground is bare (Rsi 0.17, Rse 0.04), the
-    ''' basement wall's floor has Upav, and any other floor is the structure itself.
+    ''' basement wall's floor has Upav, and any other floor is the structure itself, whose U
+    ''' has no Rse on the ground side (Rse 0.04 here).
     ''' </summary>
     Private Function dtOr(ByVal orient As Integer) As Double
         If cs.bSupE = 3 Then Return spess + lambda * (0.17 + 0.04)
         If orient = 1 Then Return spess + lambda / Upav
-        Return spess + lambda / Upar
+        Return spess + lambda * (1 / Upar + 0.04)
     End Function
 
     ''' <summary>Floor on the ground of equivalent thickness d (13370 §9.1).</summary>

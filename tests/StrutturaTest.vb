@@ -1,0 +1,115 @@
+Imports it.anit.base
+Imports Thermophon
+
+''' <summary>
+''' A structure and its layers (issue 3): steady values (UNI EN ISO 6946), air layers, the
+''' periodic values (UNI EN ISO 13786) and the lambda conversion (UNI EN ISO 10456). Every
+''' expected number was worked out by hand apart from the code (python, formulas in the comments).
+''' </summary>
+Public Class StrutturaTest
+    ''' <summary>A layer: category, thickness m, rho kg/m³, lambda W/mK, C J/kgK, mu.</summary>
+    Friend Shared Function strato(ByVal cat As String, ByVal s As Double, ByVal rho As Double, ByVal l As Double, ByVal c As Double, ByVal mu As Double) As clsMateriale
+        Return New clsMateriale With {.cat = cat, .spess = s, .rho = rho, .lambda = l, .C = c, .mu = mu}
+    End Function
+
+    ''' <summary>Outside wall, layers outside to inside, after calcTot.</summary>
+    Friend Shared Function parete(ByVal clima As clsClima, ByVal ParamArray strati() As clsMateriale) As clsParete
+        Dim p As New clsParete(clima)
+        p.materiali.AddRange(strati)
+        p.calcTot()
+        Return p
+    End Function
+
+    ''' <summary>Wall A: plaster 15 mm (1800, 0.9, 1000, 20), masonry 250 mm (800, 0.3, 840, 9), plaster 15 mm (1400, 0.7, 1000, 10).</summary>
+    Friend Shared Function pareteA(ByVal clima As clsClima) As clsParete
+        Return parete(clima, strato("INT", 0.015, 1800, 0.9, 1000, 20), strato("MUR", 0.25, 800, 0.3, 840, 9), strato("INT", 0.015, 1400, 0.7, 1000, 10))
+    End Function
+
+    <Fact>
+    Public Sub PareteTreStratiValoriStazionariEDinamici()
+        ' Rsi 0.13, Rse 0.04: R = 0.04 + 0.015/0.9 + 0.25/0.3 + 0.015/0.7 + 0.13 = 1.041429, U = 0.960219.
+        ' Masses 27 + 200 + 21 = 248 kg/m², 200 without the plasters; Sd = mu·d = 0.30, 2.25, 0.15 m.
+        Dim p As clsParete = pareteA(New clsClima)
+        Assert.Equal(0.13, p.Rsi, 6)
+        Assert.Equal(0.04, p.Rse, 6)
+        Assert.Equal(0.28, p.spess, 6)
+        Assert.Equal(0.960219, p.U, 0.000001)
+        Assert.Equal(248, p.massaSup, 6)
+        Assert.Equal(200, p.massaSupInt, 6)
+        Assert.Equal({0.3, 2.25, 0.15}, p.materiali.Select(Function(m) Math.Round(m.spEq, 6)).ToArray)
+        ' UNI EN ISO 13786, T = 86400 s, in numpy: each layer's matrix is expm(A·d) of
+        ' d/dx [θ, q] = [[0, -1/λ], [-iωρc, 0]]·[θ, q] (eigen-decomposition, not the closed form),
+        ' Z = Zse·Z(outer)·Z(masonry)·Z(inner)·Zsi with Zs = [[1, -R], [0, 1]]. Then Yie = |-1/Z12| = 0.44382,
+        ' f = Yie/U = 0.46220, phi = -arg(-1/Z12)·24/2π = 8.0424 h, chi1 = T/2π·|(Z11 - 1)/Z12| = 50.849,
+        ' chi2 = T/2π·|(Z22 - 1)/Z12| = 69.456 kJ/m²K, Yii = |Z11/Z12| = 3.2910, Yee = |Z22/Z12| = 4.6144 W/m²K.
+        p.calcF()
+        Assert.Equal(0.44382, p.Yie, 0.00001)
+        Assert.Equal(0.4622, p.f, 0.00001)
+        Assert.Equal(8.0424, p.phi, 0.0001)
+        Assert.Equal(50.849, p.chiInt, 0.001)
+        Assert.Equal(69.456, p.chiEst, 0.001)
+        Assert.Equal(3.291, p.Yii, 0.0001)
+        Assert.Equal(4.6144, p.Yee, 0.0001)
+        ' A wall keeps its surface resistances in summer: the same values.
+        Assert.Equal(p.Yie, p.YieEst, 9)
+        Assert.Equal(p.phi, p.phiEst, 9)
+    End Sub
+
+    <Fact>
+    Public Sub IntercapedineFermaDebolmenteEFortementeVentilata()
+        ' UNI EN ISO 6946 air layer: R = 1/(ha + E·hr0), hr0 = 4σTm³ = 4·5.67e-8·283.15³ = 5.1488,
+        ' E = 1/(1/0.9 + 1/0.9 - 1) = 0.81818. 25 mm horizontal: ha = max(1.25, 0.025/0.025) = 1.25,
+        ' R = 0.18307 (table 0.18); upward ha = 1.95, R = 0.16227 (0.16); 100 mm downward:
+        ' ha = max(0.12·0.1^-0.44, 0.25) = 0.33051, R = 0.22012 (0.22).
+        Dim aria As clsMateriale = strato("INA", 0.025, 1.2, 0, 1000, 1)
+        aria.epsInt = 0.9 : aria.epsEst = 0.9 : aria.orient = 1
+        Assert.Equal(0.18307, aria.Res, 0.00001)
+        aria.orient = 0
+        Assert.Equal(0.16227, aria.Res, 0.00001)
+        aria.orient = -1 : aria.spess = 0.1
+        Assert.Equal(0.22012, aria.Res, 0.00001)
+
+        ' Wall C, outside to inside: masonry 0.12 (λ 0.3), air 50 mm horizontal (R 0.18307 as above),
+        ' insulation 0.08 (λ 0.035), masonry 0.08 (λ 0.3).
+        ' Unventilated: Ru = 0.04 + 0.4 + 0.18307 + 2.285714 + 0.266667 + 0.13 = 3.30545, U = 0.30253.
+        ' Strongly ventilated: the outer masonry and the air drop out and Rse = Rsi:
+        ' Rv = 0.13 + 2.285714 + 0.266667 + 0.13 = 2.81238, U = 0.35557.
+        ' Weakly ventilated, Av = 1000 mm²/m: R = (1500 - Av)/1000·Ru + (Av - 500)/1000·Rv = 3.05892, U = 0.32691.
+        Dim ina As clsMateriale = strato("INA", 0.05, 1.2, 0, 1000, 1)
+        ina.epsInt = 0.9 : ina.epsEst = 0.9 : ina.orient = 1
+        Dim p As clsParete = parete(New clsClima, strato("MUR", 0.12, 800, 0.3, 840, 9), ina, strato("ISO", 0.08, 30, 0.035, 1450, 1), strato("MUR", 0.08, 800, 0.3, 840, 9))
+        Assert.Equal(0.30253, p.U, 0.00001)
+        ina.vent = 1 : ina.areaVent = 1000
+        p.calcTot()
+        Assert.Equal(0.32691, p.U, 0.00001)
+        Assert.Equal(0.5 * 0.18307, ina.resDebVent, 0.00001)
+        ina.vent = 2
+        p.calcTot()
+        Assert.Equal(0.35557, p.U, 0.00001)
+        Assert.Equal(2, p.bVent)
+        Assert.Equal(0.17, p.spessFuoriInterc, 6)
+    End Sub
+
+    <Fact>
+    Public Sub ConversioneLambdaComeFrmConvLambda()
+        ' Wood-wool board (cboMat's 17th type), declared λ 0.09 at 30 °C and 80 %. UNI EN ISO 10456:
+        ' λ = λD·exp(fT·(T - 10))·exp(fu·u), fu = 1.8 kg/kg, u(23 °C, 80 %) = 0.05 kg/kg (table 4),
+        ' fT = 0.002 (the value the form loads and shows): 0.09·exp(0.04)·exp(0.09) = 0.102495.
+        ' The sorption curve passes the table's u(50 %) = 0.03 and u(80 %) = 0.05.
+        App.ui(Sub()
+                   Dim f As frmConvLambda = Thermophon.My.MyProject.Forms.frmConvLambda
+                   f.convLambda = New clsConvLambda
+                   f.cboMat.SelectedIndex = 16
+                   f.txtLambdaD.Text = "0.09"
+                   f.txtTprog.Text = "30"
+                   f.txtUrProg.Text = "80"
+                   Assert.Equal("0.002", f.txtFt.Text)
+                   Assert.Equal("1.8", f.txtFw.Text)
+                   Assert.Equal("0.030", f.lblW50.Text)
+                   Assert.Equal("0.050", f.lblW80.Text)
+                   Assert.Equal("kg/kg", f.lblUmis80.Text)
+                   Assert.Equal("0.1025", f.lblLambdaP.Text)
+                   Assert.Equal(0.102495, f.convLambda.lambdaP, 0.000001)
+               End Sub)
+    End Sub
+End Class
