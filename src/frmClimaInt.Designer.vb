@@ -679,7 +679,8 @@ Partial Class frmClimaInt
         Me.grdClimaInt.MultiSelect = False
         Me.grdClimaInt.Name = "grdClimaInt"
         Me.grdClimaInt.ReadOnly = True
-        Me.grdClimaInt.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders
+        Me.grdClimaInt.RowHeadersWidth = 100
+        Me.grdClimaInt.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
         Me.grdClimaInt.RowTemplate.ReadOnly = True
         Me.grdClimaInt.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.grdClimaInt.ShowCellErrors = False

@@ -25,7 +25,10 @@ Public Class frmClimaInt
 
     End Sub
 
-    Private Sub frmClimaInt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmClimaInt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        ' Reloaded every time it is activated or shown again, as prog may have been replaced (Mono
+        ' raises only VisibleChanged when a hidden MDI child is shown again).
+        If Not Visible Then Exit Sub
         Call carica()
     End Sub
 
@@ -82,10 +85,11 @@ Public Class frmClimaInt
     ''' <summary>
     ''' Writes the monthly conditions of prog.condInt into the grid (months 1-12 in rows 0-11; URe
     ''' and URi are fractions, shown as percentages) and marks the critical months as frmFattTemp
-    ''' does. Reading IndMese100 here is what makes it nonzero once the conditions are set, which
-    ''' unlocks "Elenco strutture".
+    ''' does. Once the critical months are found IndMese100 is nonzero, which unlocks "Elenco
+    ''' strutture".
     ''' </summary>
     Private Sub aggiorna()
+        prog.condInt.calcMesiCritici()
         With grdClimaInt
             For r As Integer = 1 To 12
                 With .Rows(r - 1)

@@ -60,7 +60,7 @@ Partial Class frmProg
         '
         'txtDescr
         '
-        Me.txtDescr.Location = New System.Drawing.Point(170, 80)
+        Me.txtDescr.Location = New System.Drawing.Point(190, 80)
         Me.txtDescr.Name = "txtDescr"
         Me.txtDescr.Size = New System.Drawing.Size(500, 20)
         Me.txtDescr.TabIndex = 2
@@ -76,7 +76,7 @@ Partial Class frmProg
         '
         'txtCommittente
         '
-        Me.txtCommittente.Location = New System.Drawing.Point(170, 112)
+        Me.txtCommittente.Location = New System.Drawing.Point(190, 112)
         Me.txtCommittente.Name = "txtCommittente"
         Me.txtCommittente.Size = New System.Drawing.Size(500, 20)
         Me.txtCommittente.TabIndex = 4
@@ -92,7 +92,7 @@ Partial Class frmProg
         '
         'txtIndirizzo
         '
-        Me.txtIndirizzo.Location = New System.Drawing.Point(170, 144)
+        Me.txtIndirizzo.Location = New System.Drawing.Point(190, 144)
         Me.txtIndirizzo.Name = "txtIndirizzo"
         Me.txtIndirizzo.Size = New System.Drawing.Size(500, 20)
         Me.txtIndirizzo.TabIndex = 6
@@ -108,7 +108,7 @@ Partial Class frmProg
         '
         'txtTelefono
         '
-        Me.txtTelefono.Location = New System.Drawing.Point(170, 176)
+        Me.txtTelefono.Location = New System.Drawing.Point(190, 176)
         Me.txtTelefono.Name = "txtTelefono"
         Me.txtTelefono.Size = New System.Drawing.Size(500, 20)
         Me.txtTelefono.TabIndex = 8
@@ -124,7 +124,7 @@ Partial Class frmProg
         '
         'txtEmail
         '
-        Me.txtEmail.Location = New System.Drawing.Point(170, 208)
+        Me.txtEmail.Location = New System.Drawing.Point(190, 208)
         Me.txtEmail.Name = "txtEmail"
         Me.txtEmail.Size = New System.Drawing.Size(500, 20)
         Me.txtEmail.TabIndex = 10
@@ -140,7 +140,7 @@ Partial Class frmProg
         '
         'txtEsecutore
         '
-        Me.txtEsecutore.Location = New System.Drawing.Point(170, 240)
+        Me.txtEsecutore.Location = New System.Drawing.Point(190, 240)
         Me.txtEsecutore.Name = "txtEsecutore"
         Me.txtEsecutore.Size = New System.Drawing.Size(500, 20)
         Me.txtEsecutore.TabIndex = 12
@@ -156,7 +156,7 @@ Partial Class frmProg
         '
         'txtCommento
         '
-        Me.txtCommento.Location = New System.Drawing.Point(170, 272)
+        Me.txtCommento.Location = New System.Drawing.Point(190, 272)
         Me.txtCommento.Multiline = True
         Me.txtCommento.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtCommento.Name = "txtCommento"

@@ -22,9 +22,11 @@ Public Class frmProg
 
     End Sub
 
-    Private Sub frmProg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmProg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         ' prog is replaced by Nuovo and Apri while this form stays alive hidden, so the boxes are
-        ' refilled every time it is activated.
+        ' refilled every time it is activated or shown again (Mono raises only VisibleChanged when
+        ' a hidden MDI child is shown again).
+        If Not Visible Then Exit Sub
         Call carica()
     End Sub
 

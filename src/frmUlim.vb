@@ -19,8 +19,11 @@ Public Class frmUlim
 
     End Sub
 
-    Private Sub frmUlim_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' The instance is reused with a new IDpar, so the check is redone on every activation.
+    Private Sub frmUlim_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        ' The instance is reused with a new IDpar, so the check is redone every time it is
+        ' activated or shown again (Mono raises only VisibleChanged when a hidden MDI child is
+        ' shown again).
+        If Not Visible Then Exit Sub
         Call aggiorna()
     End Sub
 

@@ -26,6 +26,8 @@ Public Class CondizioniTest
                    ' Class 3: Pi = pe + 1.10·810·(1 - Te/20), Pi(Jan) = 640 + 891·0.845 = 1392.90 Pa, RH 1392.90/2337.0 = 0.59603;
                    ' fRsi80: Jan 0.72376, Dec 0.73617 (largest), ResMin80 = 0.94759; fRsi100 Dec 0.52525, ResMin100 0.52659.
                    cs.tipoCalcSup = 0 : cs.indClass = 3
+                   Assert.Equal(0, cs.IndMese100)
+                   cs.calcMesiCritici()
                    Assert.Equal(1392.895, cs.Pi(1), 0.001)
                    Assert.Equal(0.59603, cs.URi(1), 0.00001)
                    Assert.Equal(0.72376, cs.FattTemp80(1), 0.00001)
@@ -37,6 +39,7 @@ Public Class CondizioniTest
                    ' Constant 20 °C, 65 %: Pi = 0.65·2337.0 = 1519.02 Pa; the coldest month is critical:
                    ' January fRsi80 0.80406, ResMin80 1.27593.
                    cs.tipoCalcSup = 1 : cs.Tint = 20 : cs.PhiI = 65
+                   cs.calcMesiCritici()
                    Assert.Equal(1519.018, cs.Pi(7), 0.001)
                    Assert.Equal(1, cs.IndMese80)
                    Assert.Equal(0.80406, cs.fRsiMax80, 0.00001)
@@ -44,6 +47,7 @@ Public Class CondizioniTest
                    ' Production 0.2 kg/h, 100 m³, n 0.5 1/h: Δp = 0.2/(0.5·100)·461.5·293.15 = 541.16 Pa, Pi(Jan) 1181.16;
                    ' October (Te 14.6, Pi 1881.16) needs θsi above Ti: fRsi80 1.01850 is the largest, ResMin80 = -13.511.
                    cs.tipoCalcSup = 2 : cs.G = 0.2 : cs.vol = 100 : cs.nConst = 1 : cs.ricAria = 0.5
+                   cs.calcMesiCritici()
                    Assert.Equal(1181.155, cs.Pi(1), 0.001)
                    Assert.Equal(10, cs.IndMese80)
                    Assert.Equal(1.0185, cs.fRsiMax80, 0.00001)

@@ -147,17 +147,26 @@ Public Class clsCondSup
         End Get
     End Property
 
-    ''' <summary>Critical month (0 for none): the heating month (risc > 0) with the largest positive fRsi.</summary>
+    Private m_IndMese80, m_IndMese100 As Integer
+    ''' <summary>Critical month found by calcMesiCritici; 0 for none, or before it has run.</summary>
     Public ReadOnly Property IndMese80() As Integer
         Get
-            Return meseCrit(True)
+            Return m_IndMese80
         End Get
     End Property
     Public ReadOnly Property IndMese100() As Integer
         Get
-            Return meseCrit(False)
+            Return m_IndMese100
         End Get
     End Property
+    ''' <summary>
+    ''' Finds the critical months for the current inputs: the heating month (risc > 0) with the
+    ''' largest positive fRsi.
+    ''' </summary>
+    Public Sub calcMesiCritici()
+        m_IndMese80 = meseCrit(True)
+        m_IndMese100 = meseCrit(False)
+    End Sub
     Public ReadOnly Property fRsiMax80() As Double
         Get
             If IndMese80 = 0 Then Return 0
@@ -192,6 +201,7 @@ Public Class clsCondSup
     ''' or negative), otherwise 0.
     ''' </summary>
     Friend Function verifica(ByVal U As Double) As Byte
+        calcMesiCritici()
         If ResMin80 > 1 / U Or ResMin80 < 0 Then Return 1
         Return 0
     End Function
