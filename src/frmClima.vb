@@ -70,14 +70,16 @@ Public Class frmClima
         End With
     End Sub
 
-    Private Sub frmClima_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Reloads on every activation, so changes made on other forms show here.
-        carica()
+    Private Sub frmClima_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        ' Reloads on every activation, so changes made on other forms show here (Mono raises only
+        ' VisibleChanged when a hidden MDI child is shown again).
+        If Visible Then carica()
     End Sub
 
     Private Sub carica()
         Dim alt As Double
         Dim prov As String
+        Dim IDcom As Integer
         With prog.clima
             If .indNorma = 0 Then
                 rbtNorma94.Checked = True
@@ -93,6 +95,8 @@ Public Class frmClima
             ' Altitude and reference province are saved first because the selections below fire
             ' handlers that overwrite txtAlt and reset cboProv2 to the province itself.
             alt = .alt
+            ' Setting the province clears the municipality, so its ID is saved too.
+            IDcom = .IDcomune
             ' Seleziona la provincia
             prov = .siglaRif
             For Each elemento As Object In cboProv.Items
@@ -105,7 +109,7 @@ Public Class frmClima
                 End If
             Next
             For Each elemento As clsCboItem In cboComune.Items
-                If elemento.indice = .IDcomune Then
+                If elemento.indice = IDcom Then
                     cboComune.SelectedItem = elemento
                     Exit For
                 End If
@@ -355,8 +359,7 @@ Public Class frmClima
 
     Private Sub frmClima_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         ' frmClimaInt is closed and disposed whenever this form loses activation.
-        Console.Error.WriteLine("DBG frmClima_Deactivate active=" & If(frmMainThermophon.ActiveMdiChild Is Nothing, "-", frmMainThermophon.ActiveMdiChild.Name) & " vis=" & frmClimaInt.Visible & " h=" & frmClimaInt.IsHandleCreated)
-        If frmClimaInt IsNot Nothing Then
+        If frmClimaInt IsNot Nothing AndAlso frmMainThermophon.ActiveMdiChild IsNot frmClimaInt Then
             frmClimaInt.Close()
             frmClimaInt.Dispose()
         End If
