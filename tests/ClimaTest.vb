@@ -90,7 +90,7 @@ Public Class ClimaTest
                    Assert.Equal({"-2.6", "491", "100"}, Enumerable.Range(0, 3).Select(Function(c) CStr(f.grdCli.Rows(0).Cells(c).Value)).ToArray)
                    Assert.Equal({"0.2", "540"}, Enumerable.Range(0, 2).Select(Function(c) CStr(f.grdCli.Rows(1).Cells(c).Value)).ToArray)
                    Assert.Equal("30.3", f.grdIrr.Rows(14).Cells(0).Value)
-                   Assert.Equal({"BZ - Bolzano", "TN - Trento"}, voci(f.cboProv2).Distinct.ToArray)
+                   Assert.Equal({"BZ - Bolzano", "TN - Trento"}, voci(f.cboProv2))
                    f.cboProv2.SelectedItem = "TN - Trento"
                    Assert.Equal("835", f.txtAlt.Text)
                    Assert.Equal("-15.6", f.lblTprog.Text)

@@ -49,20 +49,19 @@ INSERT INTO comuni VALUES (10, 'RM', 'Civitavecchia',  4, 42,  6, 11, 48, 1359, 
 INSERT INTO comuni VALUES (11, 'TN', 'Trento',       194, 46,  4, 11,  7, 2567, 'E');
 INSERT INTO comuni VALUES (12, 'TN', 'Rovereto',     204, 45, 53, 11,  2, 2503, 'E');
 
--- Provinces whose climate data may be taken as reference (each province lists itself; BZ and
--- TN, which border each other, list each other too).
+-- Provinces whose climate data may be taken as reference beside the province itself, which
+-- frmClima lists first: BZ and TN border each other; a province with no neighbour here lists
+-- itself, since frmClima needs at least one row.
 CREATE TABLE confProv (
     sigla VARCHAR(2) NOT NULL,
     siglaConf VARCHAR(2) NOT NULL
 );
 INSERT INTO confProv VALUES ('BO', 'BO');
-INSERT INTO confProv VALUES ('BZ', 'BZ');
 INSERT INTO confProv VALUES ('BZ', 'TN');
 INSERT INTO confProv VALUES ('MI', 'MI');
 INSERT INTO confProv VALUES ('PA', 'PA');
 INSERT INTO confProv VALUES ('RM', 'RM');
 INSERT INTO confProv VALUES ('TN', 'BZ');
-INSERT INTO confProv VALUES ('TN', 'TN');
 
 -- Provincial data of each standard (norma 0 = UNI 10349:1994, 1 = UNI 10349:2016): altitude
 -- the data refer to, vertical temperature gradient, winter design temperature, and the summer
