@@ -379,7 +379,7 @@ Public Class frmMainThermophon
     End Sub
 
     Private Sub mnuItemEsci_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuItemEsci.Click
-        End
+        Me.Close()
     End Sub
 
 

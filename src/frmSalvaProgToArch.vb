@@ -16,7 +16,8 @@ Public Class frmSalvaProgToArch
 
     Private Sub btn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSovrascrivi.Click, btnSovrascriviTutti.Click, btnSalta.Click, btnInterrompi.Click
         R = CInt(CType(sender, Button).Tag)
-        ' Hiding ends ShowDialog and keeps the instance, so the caller can still read R.
-        Me.Hide()
+        ' Setting DialogResult ends ShowDialog and keeps the instance, so the caller can still read R
+        ' (Mono leaves the main window disabled when a modal form is only hidden).
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

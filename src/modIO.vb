@@ -1110,6 +1110,8 @@ Module modIO
             End With
         End While
         rs.Close()
+        ' The project's critical months, which unlock the structure list as frmClimaInt does.
+        prog.condInt.calcMesiCritici()
         Dim p As Integer
         Dim g As clsGlaser
         ' Runs only after all condInt rows are loaded, because verCondSup and the clsGlaser

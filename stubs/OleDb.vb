@@ -12,6 +12,7 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Public Property ConnectionString As String
         Friend conn As SQLiteConnection
+        Friend ReadOnly lettori As New List(Of OleDbDataReader)
 
         Public ReadOnly Property State As ConnectionState
             Get
@@ -30,7 +31,12 @@ Namespace Global.System.Data.OleDb
             conn.Open()
         End Sub
 
+        ''' <summary>As with Jet, closing the connection closes the readers left open on it.</summary>
         Public Sub Close()
+            For Each r As OleDbDataReader In lettori
+                If Not r.IsClosed Then r.Close()
+            Next
+            lettori.Clear()
             If conn IsNot Nothing Then conn.Close()
         End Sub
 
@@ -101,7 +107,10 @@ Namespace Global.System.Data.OleDb
         Public Function ExecuteReader() As OleDbDataReader
             Try
                 Dim cmd As SQLiteCommand = comando()
-                Return New OleDbDataReader(cmd.ExecuteReader(), cmd)
+                Dim r As New OleDbDataReader(cmd.ExecuteReader(), cmd)
+                Connection.lettori.RemoveAll(Function(x) x.IsClosed)
+                Connection.lettori.Add(r)
+                Return r
             Catch ex As SQLiteException When ex.Message.Contains("no such table: ")
                 Throw tabellaMancante(ex)
             End Try
