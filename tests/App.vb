@@ -12,6 +12,10 @@ Public Module App
     Public messaggi As New List(Of String)
     Public messaggiAvvio As String()
     Public risposta As DialogResult = DialogResult.Cancel
+    ''' <summary>The path typed into the next file dialog (Mono's own), which is then confirmed.</summary>
+    Public fileDialogo As String
+    ''' <summary>The buttons to press, in turn, in frmSalvaProgToArch.</summary>
+    Public risposteArchivio As New Queue(Of String)
     Private ctl As Control
     Private WithEvents tmr As System.Windows.Forms.Timer
 
@@ -64,6 +68,17 @@ Public Module App
                 Dim fi = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 messaggi.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
                 f.DialogResult = risposta
+                Exit For
+            End If
+            If TypeOf f Is frmSalvaProgToArch AndAlso f.Visible AndAlso risposteArchivio.Count > 0 Then
+                CType(f.Controls(risposteArchivio.Dequeue), Button).PerformClick()
+                Exit For
+            End If
+            If f.GetType.Name = "DialogForm" AndAlso f.Visible AndAlso fileDialogo IsNot Nothing Then
+                Dim ctls = f.Controls.Cast(Of Control).ToList
+                ctls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileDialogo
+                fileDialogo = Nothing
+                ctls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
                 Exit For
             End If
         Next
