@@ -248,13 +248,13 @@ Public Class frmApriPar
         End If
 
         btnApri.Enabled = True
-        btnElim.Enabled = True
+        btnElim.Enabled = (bDB <> 1)
     End Sub
 
     Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
         ' Hide keeps the instance and its state, so the caller can read parete after the form
         ' closes.
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub btnElim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnElim.Click
@@ -307,7 +307,7 @@ Public Class frmApriPar
             apriParete(parete, IDpar, connUte)
 
         End If
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -35,9 +35,9 @@ Public Class frmArchMat
 
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         If cboCat.SelectedIndex >= 0 Then
-            ' Index 0 here is the all-materials entry, so the index is shifted down by one.
-            ' Choosing that entry passes -1, which clears the selection.
-            frmParete.cboCat.SelectedIndex = cboCat.SelectedIndex - 1
+            ' Index 0 here is the all-materials entry; every category stands at the same index in
+            ' frmParete's list. Choosing that entry passes -1, which clears the selection.
+            frmParete.cboCat.SelectedIndex = If(cboCat.SelectedIndex = 0, -1, cboCat.SelectedIndex)
         End If
         frmParete.rbtDatoUte.Checked = True
         Me.Close()

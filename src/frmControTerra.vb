@@ -16,7 +16,8 @@ Public Class frmControTerra
     ''' Runs on every activation, not only the first, so the fields are reloaded from ct each time
     ''' the form regains focus.
     ''' </summary>
-    Private Sub frmTerreno_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmTerreno_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         ' IDpar is 1-based; 0 or any value past the end of prog.pareti falls back to a new
         ' clsParete.
         If IDpar <= prog.pareti.Count And IDpar > 0 Then

@@ -11,7 +11,7 @@ Public Class frmConvLambda
         ' Cancel leaves lambdaD at 0 so the caller gets no result. The form is only hidden, so
         ' convLambda survives for the next showing.
         convLambda.lambdaD = 0
-        Hide()
+        DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLambdaD.KeyPress, txtTprog.KeyPress, txtFt.KeyPress
@@ -136,10 +136,11 @@ Public Class frmConvLambda
     End Sub
 
     Private Sub btnIns_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIns.Click
-        Hide()
+        DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub frmConvLambda_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmConvLambda_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         ' Activated fires every time the form gains focus, so the boxes are reloaded from
         ' convLambda each time.
         carica()

@@ -614,7 +614,8 @@ Public Class frmParete
 
     End Sub
 
-    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
 
         ' IDpar is 1-based. parete is reloaded from prog.pareti on every activation and all grids
         ' recomputed.
@@ -640,7 +641,7 @@ Public Class frmParete
 
         parete.materiali(e.RowIndex - 1).spess = Val(VirgPunto(grdStrati.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString))
 
-        aggiornaDati()
+        BeginInvoke(New MethodInvoker(AddressOf aggiornaDati))
 
     End Sub
 

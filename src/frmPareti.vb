@@ -39,7 +39,8 @@ Public Class frmPareti
         Call aggiorna()
     End Sub
 
-    Private Sub frmProg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmProg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         ' The grid is rebuilt every time the form is activated, so edits made in other forms show
         ' up on return.
         Call aggiorna()

@@ -247,7 +247,7 @@ INSERT INTO paretiMat (IDpar, nr, cat, descr, spess, rho, lambda, C, mu, vent, a
 (2, 3, 'INA', 'Intercapedine d''aria non ventilata', 0.10, 1.23, 0.556, 1008, 1, 0, 0, 0.9, 0.9);
 
 UPDATE pareti11552 SET
-    spess = (SELECT SUM(spess) FROM paretiMat m WHERE m.IDpar = pareti11552.IDpar),
+    spess = ROUND((SELECT SUM(spess) FROM paretiMat m WHERE m.IDpar = pareti11552.IDpar), 4),
     massaSup = (SELECT SUM(spess * rho) FROM paretiMat m WHERE m.IDpar = pareti11552.IDpar),
     U = 1.0 / (0.04 + CASE WHEN orient > 0 THEN 0.13 WHEN orient = 0 THEN 0.10 ELSE 0.17 END
         + (SELECT SUM(spess / lambda) FROM paretiMat m WHERE m.IDpar = pareti11552.IDpar));
