@@ -421,14 +421,14 @@ Public Class frmRtfRep
             sec.AddParagraph()
             Dim VAP As New clsGlaser(parete)
             VAP.calcTempoAsciug()
-            scriviAsciug(sec, VAP)
+            scriviAsciug(sec, VAP, ind)
         End If
         ' --- verifica attanuazione e sfasamento
         If bSelRel(8) = 1 Then
             Dim te As clsTempEst
             sec.AddParagraph()
             te = New clsTempEst(parete)
-            scriviTempest(sec, te)
+            scriviTempest(sec, te, ind)
         End If
 
     End Sub
@@ -657,7 +657,7 @@ Public Class frmRtfRep
             ' wall or scriviAsciug draws on it again.
             graficoCI(picInterf, VAP.parete, 10, 10, 10, 20, "", 0, 0, 1)
             grafInterf(picInterf, VAP, 10, 10, 10, 20)
-            picInterf.Image.Save(pathtmp & "\interfacce" & ind & ".jpg", Imaging.ImageFormat.Jpeg)
+            picInterf.Image.Save(Path.GetFullPath(pathtmp & "\interfacce" & ind & ".jpg"), Imaging.ImageFormat.Jpeg)
             parg = sezione.AddParagraph()
             parg.Format.Alignment = ParagraphAlignment.Center
             parg.AddImage(pathtmp & "\interfacce" & ind & ".jpg")
@@ -691,7 +691,7 @@ Public Class frmRtfRep
         End If
     End Sub
 
-    Private Sub scriviAsciug(ByRef sezione As Section, ByRef VAP As clsGlaser)
+    Private Sub scriviAsciug(ByRef sezione As Section, ByRef VAP As clsGlaser, ByVal ind As Integer)
         ' --- Grafico e tabella asciugatura
         Dim pathtmp As String
         Dim parg As Paragraph
@@ -711,18 +711,18 @@ Public Class frmRtfRep
             graficoCI(picInterf, VAP.parete, 10, 10, 10, 20, "", 0, 0, 1)
             grafInterf(picInterf, VAP, 10, 10, 10, 20)
             grafBagnato(picInterf, VAP.parete, 10, 10, 10, 20)
-            picInterf.Image.Save(pathtmp & "\interfAsciug.jpg", Imaging.ImageFormat.Jpeg)
-            sezione.AddImage((pathtmp & "\interfAsciug.jpg"))
+            picInterf.Image.Save(Path.GetFullPath(pathtmp & "\interfAsciug" & ind & ".jpg"), Imaging.ImageFormat.Jpeg)
+            sezione.AddImage((pathtmp & "\interfAsciug" & ind & ".jpg"))
             sezione.AddParagraph()
             ' grafCond redraws frmAsciug.picCond, and that picture is what gets saved after the
             ' table.
             frmAsciug.grafCond()
             scriviTabCond(sezione, VAP, 1)
 
-            frmAsciug.picCond.Image.Save(pathtmp & "\asciug.jpg", Imaging.ImageFormat.Jpeg)
+            frmAsciug.picCond.Image.Save(Path.GetFullPath(pathtmp & "\asciug" & ind & ".jpg"), Imaging.ImageFormat.Jpeg)
             parg = sezione.AddParagraph()
             parg.Format.Alignment = ParagraphAlignment.Center
-            parg.AddImage(pathtmp & "\asciug.jpg")
+            parg.AddImage(pathtmp & "\asciug" & ind & ".jpg")
             sezione.AddParagraph()
             parg = sezione.AddParagraph()
             parg.Format.Alignment = ParagraphAlignment.Center
@@ -980,7 +980,7 @@ Public Class frmRtfRep
         End If
     End Sub
 
-    Private Sub scriviTempest(ByRef sezione As Section, ByRef te As clsTempEst)
+    Private Sub scriviTempest(ByRef sezione As Section, ByRef te As clsTempEst, ByVal ind As Integer)
         Dim parg As Paragraph, pathtmp As String
         Dim row As Row
         Dim tabella As Table
@@ -1033,7 +1033,7 @@ Public Class frmRtfRep
         row.Height = "1.5cm"
         ' The chart cell spans all four rows on the left, which total 6.5 cm (3 × 1.5 + 2).
         row.Cells(0).MergeDown = 3
-        pathtmp = My.Computer.FileSystem.SpecialDirectories.Temp & "\te.jpg"
+        pathtmp = My.Computer.FileSystem.SpecialDirectories.Temp & "\te" & ind & ".jpg"
         graficoTE(Nothing, te, pathtmp, 400, 250)
         row.Cells(0).AddImage(pathtmp)
         row.Cells(1).VerticalAlignment = VerticalAlignment.Bottom
@@ -1714,7 +1714,7 @@ Public Class frmRtfRep
         ' Save the document...
         renderer.PdfDocument.Save(stFile)
         ' Opens the saved file with the program associated with .pdf.
-        Process.Start(stFile)
+        Try : Process.Start(stFile) : Catch ex As System.ComponentModel.Win32Exception : End Try ' Mono opens no associated program (Win32Exception)
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click

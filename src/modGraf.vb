@@ -196,7 +196,7 @@ Module modGraf
       End If
 
       If sFile <> "" Then
-         img.Save(sFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+         img.Save(IO.Path.GetFullPath(sFile), System.Drawing.Imaging.ImageFormat.Jpeg)
       End If
 
          gr.Flush()
@@ -300,7 +300,7 @@ Module modGraf
          pic.Image = img.Clone()
       End If
       If sFile <> "" Then
-         img.Save(sFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+         img.Save(IO.Path.GetFullPath(sFile), System.Drawing.Imaging.ImageFormat.Jpeg)
       End If
       gr.Dispose()
       img.Dispose()
@@ -518,7 +518,7 @@ Module modGraf
       End If
 
       If sFile <> "" Then
-         img.Save(sFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+         img.Save(IO.Path.GetFullPath(sFile), System.Drawing.Imaging.ImageFormat.Jpeg)
       End If
 
          gr.Flush()
@@ -639,7 +639,7 @@ Module modGraf
       End If
 
       If sFile <> "" Then
-         img.Save(sFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+         img.Save(IO.Path.GetFullPath(sFile), System.Drawing.Imaging.ImageFormat.Jpeg)
       End If
 
       gr.Flush()
