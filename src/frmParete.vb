@@ -626,6 +626,8 @@ Public Class frmParete
 
     Private Sub btnArch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArch.Click
         frmArchMat.ShowDialog()
+        ' The list is reloaded even when the archive left category and source as they were.
+        caricaMat()
     End Sub
 
     Private Sub grdStrati_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdStrati.CellEndEdit

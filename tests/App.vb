@@ -16,6 +16,10 @@ Public Module App
     Public fileDialogo As String
     ''' <summary>The buttons to press, in turn, in frmSalvaProgToArch.</summary>
     Public risposteArchivio As New Queue(Of String)
+    ''' <summary>Actions run in turn, each on the next visible form of its type (dialogs shown with ShowDialog wait for them).</summary>
+    Public azioni As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    ''' <summary>The first error an action raised; ui throws it.</summary>
+    Private erroreAzione As Exception
     Private ctl As Control
     Private WithEvents tmr As System.Windows.Forms.Timer
 
@@ -53,7 +57,14 @@ Public Module App
                            errore = ex
                        End Try
                    End Sub)
+        If erroreAzione IsNot Nothing Then errore = erroreAzione
+        erroreAzione = Nothing
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    ''' <summary>Queues a, to be run on the next visible form of type T.</summary>
+    Public Sub quando(Of T As Form)(ByVal a As Action(Of T))
+        azioni.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) a(CType(f, T))))
     End Sub
 
     ''' <summary>A click on a node of the main window's tree, through its handler.</summary>
@@ -72,6 +83,21 @@ Public Module App
             End If
             If TypeOf f Is frmSalvaProgToArch AndAlso f.Visible AndAlso risposteArchivio.Count > 0 Then
                 CType(f.Controls(risposteArchivio.Dequeue), Button).PerformClick()
+                Exit For
+            End If
+            If azioni.Count > 0 AndAlso f.Visible AndAlso f.GetType Is azioni.Peek.Key Then
+                ' Posted, not run here: the timer ticks no more until this handler returns, and
+                ' the action may open a dialog of its own.
+                Dim a = azioni.Dequeue.Value
+                f.BeginInvoke(Sub()
+                                  Try
+                                      a(f)
+                                  Catch ex As Exception
+                                      If erroreAzione Is Nothing Then erroreAzione = ex
+                                      azioni.Clear()
+                                      f.Close()
+                                  End Try
+                              End Sub)
                 Exit For
             End If
             If f.GetType.Name = "DialogForm" AndAlso f.Visible AndAlso fileDialogo IsNot Nothing Then
