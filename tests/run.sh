@@ -5,7 +5,9 @@ set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Thermophon.Tests.vbproj -nologo -v q || exit 1
 out=$(mktemp)
-export HOME=$(mktemp -d)
+work=$(mktemp -d)
+mkdir -p "$work/home" "$work/tmp"
+export HOME="$work/home" TMPDIR="$work/tmp"
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Thermophon.Tests.dll -parallel none -noshadow -noappdomain 2>&1 | tee "$out"
 line=$(grep -E "Total: [0-9]+" "$out" | tail -n 1)
@@ -13,7 +15,7 @@ total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
 failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
 errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
 skipped=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
-rm -f "$out"
+rm -rf "$out" "$work"
 if [ -z "$line" ]; then echo "0 passed, 1 failed"; exit 1; fi
 failed=$((failed + errors))
 echo "$((total - failed - skipped)) passed, $failed failed"
