@@ -8,7 +8,8 @@ Public Class frmAsciug
     Private VAP As clsGlaser
     Public IDpar As Integer
 
-    Private Sub frmAsciug_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmAsciug_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         With Me
             ' Each activation rebuilds the calculation from the stored wall, so an earlier
             ' wet-layer choice and its results are dropped. IDpar is 1-based.
@@ -63,6 +64,7 @@ Public Class frmAsciug
         ' ********************************************************************************
         ' ******************************************************************************** 
         Me.Size = frmMainThermophon.misuraInt()
+        Me.lblTempo.MinimumSize = New Size(0, 20)
 
         With Me.grdCond
 
@@ -99,7 +101,8 @@ Public Class frmAsciug
     End Sub
 
 
-    Sub grafCond()
+    Friend Sub grafCond(Optional ByVal v As clsGlaser = Nothing)
+        If v IsNot Nothing Then VAP = v
 
         '********************************************************************************
         ' Disegna il grafico delle condense accumulate

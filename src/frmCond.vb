@@ -53,7 +53,8 @@ Public Class frmCond
     ''' Activated fires on every focus return, including after the limits dialog closes, so the
     ''' calculation and drawings are redone each time.
     ''' </summary>
-    Private Sub frmCond_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmCond_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         Dim VAP As clsGlaser
         ' IDpar is 1-based while pareti is 0-based, so IDpar must be set to at least 1 before the
         ' form is activated.

@@ -42,6 +42,8 @@ Public Class frmFattTemp
             Else
                 rbtNtemp.Checked = True
             End If
+            pnlNcost.Visible = (.nConst = 1)
+            pnlNtemp.Visible = (.nConst <> 1)
             Select Case .tipoCalcSup
                 Case 0
                     rbtDati0.Checked = True
@@ -93,6 +95,7 @@ Public Class frmFattTemp
         End With
     End Sub
     Private Sub aggiorna()
+        parete.condSup.calcMesiCritici()
         With grdFattTemp
             ' The months are 1-12 in condSup and rows 0-11 in the grid, so the grid must already
             ' hold 12 rows. URe and URi are fractions, shown here as percentages: 0.65 is shown as
@@ -158,7 +161,8 @@ Public Class frmFattTemp
         lblRmin80.ForeColor = Color.White
     End Sub
 
-    Private Sub frmFattTemp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmFattTemp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         ' IDpar is 1-based into prog.pareti. Zero or out of range works on a new wall built from
         ' the project climate.
         If IDpar > 0 And IDpar <= prog.pareti.Count Then
@@ -351,6 +355,7 @@ Public Class frmFattTemp
             Dim bLocE As Byte = parete.bSupE
             Dim lOrient As Integer = parete.orient
             parete.condSup = prog.condInt.clone
+            parete.condSup.bDefault = 1
             parete.bSupI = bLocI
             parete.bSupE = bLocE
             parete.orient = lOrient

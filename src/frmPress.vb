@@ -77,7 +77,8 @@ Public Class frmPress
             .Rows(3).Cells(0).Style.BackColor = Color.Cyan
         End With
     End Sub
-    Private Sub frmPress_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmPress_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         Dim i As Integer, j As Integer, k As Integer
         Dim x As Integer
         Dim ris1 As Integer
@@ -149,6 +150,7 @@ Public Class frmPress
             Next j
             'assegnazione della altezza delle righe in funzione della altezza del controllo
             x = CInt((.ClientSize.Height - .ColumnHeadersHeight) / 24)
+            If x < .RowTemplate.Height Then x = .RowTemplate.Height
             For j = 0 To 23
                 .Rows(j).Height = x
             Next

@@ -714,9 +714,9 @@ Public Class frmRtfRep
             picInterf.Image.Save(Path.GetFullPath(pathtmp & "\interfAsciug" & ind & ".jpg"), Imaging.ImageFormat.Jpeg)
             sezione.AddImage((pathtmp & "\interfAsciug" & ind & ".jpg"))
             sezione.AddParagraph()
-            ' grafCond redraws frmAsciug.picCond, and that picture is what gets saved after the
-            ' table.
-            frmAsciug.grafCond()
+            ' grafCond redraws frmAsciug.picCond from this structure's drying run, and that
+            ' picture is what gets saved after the table.
+            frmAsciug.grafCond(VAP)
             scriviTabCond(sezione, VAP, 1)
 
             frmAsciug.picCond.Image.Save(Path.GetFullPath(pathtmp & "\asciug" & ind & ".jpg"), Imaging.ImageFormat.Jpeg)

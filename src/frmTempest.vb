@@ -13,7 +13,8 @@ Public Class frmTempest
     Public IDpar As Integer
 
 
-    Private Sub frmTempest_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmTempest_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then Exit Sub
         ' IDpar is 1-based, so the wall is read at IDpar - 1. A new clsTempEst is built each time
         ' the window is activated, so the table is rebuilt from the current wall whenever it
         ' regains focus.

@@ -26,6 +26,9 @@ Module modPan
             For iCol = .Columns.Count To 2 Step -1
                 .Columns.RemoveAt(iCol - 1)
             Next
+            ' Mono does not grow the headers to their two lines, so they get a fixed height.
+            .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            .ColumnHeadersHeight = 40
             If bAsciug Then
                 ' Trims back to the 12 monthly rows, so calling this again does not pile up extra
                 ' year rows.

@@ -26,8 +26,8 @@ Public Class clsParete
     ''' <summary>Periodic thermal transmittance, winter and summer, W/m²K.</summary>
     Public Yie As Double
     Public YieEst As Double
-    ''' <summary>Solar absorptance of the outer face.</summary>
-    Public alpha As Double
+    ''' <summary>Solar absorptance of the outer face; 0.6 is the medium colour frmTempest starts on.</summary>
+    Public alpha As Double = 0.6
     Public eps As Double
     ''' <summary>1 = the sun reaches the outer face, 0 = it does not.</summary>
     Public bIrr As Byte = 1
@@ -405,6 +405,8 @@ Public Class clsParete
         m_YiiEst = Complex.Abs(-Z(0, 0) / Z(0, 1))
         m_YeeEst = Complex.Abs(-Z(1, 1) / Z(0, 1))
         If m_Uest > 0 Then m_Fest = YieEst / m_Uest Else m_Fest = 0
+        ' The mould check follows the new U, so the structure list and the report read current results.
+        verCondSup()
     End Sub
 
     ''' <summary>Period of the periodic values, s.</summary>
