@@ -1,0 +1,73 @@
+-- The structure tables shared by the user archive (DATI/norvezaU.mdb) and the project
+-- template (PROG/progCI.mdb): pareti, paretiMat and controterra, keyed by IDpar, read and
+-- written by modIO's salvaParete/apriParete and frmApriPar. Tables and types follow modIO's
+-- creaTab* routines, with the columns modIO would otherwise ALTER in; every table starts empty.
+CREATE TABLE pareti (
+    IDpar INT DEFAULT 0,
+    cat VARCHAR(6),
+    tipoDato TINYINT DEFAULT 0,
+    tipo INT DEFAULT 0,
+    indDB INT DEFAULT 0,
+    indSpess INT DEFAULT 0,
+    descr TEXT,
+    descrDett TEXT,
+    orient INT DEFAULT 0,
+    bSupE TINYINT DEFAULT 4,
+    bSupI TINYINT DEFAULT 0,
+    spess DOUBLE DEFAULT 0,
+    massaSup DOUBLE DEFAULT 0,
+    U DOUBLE DEFAULT 0,
+    indPte TINYINT DEFAULT 0,
+    areaTot DOUBLE DEFAULT 0,
+    chiInt DOUBLE DEFAULT 0,
+    chiEst DOUBLE DEFAULT 0,
+    indCol TINYINT DEFAULT 0,
+    alpha DOUBLE DEFAULT 0,
+    eps DOUBLE DEFAULT 0,
+    incl DOUBLE DEFAULT 0,
+    Rw DOUBLE DEFAULT 0,
+    Lnw DOUBLE DEFAULT 0,
+    datoAdd DOUBLE DEFAULT 0,
+    tipoMass TINYINT DEFAULT 0,
+    file VARCHAR(255),
+    YieH DOUBLE DEFAULT 0,
+    YieC DOUBLE DEFAULT 0,
+    bIrr TINYINT DEFAULT 1,
+    bChius TINYINT DEFAULT 0,
+    formRw BYTE DEFAULT 0,
+    descrMatRes TEXT
+);
+CREATE TABLE paretiMat (
+    IDpar INT DEFAULT 0,
+    nr INT DEFAULT 0,
+    IDmat INT DEFAULT 0,
+    cat VARCHAR(3),
+    descr TEXT,
+    spess DOUBLE DEFAULT 0,
+    lambda DOUBLE DEFAULT 0,
+    rho DOUBLE DEFAULT 0,
+    c DOUBLE DEFAULT 0,
+    mu DOUBLE DEFAULT 0,
+    epsInt DOUBLE DEFAULT 0,
+    epsEst DOUBLE DEFAULT 0,
+    vent TINYINT DEFAULT 0,
+    areaVent DOUBLE DEFAULT 0,
+    bUte TINYINT DEFAULT 0,
+    rigDin2 DOUBLE DEFAULT 0
+);
+CREATE TABLE controterra (
+    IDpar INTEGER DEFAULT 0,
+    bVesp BYTE DEFAULT 0,
+    P DOUBLE DEFAULT 0,
+    z DOUBLE DEFAULT 0,
+    h DOUBLE DEFAULT 0,
+    spess DOUBLE DEFAULT 0,
+    area DOUBLE DEFAULT 0,
+    Upav DOUBLE DEFAULT 0,
+    tipoTerr BYTE DEFAULT 0,
+    lambda DOUBLE DEFAULT 0,
+    tipoScherm BYTE DEFAULT 0,
+    fw DOUBLE DEFAULT 0,
+    eps DOUBLE DEFAULT 0,
+    Vvent DOUBLE DEFAULT 0
+);
