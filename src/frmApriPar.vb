@@ -252,8 +252,8 @@ Public Class frmApriPar
     End Sub
 
     Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
-        ' Hide keeps the instance and its state, so the caller can read parete after the form
-        ' closes.
+        ' Ending ShowDialog keeps the instance and its state, so the caller can read parete after
+        ' the form closes.
         Me.DialogResult = DialogResult.Cancel
     End Sub
 

@@ -8,8 +8,8 @@ Public Class frmConvLambda
     End Sub
 
     Private Sub btnAnn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnn.Click
-        ' Cancel leaves lambdaD at 0 so the caller gets no result. The form is only hidden, so
-        ' convLambda survives for the next showing.
+        ' Cancel leaves lambdaD at 0 so the caller gets no result. Ending ShowDialog does not
+        ' dispose the form, so convLambda survives for the next showing.
         convLambda.lambdaD = 0
         DialogResult = DialogResult.Cancel
     End Sub

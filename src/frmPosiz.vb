@@ -104,8 +104,8 @@ Public Class frmPosiz
                 bSupE = 0
         End Select
 
-        ' Hiding instead of closing keeps the instance alive, so the caller can still read the
-        ' fields.
+        ' Setting DialogResult ends ShowDialog without disposing the form, so the caller can still
+        ' read the fields (Mono leaves the main window disabled when a modal form is only hidden).
         Me.DialogResult = DialogResult.OK
     End Sub
 
