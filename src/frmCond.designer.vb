@@ -167,7 +167,7 @@
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScroll = True
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1141, 926)
         Me.ControlBox = False

@@ -8,8 +8,12 @@ out=$(mktemp)
 work=$(mktemp -d)
 mkdir -p "$work/home" "$work/tmp"
 export HOME="$work/home" TMPDIR="$work/tmp"
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
-    mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Thermophon.Tests.dll -parallel none -noshadow -noappdomain 2>&1 | tee "$out"
+for try in 1 2; do
+    MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
+        mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/Thermophon.Tests.dll -parallel none -noshadow -noappdomain 2>&1 | tee "$out"
+    # xvfb-run may take a display another Xvfb is still leaving: then the run is tried once more.
+    grep -q "Could not open display" "$out" || break
+done
 line=$(grep -E "Total: [0-9]+" "$out" | tail -n 1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
 failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
