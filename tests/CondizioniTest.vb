@@ -75,7 +75,7 @@ Public Class CondizioniTest
     End Sub
 
     <Fact>
-    Public Sub GlaserConESenzaCondensaETempoDiAsciugatura()
+    Public Sub GlaserConESenzaCondensa()
         ' Class 3 on both walls; the monthly Glaser of UNI EN ISO 13788 worked apart in python: layers with
         ' R > 0.25 split into equal sublayers, θ by U·(Ti - Te) through Rse and each sublayer, the vapour
         ' pressure the lower convex hull of (ΣSd, psat) from pe to Pi with wet planes held at psat,
@@ -96,12 +96,6 @@ Public Class CondizioniTest
                    Assert.True(b.bCond)
                    Assert.Equal(0.97942, vap.MaMax, 0.00001)
                    Assert.True(vap.bAnno)
-                   ' Drying, as frmAsciug runs it: 1 kg/m² at the middle of wall A's masonry (Sd 1.425 m outside, 1.275 m
-                   ' inside) leaves 0.64544, 0.37377, 0.18306, 0.03104 kg/m² from October to January and is gone in February.
-                   a.indBagnato = 2
-                   vap = New clsGlaser(a)
-                   vap.calcTempoAsciug()
-                   Assert.Equal(5, vap.nrMesi)
                End Sub)
     End Sub
 

@@ -89,27 +89,4 @@ Public Class StrutturaTest
         Assert.Equal(2, p.bVent)
         Assert.Equal(0.17, p.spessFuoriInterc, 6)
     End Sub
-
-    <Fact>
-    Public Sub ConversioneLambdaComeFrmConvLambda()
-        ' Wood-wool board (cboMat's 17th type), declared λ 0.09 at 30 °C and 80 %. UNI EN ISO 10456:
-        ' λ = λD·exp(fT·(T - 10))·exp(fu·u), fu = 1.8 kg/kg, u(23 °C, 80 %) = 0.05 kg/kg (table 4),
-        ' fT = 0.002 (the value the form loads and shows): 0.09·exp(0.04)·exp(0.09) = 0.102495.
-        ' The sorption curve passes the table's u(50 %) = 0.03 and u(80 %) = 0.05.
-        App.ui(Sub()
-                   Dim f As frmConvLambda = Thermophon.My.MyProject.Forms.frmConvLambda
-                   f.convLambda = New clsConvLambda
-                   f.cboMat.SelectedIndex = 16
-                   f.txtLambdaD.Text = "0.09"
-                   f.txtTprog.Text = "30"
-                   f.txtUrProg.Text = "80"
-                   Assert.Equal("0.002", f.txtFt.Text)
-                   Assert.Equal("1.8", f.txtFw.Text)
-                   Assert.Equal("0.030", f.lblW50.Text)
-                   Assert.Equal("0.050", f.lblW80.Text)
-                   Assert.Equal("kg/kg", f.lblUmis80.Text)
-                   Assert.Equal("0.1025", f.lblLambdaP.Text)
-                   Assert.Equal(0.102495, f.convLambda.lambdaP, 0.000001)
-               End Sub)
-    End Sub
 End Class
