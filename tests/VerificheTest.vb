@@ -17,6 +17,11 @@ Public Class VerificheTest
     ''' class 3 conditions) added in frmPareti with these layers, outside first, and its editor opened
     ''' from the tree, which gives the structure its check nodes. Returns the structure's node.</summary>
     Friend Shared Function struttura(ByVal ParamArray strati() As clsMateriale) As TreeNode
+        Return struttura(4, strati)
+    End Function
+
+    ''' <summary>The same, for a structure of frmPosiz position pos.</summary>
+    Friend Shared Function struttura(ByVal pos As Integer, ByVal ParamArray strati() As clsMateriale) As TreeNode
         App.risposta = DialogResult.No : App.main.mnuItemNuovo.PerformClick() : App.risposta = DialogResult.Cancel
         App.azioni.Clear()
         modPan.prog.clima.sigla = "MI"
@@ -24,7 +29,7 @@ Public Class VerificheTest
         modPan.prog.condInt.calcMesiCritici()
         Dim pareti As TreeNode = App.main.trvProg.Nodes(0).Nodes("ndPareti")
         App.clic(pareti)
-        App.quando(Of frmPosiz)(Sub(p) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(p.lblPos4, {EventArgs.Empty}))
+        App.quando(Of frmPosiz)(Sub(p) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(p.Controls.Find("lblPos" & pos, True)(0), {EventArgs.Empty}))
         Thermophon.My.MyProject.Forms.frmPareti.btnAgg.PerformClick()
         modPan.prog.pareti(0).materiali.AddRange(strati)
         Thermophon.My.MyProject.Forms.frmParete = Nothing ' a fresh editor, as at the program's start
@@ -141,6 +146,7 @@ Public Class VerificheTest
         ' Collares-Pereira and Rabl, Liu and Jordan, the sun's altitude and azimuth, half sky and ground (ρ 0.2), the
         ' hours scaled to H: south 425.33, east 199.82 W/m². θse = θe + α·I/he, he = 13.5 W/m²K (clsTempEst):
         ' south α 0.6: 30.47 + 0.6·425.33/13.5 = 49.37; dark α 0.9: 58.83; east 30.47 + 0.9·199.82/13.5 = 43.79; no sun 30.47.
+        ' A floor over the outside air (position 13) faces down and gets no sun, even with the sun on: 30.47.
         App.ui(Sub()
                    verifica(struttura(strato("MUR", 0.25, 800, 0.3, 840, 9)), "Verifiche estive")
                    Dim f As frmTempest = Thermophon.My.MyProject.Forms.frmTempest
@@ -151,6 +157,9 @@ Public Class VerificheTest
                    f.rbtOrientE.PerformClick()
                    Assert.Equal({"30.47", "199.8", "43.79"}, mezzodi())
                    f.chkIrr.Checked = True
+                   Assert.Equal({"30.47", "0.0", "30.47"}, mezzodi())
+                   f.chkIrr.Checked = False
+                   verifica(struttura(13, strato("MUR", 0.25, 800, 0.3, 840, 9)), "Verifiche estive")
                    Assert.Equal({"30.47", "0.0", "30.47"}, mezzodi())
                End Sub)
     End Sub

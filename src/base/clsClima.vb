@@ -225,10 +225,11 @@ Public Class clsClima
     End Property
     ''' <summary>
     ''' Monthly mean daily irradiation, kWh/m²: o 0 horizontal, 1 to 8 vertical S, SE, E, NE, N, NO,
-    ''' O, SO, 9 diffuse on the horizontal.
+    ''' O, SO, 9 diffuse on the horizontal; 0 for a surface facing down (o below 0, a floor).
     ''' </summary>
     Public ReadOnly Property irr(ByVal m As Integer, ByVal o As Integer) As Double
         Get
+            If o < 0 Then Return 0
             Return mIrr(m, o)
         End Get
     End Property
@@ -250,9 +251,10 @@ Public Class clsClima
             Return mTempOraEst(h)
         End Get
     End Property
-    ''' <summary>Irradiance at solar hour h (1 to 24) of the summer design day, W/m²; o as in irr (0 to 8).</summary>
+    ''' <summary>Irradiance at solar hour h (1 to 24) of the summer design day, W/m²; o as in irr (0 to 8, 0 facing down).</summary>
     Public ReadOnly Property irrOra(ByVal h As Integer, ByVal o As Integer) As Double
         Get
+            If o < 0 Then Return 0
             Return mIrrOra(h, o)
         End Get
     End Property
