@@ -139,6 +139,11 @@ Public Class frmMainThermophon
 
         'init prog e clima
         prog = New clsProgInvolucro
+        ' The new project has no file yet, so the next Salva asks for a name; the climate screen
+        ' starts afresh, with no province chosen.
+        modIO.sFile = ""
+        Me.Text = "THERMOPHON"
+        My.Forms.frmClima = Nothing
 
         'tree + pareti
 

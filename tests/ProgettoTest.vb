@@ -8,6 +8,8 @@ Public Class ProgettoTest
                    modPan.prog = New clsProgInvolucro
                    modPan.prog.pareti.Add(New clsParete(modPan.prog.clima))
                    Dim vecchio = modPan.prog
+                   modIO.sFile = "a.ci" : App.main.Text = "THERMOPHON - a.ci"
+                   Thermophon.My.MyProject.Forms.frmClima.cboProv.SelectedItem = "MI - Milano"
                    App.messaggi.Clear()
                    App.risposta = DialogResult.Cancel
                    App.main.mnuItemNuovo.PerformClick()
@@ -20,6 +22,15 @@ Public Class ProgettoTest
                    Assert.NotSame(vecchio, modPan.prog)
                    Assert.Empty(modPan.prog.pareti)
                    Assert.Equal(0, App.main.trvProg.Nodes(0).Nodes("ndPareti").Nodes.Count)
+                   ' The next Salva asks for a name; the climate screen shows no province, so choosing
+                   ' the same one again loads its climate.
+                   Assert.Equal({"", "THERMOPHON"}, {modIO.sFile, App.main.Text})
+                   App.clic(App.main.trvProg.Nodes(0).Nodes("ndClimaEst"))
+                   Dim f As frmClima = Thermophon.My.MyProject.Forms.frmClima
+                   Assert.Null(f.cboProv.SelectedItem)
+                   f.cboProv.SelectedItem = "MI - Milano"
+                   Assert.Equal("MI", modPan.prog.clima.sigla)
+                   f.Hide()
                End Sub)
     End Sub
 End Class
