@@ -103,9 +103,13 @@ Public Class frmApriPar
                 Me.grdPar.Rows.Clear()
                 While rst.Read
                     ' Rows before iIni are read and discarded. Example: iIni = 50, nRec = 50 shows
-                    ' rows 50 to 100. Reaching row 100 proves another page exists, enables btnSucc
-                    ' and stops reading.
+                    ' rows 50 to 99. Reaching row 100 proves another page exists, enables btnSucc
+                    ' and stops reading before it is added.
                     If nRig >= iIni Then
+                        If nRig >= (iIni + nRec) Then
+                            btnSucc.Enabled = True
+                            Exit While
+                        End If
                         .Rows.Add()
 
                         .Rows(.RowCount - 1).HeaderCell.Value = rst.Item("IDpar").ToString
@@ -113,11 +117,6 @@ Public Class frmApriPar
                         .Rows(.RowCount - 1).Cells(1).Value = rst.Item("spess")
                         .Rows(.RowCount - 1).Cells(2).Value = CDbl(rst.Item("massaSup")).ToString("0.0")
                         .Rows(.RowCount - 1).Cells(3).Value = CDbl(rst.Item("U")).ToString("0.00")
-
-                        If nRig >= (iIni + nRec) Then
-                            btnSucc.Enabled = True
-                            Exit While
-                        End If
                     End If
                     nRig += 1
                 End While
@@ -149,6 +148,10 @@ Public Class frmApriPar
 
                 While rst.Read
                     If nRig >= iIni Then
+                        If nRig >= (iIni + nRec) Then
+                            btnSucc.Enabled = True
+                            Exit While
+                        End If
                         .Rows.Add()
 
                         .Rows(.RowCount - 1).HeaderCell.Value = rst.Item("IDpar").ToString
@@ -156,11 +159,6 @@ Public Class frmApriPar
                         .Rows(.RowCount - 1).Cells(1).Value = rst.Item("spess")
                         .Rows(.RowCount - 1).Cells(2).Value = CDbl(rst.Item("massaSup")).ToString("0.0")
                         .Rows(.RowCount - 1).Cells(3).Value = CDbl(rst.Item("U")).ToString("0.00")
-
-                        If nRig >= (iIni + nRec) Then
-                            btnSucc.Enabled = True
-                            Exit While
-                        End If
                     End If
                     nRig += 1
                 End While

@@ -279,4 +279,38 @@ Public Class StruttureTest
                    Assert.Equal(3, nd.Nodes("ndPareti").Nodes.Count)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ArchivioCinquantaStrutturePerPagina()
+        ' 51 structures of one name saved by "Salva tutti gli elementi in archivio": the first page holds 50,
+        ' the next one the 51st alone, with no row of the first shown again.
+        App.ui(Sub()
+                   parete(4, strato("MUR", 0.25, 800, 0.3))
+                   Dim nome = "Pagina " & Now.Ticks
+                   modPan.prog.pareti(0).descr = nome & " 01"
+                   For i As Integer = 2 To 51
+                       Dim w As clsParete = modPan.prog.pareti(0).clone
+                       w.descr = nome & " " & i.ToString("00")
+                       modPan.prog.pareti.Add(w)
+                   Next
+                   App.main.mnuItemSalvaArch.PerformClick()
+                   App.clic(nd.Nodes("ndPareti"))
+                   Dim righe As New List(Of Integer), ultima As String = Nothing, prima As String = Nothing
+                   App.quando(Of frmApriPar)(Sub(a)
+                                                 a.rbtDBute.Checked = True
+                                                 a.cboOrient.SelectedIndex = 3 ' Tutti gli elementi
+                                                 a.txtFiltro.Text = nome
+                                                 righe.Add(a.grdPar.RowCount)
+                                                 ultima = CStr(a.grdPar(0, a.grdPar.RowCount - 1).Value)
+                                                 a.btnSucc.PerformClick()
+                                                 righe.Add(a.grdPar.RowCount)
+                                                 prima = CStr(a.grdPar(0, 0).Value)
+                                                 a.btnAnnulla.PerformClick()
+                                             End Sub)
+                   Thermophon.My.MyProject.Forms.frmPareti.frmArch.PerformClick()
+                   Assert.Empty(App.azioni)
+                   Assert.Equal({50, 1}, righe)
+                   Assert.Equal({nome & " 50", nome & " 51"}, {ultima, prima})
+               End Sub)
+    End Sub
 End Class
