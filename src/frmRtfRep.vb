@@ -968,9 +968,9 @@ Public Class frmRtfRep
         qta = tabella.AddRow
         qta.Cells(1).Format.Font.Bold = True
         qta.Cells(2).Format.Font.Bold = True
-        ' Only the mould column gets a verdict. It fails when ResMin80 exceeds the element
-        ' resistance 1 / U or is negative: with U = 1.00, ResMin80 = 1.20 fails and 0.80 passes.
-        If par.condSup.ResMin80 > 1 / par.U Or par.condSup.ResMin80 < 0 Then
+        ' Only the mould column gets a verdict, the structure's own (clsCondSup.verifica): it fails
+        ' when ResMin80 exceeds the element resistance 1 / U, is negative or is not a number.
+        If par.bMuffaSup = 1 Then
             qta.Cells(2).Format.Shading.Color = Colors.Red
             qta.Cells(2).Format.Font.Color = Colors.White
             qta.Cells(2).AddParagraph("Verifica non superata")

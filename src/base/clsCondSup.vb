@@ -161,7 +161,7 @@ Public Class clsCondSup
     End Property
     ''' <summary>
     ''' Finds the critical months for the current inputs: the heating month (risc > 0) with the
-    ''' largest positive fRsi.
+    ''' largest positive fRsi, or one whose fRsi is not a number.
     ''' </summary>
     Public Sub calcMesiCritici()
         m_IndMese80 = meseCrit(True)
@@ -197,13 +197,13 @@ Public Class clsCondSup
     End Property
 
     ''' <summary>
-    ''' The mould check of a structure of transmittance U: 1 when it fails (ResMin80 above 1 / U,
-    ''' or negative), otherwise 0.
+    ''' The mould check of a structure of transmittance U: 0 when it passes (ResMin80 from 0 to
+    ''' 1 / U), otherwise 1; a ResMin80 that is not a number fails.
     ''' </summary>
     Friend Function verifica(ByVal U As Double) As Byte
         calcMesiCritici()
-        If ResMin80 > 1 / U Or ResMin80 < 0 Then Return 1
-        Return 0
+        If ResMin80 >= 0 And ResMin80 <= 1 / U Then Return 0
+        Return 1
     End Function
 
     Private Function meseCrit(ByVal b80 As Boolean) As Integer
@@ -212,7 +212,8 @@ Public Class clsCondSup
         For m As Integer = 1 To 12
             If clima.risc(m) > 0 Then
                 Dim f As Double = If(b80, FattTemp80(m), FattTemp100(m))
-                If f > fMax Then
+                ' A month whose factor is not a number (e.g. production with no volume) is critical.
+                If f > fMax Or Double.IsNaN(f) Then
                     fMax = f
                     ind = m
                 End If
