@@ -10,7 +10,7 @@ Public Module anitIO
     ''' <summary>User folder, MyDocuments\NORVEZA (user archive, temp.ci).</summary>
     Public percorsoUte As String = ""
 
-    ''' <summary>Ends the session's connection to the licence server, if any. There is no server, so nothing is left to close.</summary>
+    ''' <summary>Called by the main window once it has closed, after its own connections; it has nothing to close.</summary>
     Public Sub chiudiConnServer()
     End Sub
 
