@@ -2,7 +2,7 @@ Imports it.anit.base
 Imports Thermophon
 
 ''' <summary>
-''' The exterior climate (issue 4) as frmClima drives clsClima and anitRif: the user's choices
+''' The exterior climate as frmClima drives clsClima and anitRif: the user's choices
 ''' go through the form's combos and radio buttons, the results are read where the user reads
 ''' them. Expected values: src/DATI/anit_clima.sql worked by hand (python), DPR 412/93, DM 26/06/2015.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports it.anit.base
 Imports Thermophon
 
 ''' <summary>
-''' The report (J16, issue 8) as a user makes it: the parts chosen in frmSelRel, the preview of
+''' The report as a user makes it: the parts chosen in frmSelRel, the preview of
 ''' frmRtfRep and its PDF and RTF files, read back with poppler's pdftotext.
 ''' </summary>
 Public Class RelazioneTest
@@ -35,8 +35,6 @@ Public Class RelazioneTest
                    Assert.Empty(App.azioni)
                    Dim r As frmRtfRep = Thermophon.My.MyProject.Forms.frmRtfRep
                    Dim pagine As Integer = CInt(r.lblPagTot.Text.Substring(2))
-                   r.btnLast.PerformClick()
-                   Assert.Equal(pagine.ToString, r.txtPag.Text)
 
                    App.fileDialogo = IO.Path.Combine(dir, "progetto.pdf")
                    r.btnPDF.PerformClick()

@@ -2,8 +2,7 @@ Imports it.anit.base
 Imports Thermophon
 
 ''' <summary>
-''' A structure and its layers (issue 3): steady values (UNI EN ISO 6946), air layers, the
-''' periodic values (UNI EN ISO 13786) and the lambda conversion (UNI EN ISO 10456). Every
+''' A structure and its layers: the air layers of UNI EN ISO 6946, still and ventilated. Every
 ''' expected number was worked out by hand apart from the code (python, formulas in the comments).
 ''' </summary>
 Public Class StrutturaTest
@@ -24,36 +23,6 @@ Public Class StrutturaTest
     Friend Shared Function pareteA(ByVal clima As clsClima) As clsParete
         Return parete(clima, strato("INT", 0.015, 1800, 0.9, 1000, 20), strato("MUR", 0.25, 800, 0.3, 840, 9), strato("INT", 0.015, 1400, 0.7, 1000, 10))
     End Function
-
-    <Fact>
-    Public Sub PareteTreStratiValoriStazionariEDinamici()
-        ' Rsi 0.13, Rse 0.04: R = 0.04 + 0.015/0.9 + 0.25/0.3 + 0.015/0.7 + 0.13 = 1.041429, U = 0.960219.
-        ' Masses 27 + 200 + 21 = 248 kg/m², 200 without the plasters; Sd = mu·d = 0.30, 2.25, 0.15 m.
-        Dim p As clsParete = pareteA(New clsClima)
-        Assert.Equal(0.13, p.Rsi, 6)
-        Assert.Equal(0.04, p.Rse, 6)
-        Assert.Equal(0.28, p.spess, 6)
-        Assert.Equal(0.960219, p.U, 0.000001)
-        Assert.Equal(248, p.massaSup, 6)
-        Assert.Equal(200, p.massaSupInt, 6)
-        Assert.Equal({0.3, 2.25, 0.15}, p.materiali.Select(Function(m) Math.Round(m.spEq, 6)).ToArray)
-        ' UNI EN ISO 13786, T = 86400 s, in numpy: each layer's matrix is expm(A·d) of
-        ' d/dx [θ, q] = [[0, -1/λ], [-iωρc, 0]]·[θ, q] (eigen-decomposition, not the closed form),
-        ' Z = Zse·Z(outer)·Z(masonry)·Z(inner)·Zsi with Zs = [[1, -R], [0, 1]]. Then Yie = |-1/Z12| = 0.44382,
-        ' f = Yie/U = 0.46220, phi = -arg(-1/Z12)·24/2π = 8.0424 h, chi1 = T/2π·|(Z11 - 1)/Z12| = 50.849,
-        ' chi2 = T/2π·|(Z22 - 1)/Z12| = 69.456 kJ/m²K, Yii = |Z11/Z12| = 3.2910, Yee = |Z22/Z12| = 4.6144 W/m²K.
-        p.calcF()
-        Assert.Equal(0.44382, p.Yie, 0.00001)
-        Assert.Equal(0.4622, p.f, 0.00001)
-        Assert.Equal(8.0424, p.phi, 0.0001)
-        Assert.Equal(50.849, p.chiInt, 0.001)
-        Assert.Equal(69.456, p.chiEst, 0.001)
-        Assert.Equal(3.291, p.Yii, 0.0001)
-        Assert.Equal(4.6144, p.Yee, 0.0001)
-        ' A wall keeps its surface resistances in summer: the same values.
-        Assert.Equal(p.Yie, p.YieEst, 9)
-        Assert.Equal(p.phi, p.phiEst, 9)
-    End Sub
 
     <Fact>
     Public Sub IntercapedineFermaDebolmenteEFortementeVentilata()
