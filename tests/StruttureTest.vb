@@ -31,19 +31,9 @@ Public Class StruttureTest
         Return g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(col).Value) = testo).Index
     End Function
 
-    ''' <summary>New project on Milano; the structure list opened and a structure of frmPosiz's
-    ''' position pos added with these layers; then its editor opened from the tree.</summary>
+    ''' <summary>VerificheTest.struttura's structure of frmPosiz position pos with these layers; its editor.</summary>
     Private Shared Function parete(ByVal pos As Integer, ByVal ParamArray strati() As clsMateriale) As frmParete
-        App.risposta = DialogResult.No : App.main.mnuItemNuovo.PerformClick() : App.risposta = DialogResult.Cancel
-        App.azioni.Clear()
-        modPan.prog.clima.sigla = "MI"
-        modPan.prog.condInt.calcMesiCritici()
-        App.clic(nd.Nodes("ndPareti"))
-        App.quando(Of frmPosiz)(Sub(p) evento(p.Controls.Find("lblPos" & pos, True)(0), "OnClick", EventArgs.Empty))
-        Thermophon.My.MyProject.Forms.frmPareti.btnAgg.PerformClick()
-        modPan.prog.pareti(0).materiali.AddRange(strati)
-        Thermophon.My.MyProject.Forms.frmParete = Nothing ' a fresh editor, as at the program's start
-        App.clic(nd.Nodes("ndPareti").Nodes(0))
+        VerificheTest.struttura(pos, strati)
         Return Thermophon.My.MyProject.Forms.frmParete
     End Function
 
