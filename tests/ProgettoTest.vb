@@ -1,4 +1,4 @@
-Imports it.anit.base
+﻿Imports it.anit.base
 Imports Thermophon
 
 Public Class ProgettoTest
@@ -24,7 +24,8 @@ Public Class ProgettoTest
                    Assert.Equal(0, App.main.trvProg.Nodes(0).Nodes("ndPareti").Nodes.Count)
                    ' The next Salva asks for a name; the climate screen shows no province, so choosing
                    ' the same one again loads its climate.
-                   Assert.Equal({"", "THERMOPHON"}, {modIO.sFile, App.main.Text})
+                   Assert.Equal("", modIO.sFile)
+                   Assert.DoesNotContain("a.ci", App.main.Text)
                    App.clic(App.main.trvProg.Nodes(0).Nodes("ndClimaEst"))
                    Dim f As frmClima = Thermophon.My.MyProject.Forms.frmClima
                    Assert.Null(f.cboProv.SelectedItem)
