@@ -1,4 +1,4 @@
-﻿Imports it.anit.base
+Imports it.anit.base
 Imports Thermophon
 
 Public Class ProgettoTest
