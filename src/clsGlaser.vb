@@ -507,7 +507,8 @@ Class clsGlaser
                         SdVar(i) = interfacce.Item(i).Sd
                         If interfacce.Item(i).bMuVar = 1 Then 'se ho un materiale che ha mu dipendente dall'umidità
                             Ii = 100 * interfacce.Item(i).Press(inters) / interfacce.Item(i).PressS(inters) 'percentuale di saturazione
-                            SdVar(i) = parete.materiali.Item(interfacce.Item(i).indMat - 1).SdVar(Ii)
+                            ' A sublayer takes its share of the layer's Sd, in proportion to its thickness.
+                            SdVar(i) = parete.materiali.Item(interfacce.Item(i).indMat - 1).SdVar(Ii) * interfacce.Item(i).spess / parete.materiali.Item(interfacce.Item(i).indMat - 1).spess
                             interfacce.Item(i).Sd = SdVar(i)
                         End If
                     Next

@@ -75,13 +75,22 @@ Public Class CondizioniTest
     End Sub
 
     <Fact>
-    Public Sub GlaserSenzaCondensa()
+    Public Sub GlaserSenzaCondensaEConSdVariabile()
         ' Class 3; the monthly Glaser of UNI EN ISO 13788 worked apart in python: wall A condenses in no month.
+        ' Its masonry (R 0.833, cut in 4 sublayers) with a humidity-dependent Sd that stays at 2.25 m, its own
+        ' μ·s, must give the same pressures: each sublayer takes a quarter of it.
         App.ui(Sub()
                    Dim a As clsParete = StrutturaTest.pareteA(milano())
                    Dim vap As New clsGlaser(a)
                    vap.calcCond()
                    Assert.False(a.bCond)
+                   Dim b As clsParete = StrutturaTest.pareteA(milano())
+                   b.materiali(1).mu = -1 : b.materiali(1).ur = {0, 100} : b.materiali(1).Sd = {2.25, 2.25}
+                   Dim vapB As New clsGlaser(b)
+                   vapB.calcCond()
+                   For i As Integer = 0 To vap.interfacce.Count - 1
+                       Assert.Equal(vap.interfacce(i).Press(1), vapB.interfacce(i).Press(1), 6)
+                   Next
                End Sub)
     End Sub
 
