@@ -512,9 +512,7 @@ Module modIO
                     cmd.CommandText = "UPDATE materiali SET lambdaD=" & anitUtil.VirgPunto(.lambdaD.ToString) & ",tipo=" & .tipo & ",Tprog=" & anitUtil.VirgPunto(.Tprog.ToString) & ",fT=" & anitUtil.VirgPunto(.fT.ToString) & " WHERE ID=" & ID & " AND cat='" & catSql & "'"
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
-                    ' aggLamdaDmat sets these columns to 0 in every row of materiali, including
-                    ' values already stored, so it belongs only on the path where the columns were
-                    ' missing.
+                    ' aggLamdaDmat adds the missing columns and sets them to 0 where they are empty.
                     aggLamdaDmat(connUte)
                     cmd.CommandText = "UPDATE materiali SET lambdaD=" & anitUtil.VirgPunto(.lambdaD.ToString) & ",tipo=" & .tipo & ",Tprog=" & anitUtil.VirgPunto(.Tprog.ToString) & ",fT=" & anitUtil.VirgPunto(.fT.ToString) & " WHERE ID=" & ID & " AND cat='" & catSql & "'"
                     cmd.ExecuteNonQuery()
@@ -620,13 +618,14 @@ Module modIO
             cmd.ExecuteNonQuery()
         Catch ex As Exception
         End Try
-        ' Runs after the ALTERs in every case and resets these columns to 0 in all rows.
-        cmd.CommandText = "UPDATE materiali SET lambdaD=0, tipo=0, Tprog=0, fT=0"
+        ' Runs after the ALTERs in every case and sets these columns to 0 only in the rows a new
+        ' column left empty, so the values already stored stay.
+        cmd.CommandText = "UPDATE materiali SET lambdaD=0, tipo=0, Tprog=0, fT=0 WHERE lambdaD IS NULL"
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
         End Try
-        cmd.CommandText = "UPDATE materiali SET W100=0, URrif=0, Wrif=0, fw=0, URprog=0"
+        cmd.CommandText = "UPDATE materiali SET W100=0, URrif=0, Wrif=0, fw=0, URprog=0 WHERE W100 IS NULL"
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception

@@ -143,7 +143,19 @@ Public Class StruttureTest
     Public Sub MaterialeUtenteInArchivioEInParete()
         ' Insulation 0.05 m, ρ 50, λ 0.04, μ 3, c 0.25 kcal/kgK = 0.25·4186.8 = 1046.7 J/kgK.
         ' As a layer of the outside wall: U = 1/(0.04 + 0.05/0.04 + 0.13) = 1/1.42 = 0.704.
+        ' The archive is one of an older version, without the moisture columns, and holds a material whose
+        ' design lambda 0.04 must survive the save that adds them.
         App.ui(Sub()
+                   Using cn As New SQLite.SQLiteConnection("Data Source=" & anitIO.percorsoUte & "/norvezaU.mdb")
+                       cn.Open()
+                       For Each sql As String In {"DROP TABLE materiali", "CREATE TABLE materiali (ID INT DEFAULT 0, cat VARCHAR(3), azienda VARCHAR(255) DEFAULT 'UTE', " &
+                                                  "descr VARCHAR(255), spess DOUBLE DEFAULT 0, rho DOUBLE DEFAULT 0, lambda DOUBLE DEFAULT 0, c DOUBLE DEFAULT 0, mu DOUBLE DEFAULT 0, " &
+                                                  "lambdaD DOUBLE DEFAULT 0, tipo INTEGER DEFAULT 0, Tprog DOUBLE DEFAULT 0, fT DOUBLE DEFAULT 0, rigDin DOUBLE DEFAULT 0, tipoIso BYTE DEFAULT 0)",
+                                                  "INSERT INTO materiali (ID, cat, descr, lambdaD) VALUES (1, 'ISO', 'Sughero vecchio', 0.04)"}
+                           Dim cmd As New SQLite.SQLiteCommand(sql, cn)
+                           cmd.ExecuteNonQuery()
+                       Next
+                   End Using
                    Dim f = parete(4)
                    Dim nome = "Fibra di prova " & Now.Ticks
                    f.cboCat.SelectedIndex = 6 ' ISO, from the user's own materials
@@ -166,6 +178,10 @@ Public Class StruttureTest
                    Assert.Empty(App.azioni)
                    Assert.Equal("1047", cJ)
                    Assert.Equal(1, elencati)
+                   Using cn As New SQLite.SQLiteConnection("Data Source=" & anitIO.percorsoUte & "/norvezaU.mdb")
+                       cn.Open()
+                       Assert.Equal(0.04, CDbl(New SQLite.SQLiteCommand("SELECT lambdaD FROM materiali WHERE descr = 'Sughero vecchio'", cn).ExecuteScalar))
+                   End Using
                    Dim r As Integer = riga(f.grdMat, 0, nome)
                    Assert.Equal({"50.00", "0.040"}, {CStr(f.grdMat(1, r).Value), CStr(f.grdMat(2, r).Value)})
                    cella(f.grdMat, r, 0)
