@@ -970,16 +970,16 @@ Module modIO
         If R = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
-        sFile = ofd.FileName
-
         Dim cnn As New OleDb.OleDbConnection
-        cnn.ConnectionString = "Provider=Microsoft.JET.OLEDB.4.0;Data Source=" & sFile & ";"
-        ' An open failure is ignored here; apriProg then fails on its first query and leaves prog
-        ' as a new, empty project.
+        cnn.ConnectionString = "Provider=Microsoft.JET.OLEDB.4.0;Data Source=" & ofd.FileName & ";"
+        ' A file that cannot be opened is reported, and the current project and its file name stay.
         Try
             cnn.Open()
         Catch ex As Exception
+            MessageBox.Show("Impossibile aprire il file " & ofd.FileName & ": " & ex.Message, "Apri")
+            Exit Sub
         End Try
+        sFile = ofd.FileName
         Application.UseWaitCursor = True
         apriProg(cnn)
 
@@ -1309,7 +1309,11 @@ Module modIO
                 ' the wall's orientation, and get no lambda; all other layers read lambda instead.
                 If mat.cat = "INA" Or mat.cat = "LZR" Then
                     mat.vent = rs.Item("Vent")
-                    mat.areaVent = rs.Item("areaVent")
+                    ' Older files have no areaVent column.
+                    Try
+                        mat.areaVent = rs.Item("areaVent")
+                    Catch
+                    End Try
                     mat.epsEst = rs.Item("epsEst")
                     mat.epsInt = rs.Item("epsInt")
                     mat.orient = par.orient
@@ -1333,7 +1337,7 @@ Module modIO
             End While
             rs.Close()
         Catch
-
+            If Not rs.IsClosed Then rs.Close()
         End Try
         ' Totals are computed only when at least one layer was read.
         If par.materiali.Count > 0 Then

@@ -22,13 +22,23 @@ Namespace Global.System.Data.OleDb
         End Property
 
         ''' <summary>
-        ''' FailIfMissing keeps SQLite from creating an empty file where Jet would fail.
+        ''' FailIfMissing keeps SQLite from creating an empty file where Jet would fail. Jet also
+        ''' fails on a file that is not a database, which SQLite finds only at its first statement,
+        ''' so one is run here.
         ''' </summary>
         Public Sub Open()
             Dim cs As New Common.DbConnectionStringBuilder With {.ConnectionString = ConnectionString}
             Dim b As New SQLiteConnectionStringBuilder With {.DataSource = CStr(cs("Data Source")), .FailIfMissing = True}
             conn = New SQLiteConnection(b.ConnectionString)
             conn.Open()
+            Try
+                Using cmd As New SQLiteCommand("PRAGMA schema_version", conn)
+                    cmd.ExecuteScalar()
+                End Using
+            Catch
+                conn.Close()
+                Throw
+            End Try
         End Sub
 
         ''' <summary>As with Jet, closing the connection closes the readers left open on it.</summary>

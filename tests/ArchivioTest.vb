@@ -28,6 +28,8 @@ Public Class ArchivioTest
         App.ui(Sub()
                    Dim f As String = IO.Path.Combine(IO.Path.GetTempPath, "prova" & Now.Ticks & ".ci")
                    modPan.prog = progetto()
+                   ' Wall 1 starts with an air layer, whose row older files hold without the areaVent column.
+                   modPan.prog.pareti(0).materiali.Insert(0, New clsMateriale With {.cat = "INA", .descr = "Aria", .spess = 0.05, .rho = 1.2, .C = 1000, .mu = 1, .epsEst = 0.9, .epsInt = 0.9})
                    Dim U2 As Double = modPan.prog.pareti(1).U
                    App.fileDialogo = f
                    App.main.mnuItemSalvaNome.Enabled = True ' as frmPareti does once structures exist
@@ -51,6 +53,29 @@ Public Class ArchivioTest
                    Assert.Equal(2, p.pareti(1).bSupE)
                    Assert.Equal(40, p.pareti(1).condSup.controTerra.P)
                    Assert.True(Thermophon.My.MyProject.Forms.frmProg.Visible)
+
+                   ' A file that is not a project: a message, and the open project and its file stay.
+                   Dim rotto As String = f & ".rotto.ci"
+                   IO.File.WriteAllText(rotto, "non è un progetto")
+                   App.messaggi.Clear()
+                   App.fileDialogo = rotto
+                   App.main.mnuItemApri.PerformClick()
+                   Assert.StartsWith("Impossibile aprire il file " & rotto, App.messaggi.Single)
+                   Assert.Same(p, modPan.prog)
+                   Assert.Equal(f, modIO.sFile)
+
+                   ' The same file without the areaVent column, as older versions wrote it: every layer is read.
+                   Using cn As New SQLite.SQLiteConnection("Data Source=" & f)
+                       cn.Open()
+                       For Each sql As String In {"CREATE TABLE vecchia AS SELECT IDpar, nr, IDmat, cat, descr, spess, lambda, rho, c, mu, epsInt, epsEst, vent, bUte, rigDin2 FROM paretiMat",
+                                                  "DROP TABLE paretiMat", "ALTER TABLE vecchia RENAME TO paretiMat"}
+                           Dim cmd As New SQLite.SQLiteCommand(sql, cn)
+                           cmd.ExecuteNonQuery()
+                       Next
+                   End Using
+                   App.fileDialogo = f
+                   App.main.mnuItemApri.PerformClick()
+                   Assert.Equal({"INA", "MUR", "INT"}, modPan.prog.pareti(0).materiali.Select(Function(m) m.cat).ToArray)
                End Sub)
     End Sub
 End Class
