@@ -403,7 +403,7 @@ Module modIO
         Dim par As clsParete
         par = prog.pareti(IDprog - 1)
 
-        Dim cmd As New OleDb.OleDbCommand("SELECT * FROM pareti WHERE descr LIKE '" & Trim(anitUtil.Apo2(par.descr)) & "'", connUte)
+        Dim cmd As New OleDb.OleDbCommand("SELECT * FROM pareti WHERE descr = '" & Trim(anitUtil.Apo2(par.descr)) & "'", connUte)
         Dim rs As OleDb.OleDbDataReader
 
         Try
@@ -430,6 +430,7 @@ Module modIO
                 ' A negative answer skips this wall and is passed back unchanged; salvaArch stops
                 ' only on -2, so -1 goes on and asks again at the next duplicate.
                 If R < 0 Then
+                    rs.Close()
                     Return R
                 End If
             ElseIf bProg = 0 Then
@@ -728,7 +729,7 @@ Module modIO
                     Try
                         Dim cmd1 As New OleDb.OleDbCommand("ALTER TABLE pareti ADD cat VARCHAR(6)", cnn)
                         cmd1.ExecuteNonQuery()
-                        cmd1.CommandText = "UPDATE TABLE pareti SET cat=''"
+                        cmd1.CommandText = "UPDATE pareti SET cat=''"
                         cmd1.ExecuteNonQuery()
                     Catch
                     End Try
@@ -1377,6 +1378,7 @@ Module modIO
             Catch ex As Exception
             End Try
         End If
+        rs.Close()
     End Sub
     Friend Function apriMateriale(ByVal cat As String, ByVal ID As Integer, ByRef cnn As OleDb.OleDbConnection, ByVal spess As Double) As it.anit.base.clsMateriale()
         Dim cmd As New OleDb.OleDbCommand
@@ -1389,7 +1391,7 @@ Module modIO
         Catch ex As Exception
             ' The table is created only for this message, but the query is retried in every case,
             ' so other errors come out of the second ExecuteReader.
-            If ex.Message Like "*no such table*" Then
+            If ex.Message Like "*non è in grado di trovare la tabella*" Then
                 With cmd
                     creaTabMateriali(.Connection)
                 End With

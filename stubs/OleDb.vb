@@ -140,12 +140,11 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' The program recognises a missing table only by Jet's Italian message, so SQLite's
-        ''' "no such table: X" is given in that wording; SQLite's text is kept at the end, since
-        ''' modIO.apriMateriale looks for it. Other errors pass unchanged.
+        ''' "no such table: X" is given in that wording. Other errors pass unchanged.
         ''' </summary>
         Private Shared Function tabellaMancante(ByVal ex As SQLiteException) As Exception
             Dim tabella As String = ex.Message.Substring(ex.Message.IndexOf("no such table: ") + 15).Trim
-            Return New Exception("Il modulo di gestione di database di Microsoft Jet non è in grado di trovare la tabella di input o la query '" & tabella & "'. Verificare che esista e che il nome sia digitato correttamente. (no such table: " & tabella & ")", ex)
+            Return New Exception("Il modulo di gestione di database di Microsoft Jet non è in grado di trovare la tabella di input o la query '" & tabella & "'. Verificare che esista e che il nome sia digitato correttamente.", ex)
         End Function
     End Class
 
