@@ -100,6 +100,7 @@ Module modGraf
          gr.DrawString("Spessore [cm]", fff, Brushes.Black, leftGrid, yEtich, StringFormat.GenericDefault)
          gr.DrawString("Spessore [cm]", fff, Brushes.Black, leftGrid2, yEtich, StringFormat.GenericDefault)
 
+         fff.Dispose()
          fff = New Font("MS Sans Serif", sizeFont, FontStyle.Bold)
          gr.DrawString("Pressione di saturazione [Pa]", fff, Brushes.Green, leftGrid2, 0, StringFormat.GenericDefault)
 
@@ -107,6 +108,7 @@ Module modGraf
          gr.DrawString("Temperatura [°C]", fff, Brushes.Black, leftGrid, topGrid - fff.Height - 5, StringFormat.GenericDefault)
          gr.DrawString("Pressione nell'interfaccia [Pa]", fff, Brushes.Black, leftGrid2, fff.Height, StringFormat.GenericDefault)
          gr.DrawString("Umidità relativa [%]", fff, Brushes.Red, leftGrid2, 2 * fff.Height, StringFormat.GenericDefault)
+         fff.Dispose()
          fff = New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
          ' With Index 0 or less, only the empty grids and captions are drawn.
          If Index > 0 Then
@@ -134,6 +136,7 @@ Module modGraf
                gr.DrawString((i * 100 / 5).ToString & "%", fff, Brushes.Red, leftGrid3, yaux, strFormat)
             Next
 
+            penna.Dispose()
             penna = New Pen(Color.Black, 3)
             Dim interf As clsInterfaccia = vap.interfacce(0)
             Dim xS As Single = leftGrid
@@ -203,6 +206,7 @@ Module modGraf
          gr.Dispose()
          penna.Dispose()
          fff.Dispose()
+         bf.Dispose()
    End Sub
 
 	''' <summary>
@@ -229,7 +233,11 @@ Module modGraf
 		' Clearing first means an empty layer list leaves the box blank after the exit below.
 		If Not pic Is Nothing Then pic.Image = Nothing
 		With par.materiali
-			If .Count = 0 Then Exit Sub
+			If .Count = 0 Then
+				gr.Dispose()
+				img.Dispose()
+				Exit Sub
+			End If
          gr.FillRectangle(Brushes.White, 0, 0, L, H)
       gr.DrawRectangle(Pens.Black, bSx, bSopra, L - bSx - bDx, H - bSopra - bSotto)
 
@@ -270,13 +278,13 @@ Module modGraf
             Case -1
                'da sotto a sopra
                If mat.bUte = 1 Then
-                  ' Layers stack upward from y = H - 2*bSopra, which is the frame bottom when
-                  ' bSopra equals bSotto.
-                  gr.FillRectangle(bbh, X, H - bSopra - Y - dy, dx, dy)
+                  ' Layers stack upward from the frame bottom, y = H - bSotto, as Y grows
+                  ' from bSopra.
+                  gr.FillRectangle(bbh, X, H - bSotto + bSopra - Y - dy, dx, dy)
                Else
-                  gr.FillRectangle(bb, X, H - bSopra - Y - dy, dx, dy)
+                  gr.FillRectangle(bb, X, H - bSotto + bSopra - Y - dy, dx, dy)
                End If
-               gr.DrawRectangle(Pens.Black, X, H - bSopra - Y - dy, dx, dy)
+               gr.DrawRectangle(Pens.Black, X, H - bSotto + bSopra - Y - dy, dx, dy)
                Y = Y + dy
             Case Else
                'da sinistra a destra
@@ -354,6 +362,8 @@ Module modGraf
 		gr.Flush()
 		pic.Image = img
 		gr.Dispose()
+		penna.Dispose()
+		fff.Dispose()
 	End Sub
 
    ''' <summary>
@@ -487,6 +497,7 @@ Module modGraf
             yP0 = topGrid + heightGrid - inter.Ma(1) * heightGrid / maxMa
             penna.Color = Color.FromArgb(jj * 255, jjj * 255, iTT * 255)
 
+            bf.Dispose()
             bf = New SolidBrush(penna.Color)
             ' The first interface is the outer surface and the last the inner; the others are
             ' numbered i - 1, as in grafInterf.
@@ -525,6 +536,7 @@ Module modGraf
          gr.Dispose()
          penna.Dispose()
          fff.Dispose()
+         bf.Dispose()
 
    End Sub
 
@@ -576,7 +588,16 @@ Module modGraf
          Loop
       Next
 
-      If tempMassima = 0 Then Exit Sub
+      If tempMassima = 0 Then
+         gr.Dispose()
+         img.Dispose()
+         penna.Dispose()
+         pennaR.Dispose()
+         pennaG.Dispose()
+         bf.Dispose()
+         fff.Dispose()
+         Exit Sub
+      End If
 
       ' Pixels per degree: H 300 with margins of 30 and a top of 30 °C gives 8 px/°C.
       sizePeriod = (H - 2 * margine) / tempMassima
@@ -645,6 +666,9 @@ Module modGraf
       gr.Flush()
       gr.Dispose()
       penna.Dispose()
+      pennaR.Dispose()
+      pennaG.Dispose()
+      bf.Dispose()
       fff.Dispose()
 
    End Sub
