@@ -658,8 +658,8 @@ Public Class frmParete
         btnSu.Image = My.Resources.Resources.frecciaSuN
         btnGiu.Enabled = False
         btnGiu.Image = My.Resources.Resources.frecciaGiuN
-        ' Up is allowed from the second layer, down until the last layer.
-        If IDstrato > 1 Then
+        ' Up is allowed from the second layer to the last, down until the last layer.
+        If IDstrato > 1 And IDstrato <= parete.materiali.Count Then
             btnSu.Enabled = True
             btnSu.Image = My.Resources.Resources.frecciaSu
         End If

@@ -109,6 +109,9 @@ Public Class StruttureTest
                                  "L'area delle aperture deve essere maggiore di 500 e minore di 1500"}, App.messaggi)
                    Assert.Equal(2, modPan.prog.pareti(0).materiali.Count)
                    Assert.Equal({"0.400", "257.00", "0.252"}, {CStr(f.grdRis(0, 0).Value), CStr(f.grdRis(0, 1).Value), CStr(f.grdRis(0, 4).Value)})
+                   ' The inner surface row (after the two layers) has no layer to move up.
+                   evento(f.grdStrati, "OnRowEnter", New DataGridViewCellEventArgs(1, 3))
+                   Assert.False(f.btnSu.Enabled)
                End Sub)
     End Sub
 
