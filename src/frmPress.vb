@@ -85,8 +85,11 @@ Public Class frmPress
         ' Activated fires every time the form regains focus. The calculation, legend bitmap and
         ' grid are all rebuilt each time.
         VAP = New clsGlaser(prog.pareti(IDpar - 1))
+        ' The new calculation keeps the subdivision chosen with chkSuddiv.
+        If Not chkSuddiv.Checked Then VAP.Rmax = 25000
         VAP.calcCond()
         'inizializzo la legenda
+        If picLegendaStrati IsNot Nothing Then picLegendaStrati.Dispose()
         picLegendaStrati = New Bitmap(50 * (VAP.parete.materiali.Count + 2), 60)
         Dim f1 As System.Drawing.Font = Me.Font
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Me.picLegendaStrati)
@@ -114,6 +117,10 @@ Public Class frmPress
         g.DrawString("Sup.Est.", f1, System.Drawing.Brushes.Black, 50, 42, sfMez)
         g.DrawString("Sup.Int.", f1, System.Drawing.Brushes.Black, 50 + VAP.parete.materiali.Count * 50, 42, sfMez)
         g.DrawLine(p, 50 + VAP.parete.materiali.Count * 50, 10, 50 + VAP.parete.materiali.Count * 50, 40)
+        g.Dispose()
+        p.Dispose()
+        pf.Dispose()
+        sfMez.Dispose()
         'pressioni nei mesi nelle interfacce
         With grdPress
             .Columns.Clear()

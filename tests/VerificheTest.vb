@@ -101,6 +101,11 @@ Public Class VerificheTest
                        CType(f.frmMesi.Controls("chkMese3"), CheckBox).Checked = False
                        CType(f.frmMesi.Controls("chkMese7"), CheckBox).Checked = True
                        Assert.Equal({1, 2, 4, 5, 7, 11, 12}, grafici())
+                       ' Layers split at R 0.25 give 1 + 1 + 10 + 1 = 13 interfaces, one column each; unsplit, 4.
+                       Assert.Equal(13, f.grdPress.ColumnCount)
+                       f.chkSuddiv.Checked = False
+                       Assert.Equal(4, f.grdPress.ColumnCount)
+                       f.chkSuddiv.Checked = True
 
                        f.btnCond.PerformClick()
                        Dim c As frmCond = Thermophon.My.MyProject.Forms.frmCond
