@@ -585,17 +585,16 @@ Public Class frmRtfRep
                                     cel.Shading.Color = Colors.LightCyan
                                 End If
                             End If
-                            ' Unlike the monthly rows, these values print unscaled with three
-                            ' decimals. The 0.5 threshold below is therefore compared in the
-                            ' printed unit.
-                            cel.AddParagraph((VAP.interfacce(i).Gc(mese * 12)).ToString("0.000"))
+                            ' As in the monthly rows, values are scaled by 1000 to the grams of the
+                            ' headers; the colour tests use the unscaled value.
+                            cel.AddParagraph((1000 * VAP.interfacce(i).Gc(mese * 12)).ToString("0.0"))
                             cel = rig.Cells(2 * i1)
                             If VAP.interfacce(i).Ma(mese * 12) > 0.5 Then
                                 cel.Shading.Color = Colors.Red
                             ElseIf VAP.interfacce(i).Ma(mese * 12) > 0 Then
                                 cel.Shading.Color = Colors.LightYellow
                             End If
-                            cel.AddParagraph((VAP.interfacce(i).Ma(mese * 12)).ToString("0.000"))
+                            cel.AddParagraph((1000 * VAP.interfacce(i).Ma(mese * 12)).ToString("0.0"))
                         End If
                     Next i
 
@@ -1388,7 +1387,7 @@ Public Class frmRtfRep
                 qta.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
 
                 Dim j As Integer = 1
-                Do While parete.materiali(i - 1 + j).descrMulti = strDescMulti
+                Do While i + j <= parete.materiali.Count AndAlso parete.materiali(i - 1 + j).descrMulti = strDescMulti
                     tabella.AddRow()
                     Dim rg As Row = tabella.Rows(tabella.Rows.Count - 1)
                     rg.Cells(1).Borders.Width = 1
@@ -1728,7 +1727,8 @@ Public Class frmRtfRep
             n = renderer.FormattedDocument.PageCount
             Dim printDoc As New MigraDocPrintDocument
             Dim pd As New PrintDialog
-            pd.ShowDialog()
+            ' Cancel in the print dialog prints nothing.
+            If pd.ShowDialog() <> DialogResult.OK Then Exit Sub
             printDoc.PrinterSettings = pd.PrinterSettings
 
             ' A Selection print range prints only the page currently shown in the preview.

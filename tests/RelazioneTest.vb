@@ -61,6 +61,22 @@ Public Class RelazioneTest
                    Assert.Contains("Struttura: Parete con guaina", rtf)
                    Assert.DoesNotContain("Progetto:", rtf)
                    r.btnChiudi.PerformClick()
+
+                   ' Its last layer now a layer of a product, listed under the product's name; a plaster of μ 200
+                   ' keeps the wet insulation from drying within 10 years, so the drying table gets a row a year,
+                   ' in the grams of its headers like the months.
+                   modPan.prog.pareti(0).materiali(2).descrMulti = "Rasante e intonaco"
+                   modPan.prog.pareti(0).materiali(2).mu = 200
+                   App.quando(Of frmSelRel)(Sub(s) s.btnOK.PerformClick())
+                   VerificheTest.verifica(nd, "Relazione")
+                   Assert.Empty(App.azioni)
+                   r = Thermophon.My.MyProject.Forms.frmRtfRep
+                   App.fileDialogo = IO.Path.Combine(dir, "parete.pdf")
+                   r.btnPDF.PerformClick()
+                   pdf = testoPdf(IO.Path.Combine(dir, "parete.pdf"))
+                   Assert.Contains("Rasante e intonaco", pdf)
+                   Assert.Matches("settembre 10 +-?\d+\.\d +\d+\.\d\s", pdf)
+                   r.btnChiudi.PerformClick()
                End Sub)
         IO.Directory.Delete(dir, True)
     End Sub
