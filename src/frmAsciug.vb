@@ -242,6 +242,7 @@ Public Class frmAsciug
 
                     Pen1.Color = Color.FromArgb(R * 255, G * 255, B * 255)
 
+                    Brush1.Dispose()
                     Brush1 = New SolidBrush(Pen1.Color)
                     GraphicsImage.DrawString("Interfaccia " & (I - 1), MyFont, Brush1, CSng(Left + L + 61), CSng(mesi - MyFont.GetHeight / 2), SF1)
                     GraphicsImage.DrawLine(Pen1, Left + L + 30, mesi, Left + L + 60, mesi)
@@ -274,10 +275,12 @@ Public Class frmAsciug
         End If
 
         GraphicsImage.Flush()
+        If Me.picCond.Image IsNot Nothing Then Me.picCond.Image.Dispose()
         Me.picCond.Image = Immagine
         GraphicsImage.Flush()
         GraphicsImage.Dispose()
         Pen1.Dispose()
+        Brush1.Dispose()
         MyFont.Dispose()
 
         '--------------------------------------------------------------------------------------------

@@ -30,6 +30,7 @@ Public Class frmClima
                 cboProv.Items.Add(dtr("sigla").ToString & " - " & dtr("prov").ToString)
             End While
         End If
+        dtr.Close()
         ' Inizializza la griglia clima
         anitForm.mesiGrd(grdCli, 0)
 

@@ -91,8 +91,16 @@ Public Class frmConvLambda
         Next i
         ' With w100 at zero the curve scale below would divide by zero, so only the grid is drawn
         ' and picW keeps its previous image.
-        If convLambda.w100 = 0 Then Exit Sub
+        If convLambda.w100 = 0 Then
+            objGraphics.Dispose()
+            cPen.Dispose()
+            comboFont.Dispose()
+            bitmap.Dispose()
+            cBrush.Dispose()
+            Exit Sub
+        End If
         'Codice per il disegno del grafico
+        cPen.Dispose()
         cPen = New Pen(Color.Black, 3)
 
         ' The curve starts at the bottom-left corner, which is zero water content at 0% humidity.
@@ -122,6 +130,7 @@ Public Class frmConvLambda
         objGraphics.DrawRectangle(cPen, dist, dist, h, v)
         objGraphics.Flush()
         ' A clone is assigned because the bitmap it came from is disposed below.
+        If picW.Image IsNot Nothing Then picW.Image.Dispose()
         picW.Image = bitmap.Clone()
         objGraphics.Dispose()
         cPen.Dispose()
