@@ -41,7 +41,7 @@ Module modGraf
       Dim sizeFont As Single = 7.5
       Dim strFormat As StringFormat
       strFormat = StringFormat.GenericDefault.Clone()
-      Dim fff As New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
+      Dim fnt As New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
 
       gr.FillRectangle(bf, 0, 0, L, H)
 
@@ -55,7 +55,7 @@ Module modGraf
       Dim topGrid As Integer = 40
       ' The axis caption sits one font line plus 2 px below the grid bottom, under the thickness
       ' tick labels.
-      Dim yEtich As Integer = topGrid + hgrid + fff.Height + 2
+      Dim yEtich As Integer = topGrid + hgrid + fnt.Height + 2
 
       strFormat.Alignment = StringAlignment.Center
       gr.FillRectangle(bf, 0, 0, L, H)
@@ -73,20 +73,20 @@ Module modGraf
 
       ' Pixels per metre of wall, since labels multiply by 100 to give cm. A 0.40 m wall over 200
       ' px gives 500 px/m. parete.spess must be nonzero.
-      Dim ppfperc As Single = dgrid / vap.parete.spess
+      Dim pixPerM As Single = dgrid / vap.parete.spess
 
       a = 0
       For i As Integer = 1 To vap.parete.materiali.Count
          Dim mat = vap.parete.materiali.Item(i - 1)
          a = a + mat.spess
-         Dim xG As Single = a * ppfperc
+         Dim xG As Single = a * pixPerM
          ' The last boundary coincides with the grid's right border, drawn at the end.
          If i < vap.parete.materiali.Count Then
             gr.DrawLine(penna, leftGrid + xG, topGrid, leftGrid + xG, topGrid + hgrid)
             gr.DrawLine(penna, leftGrid2 + xG, topGrid, leftGrid2 + xG, topGrid + hgrid)
          End If
-         gr.DrawString((a * 100).ToString("0"), fff, Brushes.Black, leftGrid + xG, topGrid + hgrid, strFormat)
-         gr.DrawString((a * 100).ToString("0"), fff, Brushes.Black, leftGrid2 + xG, topGrid + hgrid, strFormat)
+         gr.DrawString((a * 100).ToString("0"), fnt, Brushes.Black, leftGrid + xG, topGrid + hgrid, strFormat)
+         gr.DrawString((a * 100).ToString("0"), fnt, Brushes.Black, leftGrid2 + xG, topGrid + hgrid, strFormat)
       Next
 
       ' On the humidity scale (100% at the top), 30% of the height down from the top is the 70%
@@ -94,35 +94,35 @@ Module modGraf
       a = hgrid * 0.3
          penna.Color = Color.Red
          gr.DrawLine(penna, leftGrid2, topGrid + a, leftGrid2 + dgrid, topGrid + a)
-         gr.DrawString("0", fff, Brushes.Black, leftGrid, topGrid + hgrid, strFormat)
-         gr.DrawString("0", fff, Brushes.Black, leftGrid2, topGrid + hgrid, strFormat)
+         gr.DrawString("0", fnt, Brushes.Black, leftGrid, topGrid + hgrid, strFormat)
+         gr.DrawString("0", fnt, Brushes.Black, leftGrid2, topGrid + hgrid, strFormat)
 
-         gr.DrawString("Spessore [cm]", fff, Brushes.Black, leftGrid, yEtich, StringFormat.GenericDefault)
-         gr.DrawString("Spessore [cm]", fff, Brushes.Black, leftGrid2, yEtich, StringFormat.GenericDefault)
+         gr.DrawString("Spessore [cm]", fnt, Brushes.Black, leftGrid, yEtich, StringFormat.GenericDefault)
+         gr.DrawString("Spessore [cm]", fnt, Brushes.Black, leftGrid2, yEtich, StringFormat.GenericDefault)
 
-         fff.Dispose()
-         fff = New Font("MS Sans Serif", sizeFont, FontStyle.Bold)
-         gr.DrawString("Pressione di saturazione [Pa]", fff, Brushes.Green, leftGrid2, 0, StringFormat.GenericDefault)
+         fnt.Dispose()
+         fnt = New Font("MS Sans Serif", sizeFont, FontStyle.Bold)
+         gr.DrawString("Pressione di saturazione [Pa]", fnt, Brushes.Green, leftGrid2, 0, StringFormat.GenericDefault)
 
          penna.Color = Color.Black
-         gr.DrawString("Temperatura [°C]", fff, Brushes.Black, leftGrid, topGrid - fff.Height - 5, StringFormat.GenericDefault)
-         gr.DrawString("Pressione nell'interfaccia [Pa]", fff, Brushes.Black, leftGrid2, fff.Height, StringFormat.GenericDefault)
-         gr.DrawString("Umidità relativa [%]", fff, Brushes.Red, leftGrid2, 2 * fff.Height, StringFormat.GenericDefault)
-         fff.Dispose()
-         fff = New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
+         gr.DrawString("Temperatura [°C]", fnt, Brushes.Black, leftGrid, topGrid - fnt.Height - 5, StringFormat.GenericDefault)
+         gr.DrawString("Pressione nell'interfaccia [Pa]", fnt, Brushes.Black, leftGrid2, fnt.Height, StringFormat.GenericDefault)
+         gr.DrawString("Umidità relativa [%]", fnt, Brushes.Red, leftGrid2, 2 * fnt.Height, StringFormat.GenericDefault)
+         fnt.Dispose()
+         fnt = New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
          ' With Index 0 or less, only the empty grids and captions are drawn.
          If Index > 0 Then
-            Dim minmaxP As Double = 0
-            Dim minmaxPS As Double = 0
+            Dim maxTemp As Double = 0
+            Dim maxPress As Double = 0
             For Each inter As clsInterfaccia In vap.interfacce
                ' The temperature axis top is the smallest multiple of 5 that exceeds every
                ' interface value by more than 1, e.g. 18.3 gives 20. The pressure axis uses
                ' multiples of 500 with a 100 margin, e.g. 2337 gives 2500.
-               Do Until minmaxP > inter.Temp(Index) + 1
-                  minmaxP = minmaxP + 5
+               Do Until maxTemp > inter.Temp(Index) + 1
+                  maxTemp = maxTemp + 5
                Loop
-               Do Until minmaxPS > inter.PressS(Index) + 100
-                  minmaxPS = minmaxPS + 500
+               Do Until maxPress > inter.PressS(Index) + 100
+                  maxPress = maxPress + 500
                Loop
 
             Next
@@ -130,10 +130,10 @@ Module modGraf
             a = hgrid / 5
             For i As Integer = 1 To 5
                Dim yaux As Single = (topGrid + hgrid) - i * a
-               gr.DrawString((i * minmaxP / 5).ToString, fff, Brushes.Black, leftGrid, yaux, strFormat)
-               gr.DrawString((i * minmaxPS / 5).ToString, fff, Brushes.Black, leftGrid2, yaux, strFormat)
+               gr.DrawString((i * maxTemp / 5).ToString, fnt, Brushes.Black, leftGrid, yaux, strFormat)
+               gr.DrawString((i * maxPress / 5).ToString, fnt, Brushes.Black, leftGrid2, yaux, strFormat)
                ' The humidity scale is fixed at 0–100% in 20% steps, whatever the data.
-               gr.DrawString((i * 100 / 5).ToString & "%", fff, Brushes.Red, leftGrid3, yaux, strFormat)
+               gr.DrawString((i * 100 / 5).ToString & "%", fnt, Brushes.Red, leftGrid3, yaux, strFormat)
             Next
 
             penna.Dispose()
@@ -143,29 +143,29 @@ Module modGraf
             ' The curves start after the total thickness of the first bVent layers.
             For i As Integer = 1 To vap.parete.bVent
                Dim mat As clsMateriale = vap.parete.materiali(i - 1)
-               xS = xS + mat.spess * ppfperc
+               xS = xS + mat.spess * pixPerM
             Next
 
-            Dim y0 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / minmaxP
-            Dim y0P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / minmaxPS
-            Dim y0PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / minmaxPS
+            Dim y0 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / maxTemp
+            Dim y0P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / maxPress
+            Dim y0PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / maxPress
             ' Relative humidity Press/PressS maps 0–1 onto the grid height, so 50% plots at
             ' mid-height.
-            Dim y0PMax As Single = (topGrid + hgrid) - interf.Press(Index) / interf.PressS(Index) * hgrid
+            Dim y0UR As Single = (topGrid + hgrid) - interf.Press(Index) / interf.PressS(Index) * hgrid
             For i As Integer = 2 To vap.interfacce.Count
 
                interf = vap.interfacce(i - 1)
                ' Each interface carries the thickness from the previous one, so x accumulates.
-               Dim xs1 As Single = xS + interf.spess * ppfperc
-               Dim y1 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / minmaxP
-               Dim y1P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / minmaxPS
-               Dim y1PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / minmaxPS
-               Dim y1PMax As Single
+               Dim xs1 As Single = xS + interf.spess * pixPerM
+               Dim y1 As Single = (topGrid + hgrid) - interf.Temp(Index) * hgrid / maxTemp
+               Dim y1P As Single = (topGrid + hgrid) - interf.Press(Index) * hgrid / maxPress
+               Dim y1PS As Single = (topGrid + hgrid) - interf.PressS(Index) * hgrid / maxPress
+               Dim y1UR As Single
                ' Avoids dividing by zero; the point then goes to y 0, the top of the bitmap.
                If interf.PressS(Index) = 0 Then
-                  y1PMax = 0
+                  y1UR = 0
                Else
-                  y1PMax = (topGrid + hgrid) - interf.Press(Index) / interf.PressS(Index) * hgrid
+                  y1UR = (topGrid + hgrid) - interf.Press(Index) / interf.PressS(Index) * hgrid
                End If
 
                penna.Color = Color.Black
@@ -176,12 +176,12 @@ Module modGraf
                penna.Color = Color.Green
                gr.DrawLine(penna, leftGrid2 - leftGrid + xS, y0PS, leftGrid2 - leftGrid + xs1, y1PS)
                penna.Color = Color.Red
-               gr.DrawLine(penna, leftGrid2 - leftGrid + xS, y0PMax, leftGrid2 - leftGrid + xs1, y1PMax)
+               gr.DrawLine(penna, leftGrid2 - leftGrid + xS, y0UR, leftGrid2 - leftGrid + xs1, y1UR)
                xS = xs1
                y0 = y1
                y0P = y1P
                y0PS = y1PS
-               y0PMax = y1PMax
+               y0UR = y1UR
             Next
          End If
 
@@ -205,7 +205,7 @@ Module modGraf
          gr.Flush()
          gr.Dispose()
          penna.Dispose()
-         fff.Dispose()
+         fnt.Dispose()
          bf.Dispose()
    End Sub
 
@@ -343,7 +343,6 @@ Module modGraf
 		Dim img As Bitmap = pic.Image
 		Dim gr As Graphics = Graphics.FromImage(img)
       Dim penna As Pen
-      Dim fff As New Font("MS Sans Serif", 8)
 		Dim xBas, xAlt, yAlt, yBas As Single
 		Dim xS As Double
 		yAlt = bSopra
@@ -363,7 +362,6 @@ Module modGraf
 		pic.Image = img
 		gr.Dispose()
 		penna.Dispose()
-		fff.Dispose()
 	End Sub
 
    ''' <summary>
@@ -374,7 +372,7 @@ Module modGraf
       Dim img As Bitmap = pic.Image
       Dim gr As Graphics = Graphics.FromImage(img)
 
-      Dim fff As New Font("MS Sans Serif", 8)
+      Dim fnt As New Font("MS Sans Serif", 8)
       Dim xBas, xAlt, yAlt, yBas As Single
       yAlt = bSopra
       yBas = pic.Height - bSotto + 5
@@ -389,7 +387,7 @@ Module modGraf
          Else
             gr.DrawLine(Pens.Black, xBas, yAlt, xAlt, yBas)
          End If
-         gr.DrawString((i - 1).ToString, fff, Brushes.Black, xBas - 5, yBas)
+         gr.DrawString((i - 1).ToString, fnt, Brushes.Black, xBas - 5, yBas)
       Next
       gr.Flush()
       pic.Image = img
@@ -423,7 +421,7 @@ Module modGraf
 		Dim sizeFont As Single = 7.5
 		Dim strFormat As StringFormat
 		strFormat = StringFormat.GenericDefault.Clone()
-		Dim fff As New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
+		Dim fnt As New Font("MS Sans Serif", sizeFont, FontStyle.Regular)
 
 		Dim leftGrid As Integer = 30
 		Dim topGrid As Integer = 30
@@ -452,11 +450,11 @@ Module modGraf
 
       If maxMa > 0 Then
       For i As Integer = 1 To 4
-         Dim yP0BAsati As Integer = topGrid + heightGrid - hGrig * i
-         gr.DrawLine(Pens.Blue, leftGrid, yP0BAsati, leftGrid + widthGrid, yP0BAsati)
-         gr.DrawString((1000 * i * maxMa / 5).ToString("0"), fff, Brushes.Black, leftGrid, yP0BAsati - fff.Height / 2, strFormat)
+         Dim yRiga As Integer = topGrid + heightGrid - hGrig * i
+         gr.DrawLine(Pens.Blue, leftGrid, yRiga, leftGrid + widthGrid, yRiga)
+         gr.DrawString((1000 * i * maxMa / 5).ToString("0"), fnt, Brushes.Black, leftGrid, yRiga - fnt.Height / 2, strFormat)
       Next
-      gr.DrawString((1000 * maxMa).ToString("0"), fff, Brushes.Black, leftGrid, topGrid - fff.Height / 2, strFormat)
+      gr.DrawString((1000 * maxMa).ToString("0"), fnt, Brushes.Black, leftGrid, topGrid - fnt.Height / 2, strFormat)
 
 
       strFormat.Alignment = StringAlignment.Center
@@ -467,46 +465,46 @@ Module modGraf
          End If
          ' Labels run from month 10 at i = 0 (mese(10)) round to month 9 at the right edge,
          ' matching Ma(1)…Ma(12).
-         gr.DrawString(anitUtil.mese(IIf(i < 3, i + 10, i - 2)).Substring(0, 3), fff, Brushes.Black, xP0Orig, topGrid + heightGrid, strFormat)
+         gr.DrawString(anitUtil.mese(IIf(i < 3, i + 10, i - 2)).Substring(0, 3), fnt, Brushes.Black, xP0Orig, topGrid + heightGrid, strFormat)
      Next
 
       Dim xP0, yP0, xP1, yP1 As Integer
       strFormat.Alignment = StringAlignment.Near
-      Dim conty As Integer = 0
+      Dim nCurva As Integer = 0
       For i As Integer = 1 To vap.interfacce.Count
          penna.Width = 2
          Dim inter As clsInterfaccia = vap.interfacce(i - 1)
          If inter.bCond Then
 
-            conty += 1
-            Dim jj As Integer = 0
-            Dim jjj As Integer = 0
-            Dim iTT As Integer = 0
-            ' The colour comes from the bits of conty: 1 blue, 2 green, 3 cyan, 4 red, 5 magenta,
+            nCurva += 1
+            Dim bitR As Integer = 0
+            Dim bitG As Integer = 0
+            Dim bitB As Integer = 0
+            ' The colour comes from the bits of nCurva: 1 blue, 2 green, 3 cyan, 4 red, 5 magenta,
             ' 6 yellow. From 7 on all channels stay 0, giving black.
-            If conty < 7 Then
-               jj = conty \ 4
-               Dim resto As Integer = conty - 4 * jj
-               jjj = resto \ 2
-               iTT = resto - 2 * jjj
+            If nCurva < 7 Then
+               bitR = nCurva \ 4
+               Dim resto As Integer = nCurva - 4 * bitR
+               bitG = resto \ 2
+               bitB = resto - 2 * bitG
             End If
             ' Legend entries stack one font height plus 4 px apart, right of the chart.
-            posY += fff.Height + 4
+            posY += fnt.Height + 4
 
             xP0 = leftGrid
             yP0 = topGrid + heightGrid - inter.Ma(1) * heightGrid / maxMa
-            penna.Color = Color.FromArgb(jj * 255, jjj * 255, iTT * 255)
+            penna.Color = Color.FromArgb(bitR * 255, bitG * 255, bitB * 255)
 
             bf.Dispose()
             bf = New SolidBrush(penna.Color)
             ' The first interface is the outer surface and the last the inner; the others are
             ' numbered i - 1, as in grafInterf.
             If i = 1 Then
-               gr.DrawString("Superficie esterna", fff, bf, leftGrid + widthGrid + 61, posY - fff.GetHeight / 2, strFormat)
+               gr.DrawString("Superficie esterna", fnt, bf, leftGrid + widthGrid + 61, posY - fnt.GetHeight / 2, strFormat)
             ElseIf i = vap.interfacce.Count Then
-               gr.DrawString("Superficie interna", fff, bf, leftGrid + widthGrid + 61, posY - fff.GetHeight / 2, strFormat)
+               gr.DrawString("Superficie interna", fnt, bf, leftGrid + widthGrid + 61, posY - fnt.GetHeight / 2, strFormat)
             Else
-               gr.DrawString("Interfaccia " & i - 1, fff, bf, leftGrid + widthGrid + 61, posY - fff.GetHeight / 2, strFormat)
+               gr.DrawString("Interfaccia " & i - 1, fnt, bf, leftGrid + widthGrid + 61, posY - fnt.GetHeight / 2, strFormat)
             End If
             gr.DrawLine(penna, leftGrid + widthGrid + 30, posY, leftGrid + widthGrid + 60, posY)
             For j As Integer = 2 To 12
@@ -535,7 +533,7 @@ Module modGraf
          gr.Flush()
          gr.Dispose()
          penna.Dispose()
-         fff.Dispose()
+         fnt.Dispose()
          bf.Dispose()
 
    End Sub
@@ -548,7 +546,7 @@ Module modGraf
 
 		Dim L, H As Integer
       Dim tempMassima As Integer
-      Dim sizePeriod, stepperiodH, stepperiodD As Single
+      Dim pixPerGrado, stepperiodH, stepperiodD As Single
 		Dim img As Bitmap
 
       Dim margine As Integer
@@ -576,8 +574,7 @@ Module modGraf
       Dim pennaR = New Pen(Color.Red, 2)
       Dim pennaG = New Pen(Color.Green, 2)
 
-      Dim sizeFont As Single = 7.5
-      Dim fff As New Font("MS Sans Serif", 8.25, FontStyle.Regular)
+      Dim fnt As New Font("MS Sans Serif", 8.25, FontStyle.Regular)
 
       margine = 30
       ' The scale top is the smallest multiple of 10 above te(1)…te(24). If none is positive it
@@ -595,12 +592,12 @@ Module modGraf
          pennaR.Dispose()
          pennaG.Dispose()
          bf.Dispose()
-         fff.Dispose()
+         fnt.Dispose()
          Exit Sub
       End If
 
       ' Pixels per degree: H 300 with margins of 30 and a top of 30 °C gives 8 px/°C.
-      sizePeriod = (H - 2 * margine) / tempMassima
+      pixPerGrado = (H - 2 * margine) / tempMassima
 
       gr.FillRectangle(bf, 0, 0, L, H)
       gr.FillRectangle(Brushes.White, margine, margine, L - 2 * margine, H - 2 * margine)
@@ -609,7 +606,7 @@ Module modGraf
       stepperiodH = (H - 2 * margine) / 5
       For i As Integer = 1 To 4            'scrivo le temperature
          gr.DrawLine(Pens.Blue, margine, margine + i * stepperiodH, L - margine, margine + i * stepperiodH)
-         gr.DrawString(i * tempMassima / 5 & "°C", fff, Brushes.Black, 0, H - margine - stepperiodH * i - 4)
+         gr.DrawString(i * tempMassima / 5 & "°C", fnt, Brushes.Black, 0, H - margine - stepperiodH * i - 4)
       Next
 
       'righe verticali
@@ -617,7 +614,7 @@ Module modGraf
       ' Six columns of 4 hours each.
       For i As Integer = 1 To 5
          gr.DrawLine(Pens.Blue, margine + i * stepperiodD, margine, margine + i * stepperiodD, H - margine)
-         gr.DrawString(i * 4 & "h", fff, Brushes.Black, margine + i * stepperiodD - 10, H - 25)
+         gr.DrawString(i * 4 & "h", fnt, Brushes.Black, margine + i * stepperiodD - 10, H - 25)
       Next
 
       gr.DrawRectangle(Pens.Black, margine, margine, L - 2 * margine, H - 2 * margine)
@@ -628,22 +625,22 @@ Module modGraf
 
       Dim x0, y0, y0E, y0Int, x1, y1, y1E, y1Int, delta As Single
       x0 = margine
-      y0E = (H - margine) - sizePeriod * modPan.prog.clima.tempOraEst(0)
-      y0 = (H - margine) - sizePeriod * te(0)
-      y0Int = (H - margine) - sizePeriod * te.TsupInt(0)
+      y0E = (H - margine) - pixPerGrado * modPan.prog.clima.tempOraEst(0)
+      y0 = (H - margine) - pixPerGrado * te(0)
+      y0Int = (H - margine) - pixPerGrado * te.TsupInt(0)
       ' Each y is the previous y minus the scaled change, which equals mapping that hour's value
       ' directly.
       For i As Integer = 1 To 24
          x1 = x0 + stepperiodD
-         delta = sizePeriod * (modPan.prog.clima.tempOraEst(i) - modPan.prog.clima.tempOraEst(i - 1))
+         delta = pixPerGrado * (modPan.prog.clima.tempOraEst(i) - modPan.prog.clima.tempOraEst(i - 1))
          y1E = y0E - delta
          gr.DrawLine(penna, x0, y0E, x1, y1E) 'temp est
 
-         delta = sizePeriod * (te(i) - te((i - 1)))
+         delta = pixPerGrado * (te(i) - te((i - 1)))
          y1 = y0 - delta
          gr.DrawLine(pennaR, x0, y0, x1, y1)  'temp locale
 
-         delta = sizePeriod * (te.TsupInt(i) - te.TsupInt((i - 1)))
+         delta = pixPerGrado * (te.TsupInt(i) - te.TsupInt((i - 1)))
          y1Int = y0Int - delta
          gr.DrawLine(pennaG, x0, y0Int, x1, y1Int)  'temp dello glaser
 
@@ -669,7 +666,7 @@ Module modGraf
       pennaR.Dispose()
       pennaG.Dispose()
       bf.Dispose()
-      fff.Dispose()
+      fnt.Dispose()
 
    End Sub
 End Module
