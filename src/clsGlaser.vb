@@ -62,20 +62,19 @@ Class clsGlaser
         Dim mat As clsMateriale
         Dim nrDiv As Integer
         Dim i As Integer
-        Dim j As Integer = 1
         Dim jj As Integer
         interfacce.Clear()
 
         Interf = New clsInterfaccia
-        Dim RSupInt As Double = mParete.Rse 'resistenza della superficie interna
+        Dim RSupEst As Double = mParete.Rse 'resistenza della superficie esterna
 
         ' Layers with index up to bVent are skipped, and then the first interface takes Rsi
         ' instead of Rse.
         If mParete.bVent > 0 Then
-            RSupInt = mParete.Rsi
+            RSupEst = mParete.Rsi
         End If
 
-        Interf.Res = RSupInt
+        Interf.Res = RSupEst
         Interf.Sd = 0
         Interf.spess = 0
         interfacce.Add(Interf)
@@ -108,7 +107,6 @@ Class clsGlaser
                         Interf.Sd = mat.spEq / nrDiv
                     End If
                     interfacce.Add(Interf)
-                    j = j + 1
                 Next
             End If
         Next
@@ -136,7 +134,6 @@ Class clsGlaser
                         Interf.Sd = 0.5 * mat.spEq / nrDiv
                     End If
                     interfacce.Add(Interf)
-                    j = j + 1
                 Next
 
                 Interf = New clsInterfaccia
@@ -153,7 +150,6 @@ Class clsGlaser
                 Interf.Ma(0) = 1
                 Interf.pCond = 1
                 interfacce.Add(Interf)
-                j = j + 1
 
                 For i = 1 To nrDiv
                     Interf = New clsInterfaccia
@@ -167,7 +163,6 @@ Class clsGlaser
                         Interf.Sd = 0.5 * mat.spEq / nrDiv
                     End If
                     interfacce.Add(Interf)
-                    j = j + 1
                 Next
             End If
         End If
@@ -192,14 +187,13 @@ Class clsGlaser
                         Interf.Sd = mat.spEq / nrDiv
                     End If
                     interfacce.Add(Interf)
-                    j = j + 1
                 Next
             End If
         Next
     End Sub
     Private Sub calcCondMese(ByVal Index As Integer)
         'calcolo del tempo di asciugamento
-        Dim i, j, MesePrec, nDiv, Imin As Integer
+        Dim i, j, meseCal, nDiv, Imin As Integer
         Dim Pmin, Pmed As Double
         Dim tipoCond As Byte
         Dim D1, D2, sd1, sd2, Gc As Double
@@ -209,29 +203,29 @@ Class clsGlaser
         ' the climate data: 1 becomes 10, 3 becomes 12, 4 becomes 1 and 12 becomes 9. Each run
         ' year therefore goes from October to September. Ma and Gc stay indexed by Index, so
         ' Index must be 1 to 120.
-        MesePrec = Index Mod 12
-        If MesePrec > 3 Then
-            MesePrec = MesePrec - 3
+        meseCal = Index Mod 12
+        If meseCal > 3 Then
+            meseCal = meseCal - 3
         Else
-            MesePrec = MesePrec + 9
+            meseCal = meseCal + 9
         End If
 
         inter = interfacce(0) 'le pressioni non si calcolano (gettano numeri senza senso)
 
-        inter.Temp(MesePrec) = parete.condSup.Te(MesePrec)
-        If mParete.bSupE <> 2 Then
+        inter.Temp(meseCal) = parete.condSup.Te(meseCal)
+        If mParete.bSupE <> SupEsposta.Controterra Then
             ' Temperature rises from the outer air by each resistance times the steady heat
             ' flux (Ti - Te)*U. For example Te 0, Ti 20 and U 0.5 give a flux of 10, so Res
             ' 0.04 adds 0.4 degrees. With bSupE = 2 the first interface sits at Te.
-            inter.Temp(MesePrec) += interfacce(0).Res * (parete.condSup.Ti(MesePrec) - parete.condSup.Te(MesePrec)) * parete.U
+            inter.Temp(meseCal) += interfacce(0).Res * (parete.condSup.Ti(meseCal) - parete.condSup.Te(meseCal)) * parete.U
         End If
-        inter.PressS(MesePrec) = pressSat(inter.Temp(MesePrec))
-        inter.Press(MesePrec) = parete.condSup.Pe(MesePrec)
+        inter.PressS(meseCal) = pressSat(inter.Temp(meseCal))
+        inter.Press(meseCal) = parete.condSup.Pe(meseCal)
 
         For i = 2 To interfacce.Count
             inter = interfacce.Item(i - 1)
-            inter.Temp(MesePrec) = interfacce.Item(i - 2).Temp(MesePrec) + interfacce.Item(i - 1).Res * (parete.condSup.Ti(MesePrec) - parete.condSup.Te(MesePrec)) * parete.U
-            inter.PressS(MesePrec) = pressSat(inter.Temp(MesePrec))
+            inter.Temp(meseCal) = interfacce.Item(i - 2).Temp(meseCal) + interfacce.Item(i - 1).Res * (parete.condSup.Ti(meseCal) - parete.condSup.Te(meseCal)) * parete.U
+            inter.PressS(meseCal) = pressSat(inter.Temp(meseCal))
         Next
 
         ' This draws the vapour pressure line from the outer side inward. From interface i it
@@ -251,7 +245,7 @@ Class clsGlaser
 
             ' Sums of Sd are used as divisors and must be nonzero. Interface 0 has Sd 0 but is
             ' never summed, since the sums start at i of 1 or more.
-            Pmin = (parete.condSup.Pi(MesePrec) - inter.Press(MesePrec)) / sd2
+            Pmin = (parete.condSup.Pi(meseCal) - inter.Press(meseCal)) / sd2
             Imin = interfacce.Count
 
             ' The scan stops at the first interface already marked pCond = 1, and the check
@@ -266,7 +260,7 @@ Class clsGlaser
                     sd2 += interfacce.Item(j).Sd
                 Next
 
-                Pmed = (interfacce.Item(nDiv - 1).PressS(MesePrec) - inter.Press(MesePrec)) / sd2
+                Pmed = (interfacce.Item(nDiv - 1).PressS(meseCal) - inter.Press(meseCal)) / sd2
                 If Pmed < Pmin Then
                     Pmin = Pmed
                     Imin = nDiv
@@ -281,9 +275,9 @@ Class clsGlaser
             End If
 
             If Imin = interfacce.Count Then
-                D1 = parete.condSup.Pi(MesePrec)
+                D1 = parete.condSup.Pi(meseCal)
             Else
-                D1 = interfacce.Item(Imin - 1).PressS(MesePrec)
+                D1 = interfacce.Item(Imin - 1).PressS(meseCal)
             End If
 
             sd2 = 0
@@ -291,7 +285,7 @@ Class clsGlaser
                 sd2 = sd2 + interfacce.Item(j).Sd
             Next
 
-            Pmin = (D1 - inter.Press(MesePrec)) / sd2
+            Pmin = (D1 - inter.Press(meseCal)) / sd2
 
             For j = i + 1 To Imin
                 sd2 = 0
@@ -301,7 +295,7 @@ Class clsGlaser
 
                 ' Pressures between i and Imin are interpolated linearly in cumulative Sd; the
                 ' outer loop then restarts from Imin.
-                interfacce.Item(j - 1).Press(MesePrec) = inter.Press(MesePrec) + Pmin * sd2
+                interfacce.Item(j - 1).Press(meseCal) = inter.Press(meseCal) + Pmin * sd2
             Next
             i = Imin
         Loop
@@ -310,10 +304,10 @@ Class clsGlaser
             inter = interfacce.Item(i - 1)
             ' Clipping to saturation marks the interface wet. This class clears pCond later
             ' but never clears bCond.
-            If inter.Press(MesePrec) >= inter.PressS(MesePrec) Then
+            If inter.Press(meseCal) >= inter.PressS(meseCal) Then
                 inter.pCond = 1
                 inter.bCond = True
-                inter.Press(MesePrec) = inter.PressS(MesePrec)
+                inter.Press(meseCal) = inter.PressS(meseCal)
             End If
         Next
 
@@ -358,7 +352,7 @@ Class clsGlaser
                 ' sd1 minus the outflow to the outer side over sd2, scaled by deltaAria and by
                 ' the seconds in the month. A positive value adds water and a negative one
                 ' removes it.
-                Gc = deltaAria * ((interfacce.Item(D2 - 1).Press(MesePrec) - inter.Press(MesePrec)) / sd1 - (inter.Press(MesePrec) - interfacce.Item(D1 - 1).Press(MesePrec)) / sd2) * 86400 * giorniMese(MesePrec)
+                Gc = deltaAria * ((interfacce.Item(D2 - 1).Press(meseCal) - inter.Press(meseCal)) / sd1 - (inter.Press(meseCal) - interfacce.Item(D1 - 1).Press(meseCal)) / sd2) * 86400 * giorniMese(meseCal)
 
                 inter.Gc(Index) = Gc
                 inter.Ma(Index) = inter.Ma(Index - 1) + inter.Gc(Index)
@@ -370,7 +364,7 @@ Class clsGlaser
                         ' month left after drying. Example: Ma before 0.3, Gc -0.6 and 30 days
                         ' give Ma -0.3 and t1 = 30 * -0.3 / -0.6 = 15. Gc = 0 is handled apart
                         ' to avoid dividing by zero. t1 is a Byte, so the result is rounded.
-                        inter.t1 = giorniMese(MesePrec) * inter.Ma(Index) / inter.Gc(Index)
+                        inter.t1 = giorniMese(meseCal) * inter.Ma(Index) / inter.Gc(Index)
                     End If
                     ' Clearing pCond lets next month's pressure line pass freely through this
                     ' interface.
@@ -463,25 +457,25 @@ Class clsGlaser
     ''' <remarks></remarks>
     Public Sub calcCond()
         Dim inter As clsInterfaccia
-        Dim m1 As Byte
+        Dim muVar As Byte
         Dim SdPrec(), SdVar() As Double
         Dim D1 As Double
         Dim i, j As Integer
-        Dim Ii As Double
-        Dim Mese, inters As Integer
+        Dim urPerc As Double
+        Dim Mese, meseCal As Integer
 
         initInterf()
 
-        m1 = 0
+        muVar = 0
         For Each inter In interfacce
             ' A single moisture-dependent sublayer is enough to require the iteration.
             If inter.bMuVar = 1 Then 'se ho un materiale che ha mu dipendente dall'umidità
-                m1 = 1
+                muVar = 1
                 Exit For
             End If
         Next
 
-        If m1 = 1 Then
+        If muVar = 1 Then
             ReDim SdPrec(interfacce.Count - 1)
             ReDim SdVar(interfacce.Count - 1)
             'ricava Sd dalle interfacce
@@ -492,12 +486,12 @@ Class clsGlaser
 
             For Mese = 1 To 12
 
-                If Mese <= 3 Then inters = Mese + 9 Else inters = Mese - 3
+                If Mese <= 3 Then meseCal = Mese + 9 Else meseCal = Mese - 3
                 D1 = 1
 
                 ' For each month, this repeats the month calculation and resets Sd from the
                 ' saturation percentage until the summed Sd change is 0.01 or less; there is
-                ' no pass limit. D1 = 1 forces a first pass. inters is the calendar month that
+                ' no pass limit. D1 = 1 forces a first pass. meseCal is the calendar month that
                 ' calcCondMese writes for Mese.
                 Do While D1 > 0.01
                     calcCondMese(Mese)
@@ -506,9 +500,9 @@ Class clsGlaser
                         'calcola Sd corrente
                         SdVar(i) = interfacce.Item(i).Sd
                         If interfacce.Item(i).bMuVar = 1 Then 'se ho un materiale che ha mu dipendente dall'umidità
-                            Ii = 100 * interfacce.Item(i).Press(inters) / interfacce.Item(i).PressS(inters) 'percentuale di saturazione
+                            urPerc = 100 * interfacce.Item(i).Press(meseCal) / interfacce.Item(i).PressS(meseCal) 'percentuale di saturazione
                             ' A sublayer takes its share of the layer's Sd, in proportion to its thickness.
-                            SdVar(i) = parete.materiali.Item(interfacce.Item(i).indMat - 1).SdVar(Ii) * interfacce.Item(i).spess / parete.materiali.Item(interfacce.Item(i).indMat - 1).spess
+                            SdVar(i) = parete.materiali.Item(interfacce.Item(i).indMat - 1).SdVar(urPerc) * interfacce.Item(i).spess / parete.materiali.Item(interfacce.Item(i).indMat - 1).spess
                             interfacce.Item(i).Sd = SdVar(i)
                         End If
                     Next
@@ -687,7 +681,7 @@ Public Class clsTempEst
     End Property
 
     Private Sub calcTE()
-        Dim mor, ora, ap1 As Integer
+        Dim mor, ora, sfasOre As Integer
         Dim Tma As Double = 0
         'calcola le temperature esterne e applica l'effetto 
         'della radiazione solare per il corrispondente orientamento
@@ -705,14 +699,14 @@ Public Class clsTempEst
         ' phiEst is rounded to whole hours, with halves going up. It must round to 0 to 24, or
         ' the shifted hour leaves 1 to 24. Example: 8.6 becomes 9, so hour 3 reads outer hour
         ' 18.
-        ap1 = Fix(mParete.phiEst)
+        sfasOre = Fix(mParete.phiEst)
 
-        If mParete.phiEst - ap1 >= 0.5 Then
-            ap1 = ap1 + 1
+        If mParete.phiEst - sfasOre >= 0.5 Then
+            sfasOre = sfasOre + 1
         End If
 
         For mor = 1 To 24
-            ora = mor - ap1
+            ora = mor - sfasOre
             If ora < 1 Then
                 ora = ora + 24
             End If
