@@ -1,5 +1,5 @@
 ''' <summary>
-''' Entry routine of the program; the giorni argument is not read in the code shown.
+''' Entry routine of the program; the giorni argument is not read.
 ''' </summary>
 Module modCom
    Public Sub avviaSoftware(ByVal giorni As Integer)

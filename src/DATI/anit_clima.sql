@@ -1,6 +1,6 @@
 -- Climate part of the application database DATI/anit.db (read by clsClima and frmClima).
 -- Six provinces in different climate zones (BZ, MI, BO, RM, PA, and TN beside BZ), two municipalities each.
--- Sources, from memory (check them against the published tables before you rely on them):
+-- Sources, approximate (check them against the published tables before you rely on them):
 --   degree days and zones: DPR 412/93, Allegato A (the capitals are the published values; the
 --     other municipalities are approximate);
 --   design temperature: DPR 1052/77 / UNI 5364;

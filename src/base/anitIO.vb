@@ -14,8 +14,6 @@ Public Module anitIO
     Public Sub chiudiConnServer()
     End Sub
 
-    ' --- Catalogue readers: apriMateriale and apriParete go here. ---
-
     ''' <summary>
     ''' Reads material ID of category cat from the catalogue of source norma (the Tag of frmParete's
     ''' source button) and, when azienda is not empty, of that supplier. Same array convention as
