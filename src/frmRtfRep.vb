@@ -196,31 +196,31 @@ Public Class frmRtfRep
         sec.AddParagraph("Progetto: " & prog.descr, "Heading1")
         ' --- porto a capo 
         sec.AddParagraph("")
-        Dim qta As Row
+        Dim rig As Row
         Dim tabella As Table = sec.AddTable
         tabella.AddColumn("4cm")
         tabella.AddColumn("12cm")
         tabella.Columns(0).Format.Font.Bold = True
         With prog.anagr
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph("Committente")
-            qta.Cells(1).AddParagraph(.committente)
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph("Indirizzo")
-            qta.Cells(1).AddParagraph(.indirizzo)
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph("Telefono")
-            qta.Cells(1).AddParagraph(.telefono)
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph("E-mail")
-            qta.Cells(1).AddParagraph(.email)
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph("Calcolo eseguito da")
-            qta.Cells(1).AddParagraph(.esecutore)
-            qta = tabella.AddRow
-            qta.VerticalAlignment = VerticalAlignment.Top
-            qta.Cells(0).AddParagraph("Commento")
-            qta.Cells(1).AddParagraph(.commento)
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph("Committente")
+            rig.Cells(1).AddParagraph(.committente)
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph("Indirizzo")
+            rig.Cells(1).AddParagraph(.indirizzo)
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph("Telefono")
+            rig.Cells(1).AddParagraph(.telefono)
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph("E-mail")
+            rig.Cells(1).AddParagraph(.email)
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph("Calcolo eseguito da")
+            rig.Cells(1).AddParagraph(.esecutore)
+            rig = tabella.AddRow
+            rig.VerticalAlignment = VerticalAlignment.Top
+            rig.Cells(0).AddParagraph("Commento")
+            rig.Cells(1).AddParagraph(.commento)
         End With
         ' --- aggiungo una linea vuota
         sec.AddParagraph("")
@@ -238,7 +238,7 @@ Public Class frmRtfRep
     Private Sub scriviTabPareti(ByRef sec As Section)
         ' --- aggiungo una linea vuota
         sec.AddParagraph("")
-        Dim qta As Row
+        Dim rig As Row
         Dim ind As Integer, i As Integer
         Dim tabella As Table = sec.AddTable
         tabella.Borders.Width = 1
@@ -262,39 +262,39 @@ Public Class frmRtfRep
         tabella.Columns(6).Borders.Right.Width = 0
         tabella.Columns(7).Borders.Left.Width = 0
 
-        qta = tabella.AddRow
-        qta.Shading.Color = Colors.LightGray
-        qta.Format.Alignment = ParagraphAlignment.Left
-        qta.VerticalAlignment = VerticalAlignment.Center
-        qta.Cells(1).AddParagraph("Descrizione")
-        qta.Cells(2).AddParagraph("Trasmittanza stazionaria [W/m²K]")
-        qta.Cells(3).AddParagraph("Trasmittanza periodica [W/m²K]")
-        qta.Cells(6).MergeRight = 1
-        qta.Cells(6).AddParagraph("Rischio condensa interstiziale")
-        qta.Cells(4).MergeRight = 1
-        qta.Cells(4).AddParagraph("Rischio muffa superficiale")
+        rig = tabella.AddRow
+        rig.Shading.Color = Colors.LightGray
+        rig.Format.Alignment = ParagraphAlignment.Left
+        rig.VerticalAlignment = VerticalAlignment.Center
+        rig.Cells(1).AddParagraph("Descrizione")
+        rig.Cells(2).AddParagraph("Trasmittanza stazionaria [W/m²K]")
+        rig.Cells(3).AddParagraph("Trasmittanza periodica [W/m²K]")
+        rig.Cells(6).MergeRight = 1
+        rig.Cells(6).AddParagraph("Rischio condensa interstiziale")
+        rig.Cells(4).MergeRight = 1
+        rig.Cells(4).AddParagraph("Rischio muffa superficiale")
 
         ind = 0
         For Each par In prog.pareti
             ind += 1
-            qta = tabella.AddRow
-            qta.VerticalAlignment = VerticalAlignment.Center
-            qta.Cells(0).AddParagraph(ind.ToString)
+            rig = tabella.AddRow
+            rig.VerticalAlignment = VerticalAlignment.Center
+            rig.Cells(0).AddParagraph(ind.ToString)
             With par
-                qta.Cells(1).AddParagraph(.descr)
-                qta.Cells(2).AddParagraph(.U.ToString("0.000"))
-                qta.Cells(3).AddParagraph(.Yie.ToString("0.000"))
+                rig.Cells(1).AddParagraph(.descr)
+                rig.Cells(2).AddParagraph(.U.ToString("0.000"))
+                rig.Cells(3).AddParagraph(.Yie.ToString("0.000"))
                 ' An unset bCond shows the passed icon. For mould, bMuffaSup = 0 passes and any
                 ' other value fails.
                 If Not .bCond Then
-                    qta.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
+                    rig.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
                 Else
-                    qta.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
+                    rig.Cells(7).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
                 End If
                 If .bMuffaSup = 0 Then
-                    qta.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
+                    rig.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\verif.jpg")
                 Else
-                    qta.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
+                    rig.Cells(5).AddImage(anitIO.percorsoAppl & "\Resources\Nverif.jpg")
                 End If
             End With
         Next
@@ -371,12 +371,11 @@ Public Class frmRtfRep
 
     Private Sub scriviParete(ByRef sec As Section, ByRef parete As clsParete, ByVal ind As Integer)
         ' --- Descrizione parete
-        Dim par As Paragraph
         ' ind = 0 marks a single-wall report and leaves the number out of the title.
         If ind > 0 Then
-            par = sec.AddParagraph("Struttura " & ind & ": " & parete.descr, "Heading1")
+            sec.AddParagraph("Struttura " & ind & ": " & parete.descr, "Heading1")
         Else
-            par = sec.AddParagraph("Struttura: " & parete.descr, "Heading1")
+            sec.AddParagraph("Struttura: " & parete.descr, "Heading1")
         End If
 
         ' --- stratigrafia
@@ -556,18 +555,18 @@ Public Class frmRtfRep
                 Next
             Next mese
             If bAsciug = 1 Then
-                Dim nrMesiAsc As Integer
+                Dim nrAnniAsc As Integer
                 ' nrMesi = 0 is reported by scriviAsciug as more than 10 years, so 10 yearly rows
                 ' are assumed. Otherwise only whole years count: nrMesi = 30 gives 2.
                 If VAP.nrMesi = 0 Then
-                    nrMesiAsc = 10
+                    nrAnniAsc = 10
                 Else
-                    nrMesiAsc = Fix(VAP.nrMesi / 12)
+                    nrAnniAsc = Fix(VAP.nrMesi / 12)
                 End If
                 ' Each further year gets one row, starting at year 2 because the 12 monthly rows
                 ' cover year 1. The value read is month mese * 12, the last month of that year,
                 ' which the label calls September. Fewer than 24 months adds no row.
-                For mese = 2 To nrMesiAsc
+                For mese = 2 To nrAnniAsc
                     rig = tab.AddRow
                     cel = rig.Cells(0)
                     cel.Shading.Color = Colors.LightGray
@@ -833,7 +832,7 @@ Public Class frmRtfRep
     End Sub
     Private Sub scriviCondSup(ByRef sezione As Section, ByRef par As clsParete)
         Dim tabella As Table
-        Dim qta As Row
+        Dim rig As Row
         Dim i As Integer
         sezione.AddParagraph("Verifica del rischio di formazione di muffe superficiali", "Heading2")
         sezione.AddParagraph()
@@ -847,70 +846,70 @@ Public Class frmRtfRep
         For i = 1 To 4
             tabella.AddColumn("2.5cm")
         Next i
-        qta = tabella.AddRow
-        qta.Shading.Color = Colors.LightGray
-        qta.Format.Alignment = ParagraphAlignment.Center
-        qta.Cells(1).MergeRight = 1
-        qta.Cells(1).AddParagraph("Rischio condensa")
-        qta.Cells(3).MergeRight = 1
-        qta.Cells(3).AddParagraph("Rischio formazione muffe")
-        qta = tabella.AddRow
-        qta.Shading.Color = Colors.LightGray
-        qta.VerticalAlignment = VerticalAlignment.Center
-        qta.Cells(0).AddParagraph("Mese")
-        qta.Cells(1).AddParagraph("Temperatura minima superficiale [°C]")
-        qta.Cells(2).AddParagraph("Fattore di temperatura")
-        qta.Cells(3).AddParagraph("Temperatura minima superficiale [°C]")
-        qta.Cells(4).AddParagraph("Fattore di temperatura")
+        rig = tabella.AddRow
+        rig.Shading.Color = Colors.LightGray
+        rig.Format.Alignment = ParagraphAlignment.Center
+        rig.Cells(1).MergeRight = 1
+        rig.Cells(1).AddParagraph("Rischio condensa")
+        rig.Cells(3).MergeRight = 1
+        rig.Cells(3).AddParagraph("Rischio formazione muffe")
+        rig = tabella.AddRow
+        rig.Shading.Color = Colors.LightGray
+        rig.VerticalAlignment = VerticalAlignment.Center
+        rig.Cells(0).AddParagraph("Mese")
+        rig.Cells(1).AddParagraph("Temperatura minima superficiale [°C]")
+        rig.Cells(2).AddParagraph("Fattore di temperatura")
+        rig.Cells(3).AddParagraph("Temperatura minima superficiale [°C]")
+        rig.Cells(4).AddParagraph("Fattore di temperatura")
         ' Only heating months (risc > 0) get a row, taken from October to December and then
         ' January to April. May to September are never listed.
         For i = 1 To 3
             If prog.clima.risc(i + 9) > 0 Then
-                qta = tabella.AddRow
-                qta.Cells(0).Shading.Color = Colors.LightGray
+                rig = tabella.AddRow
+                rig.Cells(0).Shading.Color = Colors.LightGray
                 ' The critical month of each column is highlighted: IndMese100 for condensation
                 ' and IndMese80 for mould.
                 If i + 9 = par.condSup.IndMese100 Then
-                    qta.Cells(1).Shading.Color = Colors.LightYellow
-                    qta.Cells(2).Shading.Color = Colors.LightYellow
+                    rig.Cells(1).Shading.Color = Colors.LightYellow
+                    rig.Cells(2).Shading.Color = Colors.LightYellow
                 End If
                 If i + 9 = par.condSup.IndMese80 Then
-                    qta.Cells(3).Shading.Color = Colors.LightYellow
-                    qta.Cells(4).Shading.Color = Colors.LightYellow
+                    rig.Cells(3).Shading.Color = Colors.LightYellow
+                    rig.Cells(4).Shading.Color = Colors.LightYellow
                 End If
-                qta.Cells(0).AddParagraph(anitUtil.mese(i + 9))
-                qta.Cells(1).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(1).AddParagraph(par.condSup.TsupMin100(i + 9).ToString("0.0"))
-                qta.Cells(2).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(2).AddParagraph(par.condSup.FattTemp100(i + 9).ToString("0.000"))
-                qta.Cells(3).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(3).AddParagraph(par.condSup.TsupMin80(i + 9).ToString("0.0"))
-                qta.Cells(4).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(4).AddParagraph(par.condSup.FattTemp80(i + 9).ToString("0.000"))
+                rig.Cells(0).AddParagraph(anitUtil.mese(i + 9))
+                rig.Cells(1).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(1).AddParagraph(par.condSup.TsupMin100(i + 9).ToString("0.0"))
+                rig.Cells(2).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(2).AddParagraph(par.condSup.FattTemp100(i + 9).ToString("0.000"))
+                rig.Cells(3).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(3).AddParagraph(par.condSup.TsupMin80(i + 9).ToString("0.0"))
+                rig.Cells(4).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(4).AddParagraph(par.condSup.FattTemp80(i + 9).ToString("0.000"))
             End If
         Next i
         For i = 4 To 7
             If prog.clima.risc(i - 3) > 0 Then
-                qta = tabella.AddRow
-                qta.Cells(0).Shading.Color = Colors.LightGray
+                rig = tabella.AddRow
+                rig.Cells(0).Shading.Color = Colors.LightGray
                 If i - 3 = par.condSup.IndMese100 Then
-                    qta.Cells(1).Shading.Color = Colors.LightYellow
-                    qta.Cells(2).Shading.Color = Colors.LightYellow
+                    rig.Cells(1).Shading.Color = Colors.LightYellow
+                    rig.Cells(2).Shading.Color = Colors.LightYellow
                 End If
                 If i - 3 = par.condSup.IndMese80 Then
-                    qta.Cells(3).Shading.Color = Colors.LightYellow
-                    qta.Cells(4).Shading.Color = Colors.LightYellow
+                    rig.Cells(3).Shading.Color = Colors.LightYellow
+                    rig.Cells(4).Shading.Color = Colors.LightYellow
                 End If
 
-                qta.Cells(0).AddParagraph(anitUtil.mese(i - 3))
-                qta.Cells(1).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(1).AddParagraph(par.condSup.TsupMin100(i - 3).ToString("0.0"))
-                qta.Cells(2).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(2).AddParagraph(par.condSup.FattTemp100(i - 3).ToString("0.000"))
-                qta.Cells(3).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(3).AddParagraph(par.condSup.TsupMin80(i - 3).ToString("0.0"))
-                qta.Cells(4).Format.Alignment = ParagraphAlignment.Right
-                qta.Cells(4).AddParagraph(par.condSup.FattTemp80(i - 3).ToString("0.000"))
+                rig.Cells(0).AddParagraph(anitUtil.mese(i - 3))
+                rig.Cells(1).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(1).AddParagraph(par.condSup.TsupMin100(i - 3).ToString("0.0"))
+                rig.Cells(2).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(2).AddParagraph(par.condSup.FattTemp100(i - 3).ToString("0.000"))
+                rig.Cells(3).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(3).AddParagraph(par.condSup.TsupMin80(i - 3).ToString("0.0"))
+                rig.Cells(4).Format.Alignment = ParagraphAlignment.Right
+                rig.Cells(4).AddParagraph(par.condSup.FattTemp80(i - 3).ToString("0.000"))
             End If
         Next i
 
@@ -922,68 +921,68 @@ Public Class frmRtfRep
         tabella.AddColumn("3.75cm")
 
         tabella.Columns(0).Format.Alignment = ParagraphAlignment.Left
-        qta = tabella.AddRow
-        qta.Format.Font.Bold = True
-        qta.Cells(1).AddParagraph("Rischio condensa")
-        qta.Cells(2).AddParagraph("Rischio formazione muffe")
-        qta = tabella.AddRow
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Mese critico")
+        rig = tabella.AddRow
+        rig.Format.Font.Bold = True
+        rig.Cells(1).AddParagraph("Rischio condensa")
+        rig.Cells(2).AddParagraph("Rischio formazione muffe")
+        rig = tabella.AddRow
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Mese critico")
         ' An index of 0 means no critical month, and the cell stays empty.
         If par.condSup.IndMese100 > 0 Then
-            qta.Cells(1).AddParagraph(anitUtil.mese(par.condSup.IndMese100))
+            rig.Cells(1).AddParagraph(anitUtil.mese(par.condSup.IndMese100))
         End If
         If par.condSup.IndMese80 > 0 Then
-            qta.Cells(2).AddParagraph(anitUtil.mese(par.condSup.IndMese80))
+            rig.Cells(2).AddParagraph(anitUtil.mese(par.condSup.IndMese80))
         End If
-        qta = tabella.AddRow
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Fattore di temperatura")
-        qta.Cells(1).AddParagraph(par.condSup.fRsiMax100.ToString("0.000"))
-        qta.Cells(2).AddParagraph(par.condSup.fRsiMax80.ToString("0.000"))
+        rig = tabella.AddRow
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Fattore di temperatura")
+        rig.Cells(1).AddParagraph(par.condSup.fRsiMax100.ToString("0.000"))
+        rig.Cells(2).AddParagraph(par.condSup.fRsiMax80.ToString("0.000"))
 
-        qta = tabella.AddRow
-        qta.VerticalAlignment = VerticalAlignment.Center
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Resistenza minima accettabile")
+        rig = tabella.AddRow
+        rig.VerticalAlignment = VerticalAlignment.Center
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Resistenza minima accettabile")
         ' A minimum resistance of zero or less prints "---" instead of a value.
         If par.condSup.ResMin100 > 0 Then
-            qta.Cells(1).AddParagraph(par.condSup.ResMin100.ToString("0.00") & " m²K/W")
+            rig.Cells(1).AddParagraph(par.condSup.ResMin100.ToString("0.00") & " m²K/W")
         Else
-            qta.Cells(1).AddParagraph("---")
+            rig.Cells(1).AddParagraph("---")
         End If
         If par.condSup.ResMin80 > 0 Then
-            qta.Cells(2).AddParagraph(par.condSup.ResMin80.ToString("0.00") & " m²K/W")
+            rig.Cells(2).AddParagraph(par.condSup.ResMin80.ToString("0.00") & " m²K/W")
         Else
-            qta.Cells(2).AddParagraph("---")
+            rig.Cells(2).AddParagraph("---")
         End If
 
-        qta = tabella.AddRow
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Resistenza dell'elemento")
-        qta.Cells(1).MergeRight = 1
-        qta.Cells(1).Format.Alignment = ParagraphAlignment.Center
-        qta.Cells(1).AddParagraph((1 / par.U).ToString("0.00") & " m²K/W")
-        qta = tabella.AddRow
-        qta.Cells(1).Format.Font.Bold = True
-        qta.Cells(2).Format.Font.Bold = True
+        rig = tabella.AddRow
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Resistenza dell'elemento")
+        rig.Cells(1).MergeRight = 1
+        rig.Cells(1).Format.Alignment = ParagraphAlignment.Center
+        rig.Cells(1).AddParagraph((1 / par.U).ToString("0.00") & " m²K/W")
+        rig = tabella.AddRow
+        rig.Cells(1).Format.Font.Bold = True
+        rig.Cells(2).Format.Font.Bold = True
         ' Only the mould column gets a verdict, the structure's own (clsCondSup.verifica): it fails
         ' when ResMin80 exceeds the element resistance 1 / U, is negative or is not a number.
         If par.bMuffaSup = 1 Then
-            qta.Cells(2).Format.Shading.Color = Colors.Red
-            qta.Cells(2).Format.Font.Color = Colors.White
-            qta.Cells(2).AddParagraph("Verifica non superata")
+            rig.Cells(2).Format.Shading.Color = Colors.Red
+            rig.Cells(2).Format.Font.Color = Colors.White
+            rig.Cells(2).AddParagraph("Verifica non superata")
         Else
-            qta.Cells(2).Format.Shading.Color = Colors.LightGreen
-            qta.Cells(2).AddParagraph("Verifica superata")
+            rig.Cells(2).Format.Shading.Color = Colors.LightGreen
+            rig.Cells(2).AddParagraph("Verifica superata")
         End If
     End Sub
 
     Private Sub scriviTempest(ByRef sezione As Section, ByRef te As clsTempEst, ByVal ind As Integer)
-        Dim parg As Paragraph, pathtmp As String
+        Dim pathtmp As String
         Dim row As Row
         Dim tabella As Table
-        parg = sezione.AddParagraph("Verifica inerziale", "Heading2")
+        sezione.AddParagraph("Verifica inerziale", "Heading2")
         sezione.AddParagraph()
         tabella = sezione.AddTable
         tabella.AddColumn("6cm")
@@ -1059,13 +1058,11 @@ Public Class frmRtfRep
 
     Private Sub scriviTrasm(ByRef sezione As Section, ByRef parete As clsParete)
         '--- parete invernale/estiva
-        Dim parg As Paragraph
         Dim tabella As Table
-        Dim qta As Row
+        Dim rig As Row
         Dim cel As Cell
-        Dim bord As Integer, bvif As Integer
 
-        parg = sezione.AddParagraph("Verifica trasmittanza", "Heading2")
+        sezione.AddParagraph("Verifica trasmittanza", "Heading2")
         sezione.AddParagraph()
 
         ' These calls fill Urif and Ulim for the climate zone, so they must run before the lookups
@@ -1077,32 +1074,32 @@ Public Class frmRtfRep
         tabella.AddColumn("3cm")
         tabella.AddColumn("10cm")
 
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.Format.Font.Bold = True
         cel.AddParagraph("Provincia")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
         cel.AddParagraph(prog.clima.prov)
         If prog.clima.comune <> "" Then
-            qta = tabella.AddRow
-            cel = qta.Cells(0)
+            rig = tabella.AddRow
+            cel = rig.Cells(0)
             cel.Format.Font.Bold = True
             cel.AddParagraph("Comune")
-            cel = qta.Cells(1)
+            cel = rig.Cells(1)
             cel.AddParagraph(prog.clima.comune)
         End If
 
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.Format.Font.Bold = True
         cel.AddParagraph("Gradi giorno")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
         cel.AddParagraph(prog.clima.GG.ToString)
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.Format.Font.Bold = True
         cel.AddParagraph("Zona")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
         cel.AddParagraph(prog.clima.zc)
 
         sezione.AddParagraph()
@@ -1111,16 +1108,16 @@ Public Class frmRtfRep
         tabella = sezione.AddTable
         tabella.AddColumn("5cm")
         tabella.AddColumn("5cm")
-        qta = tabella.AddRow
+        rig = tabella.AddRow
 
-        cel = qta.Cells(0)
+        cel = rig.Cells(0)
         cel.MergeRight = 1
         cel.Format.Font.Bold = True
         cel.AddParagraph("Verifica invernale")
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.AddParagraph("Trasmittanza")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
 
         ' For ground-contact walls (bSupE 2 or 3) the winter check uses the ground-contact U for
         ' this orient instead of parete.U.
@@ -1158,30 +1155,28 @@ Public Class frmRtfRep
                 uinvlim = Ulim(bZona, 1)
 
         End Select
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.AddParagraph("Trasmittanza di riferimento")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
         cel.AddParagraph(uinvrif & " W/m²K")
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.AddParagraph("Trasmittanza limite per edifici esistenti")
-        cel = qta.Cells(1)
+        cel = rig.Cells(1)
         cel.AddParagraph(uinvlim & " W/m²K")
-        qta = tabella.AddRow
-        cel = qta.Cells(0)
+        rig = tabella.AddRow
+        cel = rig.Cells(0)
         cel.MergeRight = 1
         cel.Format.Font.Bold = True
         ' The comparison is strict, so a U equal to the limit fails.
         If uinv < uinvlim Then
             cel.AddParagraph("Verifica superata")
             cel.Format.Shading.Color = Colors.LightGreen
-            bvif = 1
         Else
             cel.AddParagraph("Verifica non superata")
             cel.Format.Font.Color = Colors.White
             cel.Format.Shading.Color = Colors.Red
-            bvif = -1
         End If
 
         sezione.AddParagraph()
@@ -1191,33 +1186,33 @@ Public Class frmRtfRep
             tabella = sezione.AddTable
             tabella.AddColumn("5cm")
             tabella.AddColumn("5cm")
-            qta = tabella.AddRow
-            cel = qta.Cells(0)
+            rig = tabella.AddRow
+            cel = rig.Cells(0)
             cel.MergeRight = 1
             cel.Format.Font.Bold = True
             cel.AddParagraph("Verifica estiva")
 
             ' --- irradianza media del mese di massima insolazione
-            qta = tabella.AddRow
-            cel = qta.Cells(0)
+            rig = tabella.AddRow
+            cel = rig.Cells(0)
             cel.AddParagraph("Irradianza media del mese di massima insolazione")
             ' An Ims of exactly 290 takes the other branch and reports the inertia check as
             ' required.
             If prog.clima.Ims < 290 Then
-                cel = qta.Cells(1)
+                cel = rig.Cells(1)
                 cel.AddParagraph(prog.clima.Ims.ToString("0.0") & " W/m² < 290 W/m²")
 
-                qta = tabella.AddRow
-                cel = qta.Cells(0)
+                rig = tabella.AddRow
+                cel = rig.Cells(0)
                 cel.MergeRight = 1
                 cel.Shading.Color = Colors.LightGray
                 cel.Format.Font.Bold = True
-                parg = cel.AddParagraph("Verifica inerziale non richiesta")
+                cel.AddParagraph("Verifica inerziale non richiesta")
             Else
-                cel = qta.Cells(1)
+                cel = rig.Cells(1)
                 cel.AddParagraph(prog.clima.Ims.ToString("0.0") & " W/m² > 290 W/m²")
-                qta = tabella.AddRow
-                cel = qta.Cells(0)
+                rig = tabella.AddRow
+                cel = rig.Cells(0)
                 cel.MergeRight = 1
                 cel.Format.Font.Italic = True
                 cel.Format.Font.Bold = True
@@ -1227,45 +1222,44 @@ Public Class frmRtfRep
                 ' limit.
                 If parete.orient > 0 Then
                     ' --- massa superficiale
-                    qta = tabella.AddRow
-                    cel = qta.Cells(0)
+                    rig = tabella.AddRow
+                    cel = rig.Cells(0)
                     cel.AddParagraph("Massa superficiale esclusi intonaci")
                     ' Mass above 230 kg/m² ends the summer check as not required. Exactly 230
                     ' falls through to the periodic transmittance test.
                     If parete.massaSupInt > 230 Then
-                        cel = qta.Cells(1)
+                        cel = rig.Cells(1)
                         cel.AddParagraph(parete.massaSupInt.ToString("0.0") & " kg/m² > 230 kg/m²")
-                        qta = tabella.AddRow
-                        cel = qta.Cells(0)
+                        rig = tabella.AddRow
+                        cel = rig.Cells(0)
                         cel.MergeRight = 1
                         cel.Shading.Color = Colors.LightGray
                         cel.Format.Font.Bold = True
-                        parg = cel.AddParagraph("Verifica trasmittanza periodica non richiesta")
-                        bord = 1
+                        cel.AddParagraph("Verifica trasmittanza periodica non richiesta")
                     Else
-                        cel = qta.Cells(1)
+                        cel = rig.Cells(1)
                         cel.AddParagraph(parete.massaSupInt.ToString("0.0") & " kg/m² < 230 kg/m²")
-                        qta = tabella.AddRow
-                        cel = qta.Cells(0)
+                        rig = tabella.AddRow
+                        cel = rig.Cells(0)
                         cel.MergeRight = 1
                         cel.Format.Font.Italic = True
                         cel.Format.Font.Bold = True
-                        parg = cel.AddParagraph("Verifica trasmittanza periodica necessaria")
+                        cel.AddParagraph("Verifica trasmittanza periodica necessaria")
 
                         ' --- trasmittanza periodica
-                        qta = tabella.AddRow
-                        cel = qta.Cells(0)
+                        rig = tabella.AddRow
+                        cel = rig.Cells(0)
                         cel.AddParagraph("Trasmittanza periodica")
-                        cel = qta.Cells(1)
+                        cel = rig.Cells(1)
                         cel.AddParagraph(parete.Yie.ToString("0.000") & " W/m²K")
                         Dim YieLim As Double = 0.1
-                        qta = tabella.AddRow
-                        cel = qta.Cells(0)
+                        rig = tabella.AddRow
+                        cel = rig.Cells(0)
                         cel.AddParagraph("Trasmittanza periodica limite")
-                        cel = qta.Cells(1)
+                        cel = rig.Cells(1)
                         cel.AddParagraph(YieLim & " W/m²K")
-                        qta = tabella.AddRow
-                        cel = qta.Cells(0)
+                        rig = tabella.AddRow
+                        cel = rig.Cells(0)
                         cel.MergeRight = 1
                         cel.Format.Font.Bold = True
 
@@ -1274,41 +1268,37 @@ Public Class frmRtfRep
                             cel.AddParagraph("Verifica superata")
                             cel.Format.Font.Bold = True
                             cel.Format.Shading.Color = Colors.LightGreen
-                            bord = 1
                         Else
                             cel.AddParagraph("Verifica non superata")
                             cel.Format.Font.Color = Colors.White
                             cel.Format.Shading.Color = Colors.Red
-                            bord = -1
                         End If
                     End If
 
                 Else
                     ' --- trasmittanza periodica
-                    qta = tabella.AddRow
-                    cel = qta.Cells(0)
+                    rig = tabella.AddRow
+                    cel = rig.Cells(0)
                     cel.AddParagraph("Trasmittanza periodica")
-                    cel = qta.Cells(1)
+                    cel = rig.Cells(1)
                     cel.AddParagraph(parete.Yie.ToString("0.000") & " W/m²K")
                     Dim YieLim As Double = 0.18
-                    qta = tabella.AddRow
-                    cel = qta.Cells(0)
+                    rig = tabella.AddRow
+                    cel = rig.Cells(0)
                     cel.AddParagraph("Trasmittanza periodica limite")
-                    cel = qta.Cells(1)
+                    cel = rig.Cells(1)
                     cel.AddParagraph(YieLim & " W/m²K")
-                    qta = tabella.AddRow
-                    cel = qta.Cells(0)
+                    rig = tabella.AddRow
+                    cel = rig.Cells(0)
                     cel.MergeRight = 1
                     cel.Format.Font.Bold = True
                     If parete.Yie < YieLim Then
                         cel.AddParagraph("Verifica superata")
                         cel.Format.Shading.Color = Colors.LightGreen
-                        bord = 1
                     Else
                         cel.AddParagraph("Verifica non superata")
                         cel.Format.Font.Color = Colors.White
                         cel.Format.Shading.Color = Colors.Red
-                        bord = -1
                     End If
                 End If
 
@@ -1330,7 +1320,7 @@ Public Class frmRtfRep
             End With
             sezione.AddParagraph("")
         End If
-        Dim qta As Row
+        Dim rig As Row
 
         'disegno tabella strati
         Dim mat As clsMateriale
@@ -1345,13 +1335,13 @@ Public Class frmRtfRep
         ' rows are padded so the table reaches at least dimCol rows.
         Dim dimCol As Integer = 12
 
-        qta = tabella.AddRow
-        qta.Cells(0).MergeDown = dimCol - 1
-        Dim strFoto As String
+        rig = tabella.AddRow
+        rig.Cells(0).MergeDown = dimCol - 1
+        Dim strGraf As String
         ' The file name includes ind, so each wall of a project gets its own drawing.
-        strFoto = My.Computer.FileSystem.SpecialDirectories.Temp & "\graf" & ind & ".jpg"
-        graficoCI(Nothing, parete, 10, 20, 10, 20, strFoto, 200, 200, 100)
-        qta.Cells(0).AddImage(strFoto)
+        strGraf = My.Computer.FileSystem.SpecialDirectories.Temp & "\graf" & ind & ".jpg"
+        graficoCI(Nothing, parete, 10, 20, 10, 20, strGraf, 200, 200, 100)
+        rig.Cells(0).AddImage(strGraf)
         Dim indInit As Integer = 0
         If parete.materiali.Count < dimCol Then
 
@@ -1368,23 +1358,23 @@ Public Class frmRtfRep
 
         For i = 1 To parete.materiali.Count
 
-            qta = tabella.AddRow
-            qta.Cells(1).Borders.Width = 1
-            qta.Cells(1).AddParagraph(i.ToString)
-            qta.Cells(2).Borders.Width = 1
-            qta.Cells(2).AddParagraph(parete.materiali(i - 1).cat)
+            rig = tabella.AddRow
+            rig.Cells(1).Borders.Width = 1
+            rig.Cells(1).AddParagraph(i.ToString)
+            rig.Cells(2).Borders.Width = 1
+            rig.Cells(2).AddParagraph(parete.materiali(i - 1).cat)
             If parete.materiali(i - 1).descrMulti = "" Then
-                qta.Cells(3).MergeRight = 1
-                qta.Cells(3).Borders.Width = 1
-                qta.Cells(3).AddParagraph(parete.materiali(i - 1).descr)
+                rig.Cells(3).MergeRight = 1
+                rig.Cells(3).Borders.Width = 1
+                rig.Cells(3).AddParagraph(parete.materiali(i - 1).descr)
             Else
                 ' Consecutive layers sharing this descrMulti go into added rows, with cell 3
                 ' merged down over them.
                 Dim strDescMulti As String = parete.materiali(i - 1).descrMulti
-                qta.Cells(3).Borders.Width = 1
-                qta.Cells(3).AddParagraph(parete.materiali(i - 1).descrMulti)
-                qta.Cells(4).Borders.Width = 1
-                qta.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
+                rig.Cells(3).Borders.Width = 1
+                rig.Cells(3).AddParagraph(parete.materiali(i - 1).descrMulti)
+                rig.Cells(4).Borders.Width = 1
+                rig.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
 
                 Dim j As Integer = 1
                 Do While i + j <= parete.materiali.Count AndAlso parete.materiali(i - 1 + j).descrMulti = strDescMulti
@@ -1399,7 +1389,7 @@ Public Class frmRtfRep
                     j += 1
                     If i + j > parete.materiali.Count Then Exit Do
                 Loop
-                qta.Cells(3).MergeDown = j - 1
+                rig.Cells(3).MergeDown = j - 1
                 ' i is advanced past the grouped layers, and Visual Basic honours a For variable
                 ' changed in the body, so Next continues after the group instead of listing those
                 ' layers again.
@@ -1433,15 +1423,15 @@ Public Class frmRtfRep
             col = tabella.Columns(i)
             col.Format.Alignment = ParagraphAlignment.Right
         Next i
-        qta = tabella.AddRow
-        qta.Shading.Color = Colors.LightGray
-        qta.VerticalAlignment = VerticalAlignment.Center
-        qta.Format.Alignment = ParagraphAlignment.Center
-        parg = qta.Cells(1).AddParagraph("s")
+        rig = tabella.AddRow
+        rig.Shading.Color = Colors.LightGray
+        rig.VerticalAlignment = VerticalAlignment.Center
+        rig.Format.Alignment = ParagraphAlignment.Center
+        parg = rig.Cells(1).AddParagraph("s")
         parg.AddLineBreak()
         parg.AddText("[m]")
 
-        parg = qta.Cells(2).AddParagraph
+        parg = rig.Cells(2).AddParagraph
         Dim fonteGrec As Font
         fonteGrec = New Font
         fonteGrec.Name = "Symbol"
@@ -1451,26 +1441,26 @@ Public Class frmRtfRep
         parg.AddLineBreak()
         parg.AddText("[kg/m³]")
 
-        parg = qta.Cells(3).AddParagraph
+        parg = rig.Cells(3).AddParagraph
         fonteGrec = New Font
         fonteGrec.Name = "Symbol"
         parg.AddFormattedText("l", fonteGrec)
         parg.AddLineBreak()
         parg.AddText("[W/mK]")
 
-        parg = qta.Cells(4).AddParagraph("c")
+        parg = rig.Cells(4).AddParagraph("c")
         parg.AddLineBreak()
         parg.AddText("[J/kgK]")
 
 
-        parg = qta.Cells(5).AddParagraph
+        parg = rig.Cells(5).AddParagraph
         fonteGrec = New Font
         fonteGrec.Name = "Symbol"
         parg.AddFormattedText("m", fonteGrec)
         parg.AddLineBreak()
         parg.AddText(" [-]")
 
-        parg = qta.Cells(6).AddParagraph("M")
+        parg = rig.Cells(6).AddParagraph("M")
         Dim font As New Font
         ' This subscript font is reused for the s in Ms and the D in SD, both in the header and in
         ' the symbol list.
@@ -1479,93 +1469,93 @@ Public Class frmRtfRep
         parg.AddLineBreak()
         parg.AddText("[kg/m²]")
 
-        parg = qta.Cells(7).AddParagraph("R")
+        parg = rig.Cells(7).AddParagraph("R")
         parg.AddLineBreak()
         parg.AddText("[m²K/W]")
 
-        parg = qta.Cells(8).AddParagraph("S")
+        parg = rig.Cells(8).AddParagraph("S")
         parg.AddFormattedText("D", font)
         parg.AddLineBreak()
         parg.AddText("[m]")
 
-        parg = qta.Cells(9).AddParagraph
+        parg = rig.Cells(9).AddParagraph
         parg.AddText("a")
         parg.AddLineBreak()
         parg.AddText("[m²/Ms]")
 
         ' The Rse row comes before layer 1 and the Rsi row after the last layer, so rows run from
         ' the external surface to the internal one.
-        qta = tabella.AddRow
-        qta.Cells(7).AddParagraph(parete.Rse.ToString("0.00"))
+        rig = tabella.AddRow
+        rig.Cells(7).AddParagraph(parete.Rse.ToString("0.00"))
 
         For i = 1 To parete.materiali.Count
             mat = parete.materiali(i - 1)
 
-            qta = tabella.AddRow
-            qta.Cells(0).AddParagraph(i.ToString)
-            qta.Cells(1).AddParagraph(mat.spess.ToString("0.000"))
-            qta.Cells(2).AddParagraph(mat.rho.ToString("0.0"))
-            qta.Cells(3).AddParagraph(mat.lambda.ToString("0.000"))
-            qta.Cells(4).AddParagraph(mat.C.ToString("0.0"))
+            rig = tabella.AddRow
+            rig.Cells(0).AddParagraph(i.ToString)
+            rig.Cells(1).AddParagraph(mat.spess.ToString("0.000"))
+            rig.Cells(2).AddParagraph(mat.rho.ToString("0.0"))
+            rig.Cells(3).AddParagraph(mat.lambda.ToString("0.000"))
+            rig.Cells(4).AddParagraph(mat.C.ToString("0.0"))
             ' mu = -1 marks a variable value and prints "var" instead of a number.
             If mat.mu = -1 Then
-                qta.Cells(5).AddParagraph("var")
+                rig.Cells(5).AddParagraph("var")
             Else
-                qta.Cells(5).AddParagraph(mat.mu.ToString("0.0"))
+                rig.Cells(5).AddParagraph(mat.mu.ToString("0.0"))
             End If
-            qta.Cells(6).AddParagraph(mat.massaSup.ToString("0.0"))
-            qta.Cells(7).AddParagraph(mat.Res.ToString("0.00"))
-            qta.Cells(8).AddParagraph(mat.spEq.ToString("0.00"))
+            rig.Cells(6).AddParagraph(mat.massaSup.ToString("0.0"))
+            rig.Cells(7).AddParagraph(mat.Res.ToString("0.00"))
+            rig.Cells(8).AddParagraph(mat.spEq.ToString("0.00"))
             ' diff is multiplied by one million to match the m²/Ms header, so 5E-07 prints as
             ' 0.500.
-            qta.Cells(9).AddParagraph((1000000 * mat.diff).ToString("0.000"))
+            rig.Cells(9).AddParagraph((1000000 * mat.diff).ToString("0.000"))
         Next i
-        qta = tabella.AddRow
-        qta.Cells(7).AddParagraph(parete.Rsi.ToString("0.00"))
+        rig = tabella.AddRow
+        rig.Cells(7).AddParagraph(parete.Rsi.ToString("0.00"))
         sezione.Add(tabella)
         sezione.AddParagraph()
         tabella = New Table
         tabella.AddColumn("1cm")
         tabella.AddColumn("8cm")
-        qta = tabella.AddRow
-        qta.Cells(0).MergeRight = 1
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Elenco simboli")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("s")
-        qta.Cells(1).AddParagraph("Spessore")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph
+        rig = tabella.AddRow
+        rig.Cells(0).MergeRight = 1
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Elenco simboli")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("s")
+        rig.Cells(1).AddParagraph("Spessore")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph
         ' fonteGrec still holds the last Symbol font created above, so the list shows the same
         ' Greek letters as the header.
         parg.AddFormattedText("r", fonteGrec)
-        qta.Cells(1).AddParagraph("Densità")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph
+        rig.Cells(1).AddParagraph("Densità")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph
         parg.AddFormattedText("l", fonteGrec)
-        qta.Cells(1).AddParagraph("Conduttività")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("c")
-        qta.Cells(1).AddParagraph("Calore specifico")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph
+        rig.Cells(1).AddParagraph("Conduttività")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("c")
+        rig.Cells(1).AddParagraph("Calore specifico")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph
         parg.AddFormattedText("m", fonteGrec)
-        qta.Cells(1).AddParagraph("Fattore di resistenza al vapore")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph("M")
+        rig.Cells(1).AddParagraph("Fattore di resistenza al vapore")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph("M")
         parg.AddFormattedText("s", font)
-        qta.Cells(1).AddParagraph("Massa superficiale")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("R")
-        qta.Cells(1).AddParagraph("Resistenza termica")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph("S")
+        rig.Cells(1).AddParagraph("Massa superficiale")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("R")
+        rig.Cells(1).AddParagraph("Resistenza termica")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph("S")
         parg.AddFormattedText("D", font)
-        qta.Cells(1).AddParagraph("Spessore equivalente d'aria")
-        qta = tabella.AddRow
-        parg = qta.Cells(0).AddParagraph
+        rig.Cells(1).AddParagraph("Spessore equivalente d'aria")
+        rig = tabella.AddRow
+        parg = rig.Cells(0).AddParagraph
         parg.AddText("a")
-        qta.Cells(1).AddParagraph("Diffusività")
+        rig.Cells(1).AddParagraph("Diffusività")
 
         sezione.Add(tabella)
         sezione.AddParagraph()
@@ -1584,100 +1574,100 @@ Public Class frmRtfRep
         colonna = tabella.Columns(3)
         colonna.Format.Alignment = ParagraphAlignment.Right
 
-        qta = tabella.AddRow
-        qta.Cells(0).Format.Font.Bold = True
-        qta.Cells(0).MergeRight = 4
-        qta.Cells(0).AddParagraph("Parametri stazionari")
-        qta = tabella.AddRow()
-        qta.Cells(0).MergeRight = 2
-        qta.Cells(0).AddParagraph("Spessore totale")
-        qta.Cells(3).AddParagraph(parete.spess.ToString("0.000"))
-        qta.Cells(4).AddParagraph("m")
+        rig = tabella.AddRow
+        rig.Cells(0).Format.Font.Bold = True
+        rig.Cells(0).MergeRight = 4
+        rig.Cells(0).AddParagraph("Parametri stazionari")
+        rig = tabella.AddRow()
+        rig.Cells(0).MergeRight = 2
+        rig.Cells(0).AddParagraph("Spessore totale")
+        rig.Cells(3).AddParagraph(parete.spess.ToString("0.000"))
+        rig.Cells(4).AddParagraph("m")
 
-        qta = tabella.AddRow
-        qta.Cells(0).MergeRight = 2
-        qta.Cells(0).AddParagraph("Massa superficiale")
-        qta.Cells(3).AddParagraph(parete.massaSup.ToString("0.0"))
-        qta.Cells(4).AddParagraph("kg/m²")
+        rig = tabella.AddRow
+        rig.Cells(0).MergeRight = 2
+        rig.Cells(0).AddParagraph("Massa superficiale")
+        rig.Cells(3).AddParagraph(parete.massaSup.ToString("0.0"))
+        rig.Cells(4).AddParagraph("kg/m²")
 
-        qta = tabella.AddRow
-        qta.Cells(0).MergeRight = 2
-        qta.Cells(0).AddParagraph("Massa superficiale esclusi intonaci")
-        qta.Cells(3).AddParagraph(parete.massaSupInt.ToString("0.0"))
-        qta.Cells(4).AddParagraph("kg/m²")
+        rig = tabella.AddRow
+        rig.Cells(0).MergeRight = 2
+        rig.Cells(0).AddParagraph("Massa superficiale esclusi intonaci")
+        rig.Cells(3).AddParagraph(parete.massaSupInt.ToString("0.0"))
+        rig.Cells(4).AddParagraph("kg/m²")
 
-        qta = tabella.AddRow
-        qta.Cells(0).MergeRight = 2
-        qta.Cells(0).AddParagraph("Resistenza")
+        rig = tabella.AddRow
+        rig.Cells(0).MergeRight = 2
+        rig.Cells(0).AddParagraph("Resistenza")
         ' Resistance is printed as 1 / U, so U = 0.25 prints 4.00.
-        qta.Cells(3).AddParagraph((1 / parete.U).ToString("0.00"))
-        qta.Cells(4).AddParagraph("m²K/W")
+        rig.Cells(3).AddParagraph((1 / parete.U).ToString("0.00"))
+        rig.Cells(4).AddParagraph("m²K/W")
 
-        qta = tabella.AddRow
-        qta.Cells(0).MergeRight = 2
-        qta.Cells(0).AddParagraph("Trasmittanza U")
-        qta.Cells(3).AddParagraph(parete.U.ToString("0.00"))
-        qta.Cells(4).AddParagraph("W/m²K")
+        rig = tabella.AddRow
+        rig.Cells(0).MergeRight = 2
+        rig.Cells(0).AddParagraph("Trasmittanza U")
+        rig.Cells(3).AddParagraph(parete.U.ToString("0.00"))
+        rig.Cells(4).AddParagraph("W/m²K")
 
         ' For bSupE 2 or 3 the ground-contact transmittance for this orient is added. scriviTrasm
         ' uses the same value for the winter check.
         If parete.bSupE = 2 Or parete.bSupE = 3 Then
-            qta = tabella.AddRow
-            qta.Cells(0).MergeRight = 2
-            qta.Cells(0).AddParagraph("Trasmittanza struttura-terreno")
-            qta.Cells(3).AddParagraph(parete.condSup.controTerra.U(parete.orient).ToString("0.00"))
-            qta.Cells(4).AddParagraph("W/m²K")
+            rig = tabella.AddRow
+            rig.Cells(0).MergeRight = 2
+            rig.Cells(0).AddParagraph("Trasmittanza struttura-terreno")
+            rig.Cells(3).AddParagraph(parete.condSup.controTerra.U(parete.orient).ToString("0.00"))
+            rig.Cells(4).AddParagraph("W/m²K")
         End If
         tabella.AddRow()
 
-        qta = tabella.AddRow
-        qta.Format.Font.Bold = True
-        qta.Cells(0).AddParagraph("Parametri dinamici")
-        qta.Cells(1).MergeRight = 1
-        qta.Cells(1).AddParagraph("Valori invernali")
-        qta.Cells(3).Format.Alignment = ParagraphAlignment.Left
-        qta.Cells(3).MergeRight = 1
-        qta.Cells(3).AddParagraph("Valori estivi")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Trasmittanza periodica Yie")
-        qta.Cells(1).AddParagraph(parete.Yie.ToString("0.00"))
-        qta.Cells(2).AddParagraph("W/m²K")
-        qta.Cells(3).AddParagraph(parete.YieEst.ToString("0.00"))
-        qta.Cells(4).AddParagraph("W/m²K")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Fattore di attenuazione")
-        qta.Cells(1).AddParagraph(parete.f.ToString("0.00"))
-        qta.Cells(3).AddParagraph(parete.Fest.ToString("0.00"))
+        rig = tabella.AddRow
+        rig.Format.Font.Bold = True
+        rig.Cells(0).AddParagraph("Parametri dinamici")
+        rig.Cells(1).MergeRight = 1
+        rig.Cells(1).AddParagraph("Valori invernali")
+        rig.Cells(3).Format.Alignment = ParagraphAlignment.Left
+        rig.Cells(3).MergeRight = 1
+        rig.Cells(3).AddParagraph("Valori estivi")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Trasmittanza periodica Yie")
+        rig.Cells(1).AddParagraph(parete.Yie.ToString("0.00"))
+        rig.Cells(2).AddParagraph("W/m²K")
+        rig.Cells(3).AddParagraph(parete.YieEst.ToString("0.00"))
+        rig.Cells(4).AddParagraph("W/m²K")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Fattore di attenuazione")
+        rig.Cells(1).AddParagraph(parete.f.ToString("0.00"))
+        rig.Cells(3).AddParagraph(parete.Fest.ToString("0.00"))
 
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Sfasamento")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Sfasamento")
         ' Phase shift in decimal hours is split into hours and minutes, so 9.75 prints as 9h 45'.
-        qta.Cells(1).AddParagraph(Fix(parete.phi) & "h " & (60 * (parete.phi - Fix(parete.phi))).ToString("0") & "'")
-        qta.Cells(3).AddParagraph(Fix(parete.phiEst) & "h " & (60 * (parete.phiEst - Fix(parete.phiEst))).ToString("0") & "'")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Capacità interna")
-        qta.Cells(1).AddParagraph(parete.chiInt.ToString("0.0"))
-        qta.Cells(2).AddParagraph("kJ/m²K")
-        qta.Cells(3).AddParagraph(parete.chiIntEst.ToString("0.0"))
-        qta.Cells(4).AddParagraph("kJ/m²K")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Capacità esterna")
-        qta.Cells(1).AddParagraph(parete.chiEst.ToString("0.0"))
-        qta.Cells(2).AddParagraph("kJ/m²K")
-        qta.Cells(3).AddParagraph(parete.chiEstEst.ToString("0.0"))
-        qta.Cells(4).AddParagraph("kJ/m²K")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Ammettenza interna")
-        qta.Cells(1).AddParagraph(parete.Yii.ToString("0.00"))
-        qta.Cells(2).AddParagraph("W/m²K")
-        qta.Cells(3).AddParagraph(parete.YiiEst.ToString("0.00"))
-        qta.Cells(4).AddParagraph("W/m²K")
-        qta = tabella.AddRow
-        qta.Cells(0).AddParagraph("Ammettenza esterna")
-        qta.Cells(1).AddParagraph(parete.Yee.ToString("0.00"))
-        qta.Cells(2).AddParagraph("W/m²K")
-        qta.Cells(3).AddParagraph(parete.YeeEst.ToString("0.00"))
-        qta.Cells(4).AddParagraph("W/m²K")
+        rig.Cells(1).AddParagraph(Fix(parete.phi) & "h " & (60 * (parete.phi - Fix(parete.phi))).ToString("0") & "'")
+        rig.Cells(3).AddParagraph(Fix(parete.phiEst) & "h " & (60 * (parete.phiEst - Fix(parete.phiEst))).ToString("0") & "'")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Capacità interna")
+        rig.Cells(1).AddParagraph(parete.chiInt.ToString("0.0"))
+        rig.Cells(2).AddParagraph("kJ/m²K")
+        rig.Cells(3).AddParagraph(parete.chiIntEst.ToString("0.0"))
+        rig.Cells(4).AddParagraph("kJ/m²K")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Capacità esterna")
+        rig.Cells(1).AddParagraph(parete.chiEst.ToString("0.0"))
+        rig.Cells(2).AddParagraph("kJ/m²K")
+        rig.Cells(3).AddParagraph(parete.chiEstEst.ToString("0.0"))
+        rig.Cells(4).AddParagraph("kJ/m²K")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Ammettenza interna")
+        rig.Cells(1).AddParagraph(parete.Yii.ToString("0.00"))
+        rig.Cells(2).AddParagraph("W/m²K")
+        rig.Cells(3).AddParagraph(parete.YiiEst.ToString("0.00"))
+        rig.Cells(4).AddParagraph("W/m²K")
+        rig = tabella.AddRow
+        rig.Cells(0).AddParagraph("Ammettenza esterna")
+        rig.Cells(1).AddParagraph(parete.Yee.ToString("0.00"))
+        rig.Cells(2).AddParagraph("W/m²K")
+        rig.Cells(3).AddParagraph(parete.YeeEst.ToString("0.00"))
+        rig.Cells(4).AddParagraph("W/m²K")
         sezione.Add(tabella)
 
     End Sub
@@ -1719,12 +1709,10 @@ Public Class frmRtfRep
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         Dim renderer As DocumentRenderer
-        Dim n As Integer
         renderer = view.Renderer
         ' Renderer is Nothing until the preview has rendered a document, and nothing is printed in
         ' that case.
         If Not renderer Is Nothing Then
-            n = renderer.FormattedDocument.PageCount
             Dim printDoc As New MigraDocPrintDocument
             Dim pd As New PrintDialog
             ' Cancel in the print dialog prints nothing.
