@@ -229,17 +229,17 @@ Public Class frmApriPar
             With grdMat
                 .Rows.Clear()
 
-                Dim nRec = 0
+                Dim nrRec = 0
 
                 While rst.Read
                     .Rows.Add()
-                    .Rows(nRec).HeaderCell.Value = rst.Item("nr").ToString
-                    .Rows(nRec).Cells(0).Value = rst.Item("cat")
-                    .Rows(nRec).Cells(1).Value = rst.Item("descr")
-                    .Rows(nRec).Cells(2).Value = rst.Item("spess")
-                    .Rows(nRec).Cells(3).Value = (CDbl(rst.Item("rho")) * CDbl(rst.Item("spess"))).ToString("0.0")
-                    .Rows(nRec).Cells(4).Value = (CDbl(rst.Item("spess")) / CDbl(rst.Item("lambda"))).ToString("0.00")
-                    nRec += 1
+                    .Rows(nrRec).HeaderCell.Value = rst.Item("nr").ToString
+                    .Rows(nrRec).Cells(0).Value = rst.Item("cat")
+                    .Rows(nrRec).Cells(1).Value = rst.Item("descr")
+                    .Rows(nrRec).Cells(2).Value = rst.Item("spess")
+                    .Rows(nrRec).Cells(3).Value = (CDbl(rst.Item("rho")) * CDbl(rst.Item("spess"))).ToString("0.0")
+                    .Rows(nrRec).Cells(4).Value = (CDbl(rst.Item("spess")) / CDbl(rst.Item("lambda"))).ToString("0.00")
+                    nrRec += 1
                 End While
             End With
             rst.Close()

@@ -123,7 +123,7 @@ Public Class frmMainThermophon
 
     End Function
 
-    Private Sub ClimaMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemNuovo.Click
+    Private Sub mnuItemNuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemNuovo.Click
 
         'nuovo prog
 
@@ -260,9 +260,9 @@ Public Class frmMainThermophon
 
         ' The designer Tag string "0" converts to 0 here, so the project nodes take the first
         ' branch.
-        Dim Tag As Integer = e.Node.Tag
+        Dim IDpar As Integer = e.Node.Tag
         Dim i As Integer, nSalvati As Integer
-        If Tag = 0 Then
+        If IDpar = 0 Then
 
             'nodi progetto
             Select Case e.Node.Name
@@ -322,27 +322,27 @@ Public Class frmMainThermophon
             Select Case e.Node.Text
 
                 Case "Verifica trasmittanze"
-                    frmUlim.IDpar = Tag
+                    frmUlim.IDpar = IDpar
                     frmUlim.Show()
 
                 Case "Rischio muffa"
-                    frmFattTemp.IDpar = Tag
+                    frmFattTemp.IDpar = IDpar
                     frmFattTemp.Show()
 
                 Case "Condensa interstiziale"
-                    frmPress.IDpar = Tag
+                    frmPress.IDpar = IDpar
                     frmPress.Show()
 
                 Case "Tempo di asciugatura"
-                    frmAsciug.IDpar = Tag
+                    frmAsciug.IDpar = IDpar
                     frmAsciug.Show()
 
                 Case "Verifiche estive"
-                    frmTempest.IDpar = Tag
+                    frmTempest.IDpar = IDpar
                     frmTempest.Show()
 
                 Case "Salva in archivio"
-                    nSalvati = modIO.salvaParArch(Tag, 0)
+                    nSalvati = modIO.salvaParArch(IDpar, 0)
                     If nSalvati > 0 Then
                         MessageBox.Show("Salvataggio effettuato")
                     End If
@@ -350,11 +350,11 @@ Public Class frmMainThermophon
                     frmParete.Show()
 
                 Case "Relazione"
-                    frmSelRel.IDpar = Tag
+                    frmSelRel.IDpar = IDpar
                     frmSelRel.ShowDialog()
 
                 Case Else
-                    frmParete.IDpar = Tag
+                    frmParete.IDpar = IDpar
                     frmParete.Show()
 
             End Select

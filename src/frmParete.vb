@@ -89,19 +89,18 @@ Public Class frmParete
             grdMat.Rows.Clear()
             Exit Sub
         End If
-        Dim mat As DataGridView = grdMat
         ' For MUR and SOL the list shows surface mass and resistance in place of density and
         ' conductivity.
         If cat = "MUR" Or cat = "SOL" Then
-            mat.Columns(1).Visible = False
-            mat.Columns(2).Visible = False
-            mat.Columns(3).Visible = True
-            mat.Columns(4).Visible = True
+            grdMat.Columns(1).Visible = False
+            grdMat.Columns(2).Visible = False
+            grdMat.Columns(3).Visible = True
+            grdMat.Columns(4).Visible = True
         Else
-            mat.Columns(1).Visible = True
-            mat.Columns(2).Visible = True
-            mat.Columns(3).Visible = False
-            mat.Columns(4).Visible = False
+            grdMat.Columns(1).Visible = True
+            grdMat.Columns(2).Visible = True
+            grdMat.Columns(3).Visible = False
+            grdMat.Columns(4).Visible = False
         End If
 
         If provDato = "ute" Or provDato = "CI" Then
@@ -145,7 +144,7 @@ Public Class frmParete
                 End Try
             End Try
             If Not rs.IsClosed Then
-                With mat
+                With grdMat
                     .Rows.Clear()
 
                     Dim i As Integer = 0
@@ -196,7 +195,7 @@ Public Class frmParete
             End Try
 
             If Not rs.IsClosed Then
-                With mat
+                With grdMat
                     .Rows.Clear()
                     Dim i As Integer = 0
                     While rs.Read
@@ -822,9 +821,8 @@ Public Class frmParete
                 item = New clsCboItem("Esterno", 4)
                 .Add(item)
                 For Each item In cboSupE.Items
-                    Dim m As clsCboItem = item
-                    If parete.bSupE = m.indice Then
-                        cboSupE.SelectedItem = m
+                    If parete.bSupE = item.indice Then
+                        cboSupE.SelectedItem = item
                     End If
                 Next
                 ' If the stored bSupE is not among the offered items, the last item (Esterno) is

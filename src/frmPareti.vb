@@ -11,7 +11,6 @@ Public Class frmPareti
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        Dim cmd As New SQLiteCommand
         Me.MdiParent = frmMainThermophon
         Me.Size = frmMainThermophon.misuraInt()
         colForm(Me)
@@ -39,7 +38,7 @@ Public Class frmPareti
         Call aggiorna()
     End Sub
 
-    Private Sub frmProg_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+    Private Sub frmPareti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         If Not Visible Then Exit Sub
         ' The grid is rebuilt every time the form is activated, so edits made in other forms show
         ' up on return.
