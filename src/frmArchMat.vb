@@ -352,27 +352,27 @@ Public Class frmArchMat
 
     Private Sub btnElim_Click(sender As System.Object, e As System.EventArgs) Handles btnElim.Click
         Dim id As Integer
-        Dim w As String
+        Dim catRiga As String
 
         Dim cm As OleDbCommand = New OleDbCommand("", connUte)
         Dim s = MsgBox("Eliminare gli elementi selezionati?", vbYesNo, "Elimina")
         If s = vbNo Then Return
 
-        w = ""
+        catRiga = ""
 
         For Each riga As DataGridViewRow In grdMat.Rows
             ' Column 9 is the Elimina checkbox. A cell that has never been ticked holds Nothing,
             ' which CBool turns into False.
             If CBool(riga.Cells(9).Value) Then
                 If cat = "" Then
-                    w = riga.Cells(0).Value.ToString
+                    catRiga = riga.Cells(0).Value.ToString
                 Else
-                    w = cat
+                    catRiga = cat
                 End If
                 id = riga.HeaderCell.Value
                 cm.Parameters.Clear()
                 cm.CommandText = "DELETE FROM materiali WHERE cat=? AND ID = ?"
-                cm.Parameters.AddWithValue("@cat", w)
+                cm.Parameters.AddWithValue("@cat", catRiga)
                 cm.Parameters.AddWithValue("@ID", id)
                 cm.ExecuteNonQuery()
             End If
@@ -543,11 +543,11 @@ Public Class frmArchMat
 
     End Sub
 
-    Private Sub frmArch_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub frmArchMat_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
-    Private Sub frmArch_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmArchMat_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Sub New()

@@ -18,8 +18,7 @@ Public Class frmAsciug
         With Me.cboStrati.Items
             .Clear()
             For i As Integer = 1 To Me.VAP.parete.materiali.Count
-                Dim Mat As clsMateriale = Me.VAP.parete.materiali.Item(i - 1)
-                .Add(i & " - " & Mat.descr)
+                .Add(i & " - " & Me.VAP.parete.materiali.Item(i - 1).descr)
             Next i
         End With
         With Me.grdCond
@@ -123,7 +122,7 @@ Public Class frmAsciug
 
         ' Proporzione del font
         Dim FontSize As Single
-        FontSize = CSng(7.5)
+        FontSize = 7.5F
 
         ' formato di stampa delle scritte
         Dim SF1 As StringFormat
@@ -136,7 +135,7 @@ Public Class frmAsciug
         Dim H As Integer ' altezza della scala delle condense
         Dim Left As Integer
         Dim Top As Integer
-        Dim mesi As Integer
+        Dim YLegenda As Integer
         Dim CoordY As Double
         Dim CoordYP As Single
         Dim X, XP, Y, YP As Single
@@ -148,7 +147,7 @@ Public Class frmAsciug
         Left = 30
         Top = 30
 
-        mesi = Top
+        YLegenda = Top
         ' The scale top is MaMax rounded to 0.1 and then raised in 0.1 steps until it is at least
         ' MaMax, with a minimum of 1. For example, 0.73 rounds to 0.7, then steps to 0.8, then the
         ' minimum makes it 1.
@@ -180,7 +179,7 @@ Public Class frmAsciug
                 GraphicsImage.DrawString(((1000 * I) * CoordY / 5).ToString("0"), MyFont, Brushes.Black, Left, CSng(CoordYP - MyFont.Height / 2), SF1)
             Next I
 
-            GraphicsImage.DrawString((1000 * CoordY).ToString("0"), MyFont, Brushes.Black, CSng(Left), CSng(Top - MyFont.Height / 2), SF1)
+            GraphicsImage.DrawString((1000 * CoordY).ToString("0"), MyFont, Brushes.Black, Left, CSng(Top - MyFont.Height / 2), SF1)
 
             SF1.Alignment = StringAlignment.Center
 
@@ -191,20 +190,20 @@ Public Class frmAsciug
             ' Under 24 months there is one tick per month; otherwise there is one tick per year,
             ' drawn only up to NrMesi.
             If NrMesi < 24 Then
-                GraphicsImage.DrawString("Mesi", MyFont, Brushes.Black, CSng(Left), CSng(Top + H), SF1)
+                GraphicsImage.DrawString("Mesi", MyFont, Brushes.Black, Left, Top + H, SF1)
 
                 For I As Integer = 1 To NrMesi
-                    XP = CSng(Left + UnitaX * I)
+                    XP = Left + UnitaX * I
                     GraphicsImage.DrawLine(Pens.Blue, XP, Top, XP, Top + H)
-                    GraphicsImage.DrawString(I.ToString, MyFont, Brushes.Black, XP, CSng(Top + H), SF1)
+                    GraphicsImage.DrawString(I.ToString, MyFont, Brushes.Black, XP, Top + H, SF1)
                 Next I
             Else
-                GraphicsImage.DrawString("Anni", MyFont, Brushes.Black, CSng(Left), CSng(Top + H), SF1)
+                GraphicsImage.DrawString("Anni", MyFont, Brushes.Black, Left, Top + H, SF1)
                 For I As Integer = 1 To 10
                     XP = Left + 12 * UnitaX * I
                     If I * 12 <= NrMesi Then
                         GraphicsImage.DrawLine(Pens.Blue, XP, Top, XP, Top + H)
-                        GraphicsImage.DrawString(I.ToString, MyFont, Brushes.Black, XP, CSng(Top + H), SF1)
+                        GraphicsImage.DrawString(I.ToString, MyFont, Brushes.Black, XP, Top + H, SF1)
                     End If
                 Next I
             End If
@@ -234,9 +233,9 @@ Public Class frmAsciug
                         B = RG - 2 * G
                     End If
 
-                    ' mesi is reused here as the vertical position of the legend entry, one text
-                    ' line plus 4 pixels below the previous one.
-                    mesi += CInt(MyFont.Height + 4)
+                    ' YLegenda is the vertical position of the legend entry, one text line plus 4
+                    ' pixels below the previous one.
+                    YLegenda += MyFont.Height + 4
                     X = Left
                     Y = CInt(Top + H - IT.Ma(0) * H / CoordY)
 
@@ -244,8 +243,8 @@ Public Class frmAsciug
 
                     Brush1.Dispose()
                     Brush1 = New SolidBrush(Pen1.Color)
-                    GraphicsImage.DrawString("Interfaccia " & (I - 1), MyFont, Brush1, CSng(Left + L + 61), CSng(mesi - MyFont.GetHeight / 2), SF1)
-                    GraphicsImage.DrawLine(Pen1, Left + L + 30, mesi, Left + L + 60, mesi)
+                    GraphicsImage.DrawString("Interfaccia " & (I - 1), MyFont, Brush1, Left + L + 61, YLegenda - MyFont.GetHeight / 2, SF1)
+                    GraphicsImage.DrawLine(Pen1, Left + L + 30, YLegenda, Left + L + 60, YLegenda)
 
                     ' Ma is read from index 0 to NrMesi, so it must hold NrMesi + 1 values, which
                     ' is 121 when drying exceeds 10 years.
@@ -270,7 +269,7 @@ Public Class frmAsciug
                 GraphicsImage.DrawLine(Pen1, Left, Y, Left + L, Y)
                 Pen1.Width = 2.0!
 
-                GraphicsImage.DrawString("500", MyFont, Brushes.Red, CSng(Left + L + 4), CSng(Y - MyFont.Height / 2), SF1)
+                GraphicsImage.DrawString("500", MyFont, Brushes.Red, Left + L + 4, CSng(Y - MyFont.Height / 2), SF1)
             End If
         End If
 
@@ -300,7 +299,7 @@ Public Class frmAsciug
                     Me.lblTempo.Text = "Tempo di asciugatura maggiore di 10 anni"
                     Me.lblTempo.BackColor = Color.Red
                 Else
-                    Me.lblTempo.Text = "Tempo di asciugatura: " & CStr(Me.VAP.nrMesi) & " mesi"
+                    Me.lblTempo.Text = "Tempo di asciugatura: " & Me.VAP.nrMesi & " mesi"
                     Me.lblTempo.BackColor = Color.LightGreen
                 End If
                 Call grafCond()

@@ -116,7 +116,7 @@ Public Class frmClimaInt
         End With
     End Sub
 
-    Private Sub cmdStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandard.Click
+    Private Sub btnStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandard.Click
         rbtDati0.Checked = True
         rbtClasse3.Checked = True
     End Sub

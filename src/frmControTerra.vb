@@ -16,7 +16,7 @@ Public Class frmControTerra
     ''' Runs on every activation, not only the first, so the fields are reloaded from ct each time
     ''' the form regains focus.
     ''' </summary>
-    Private Sub frmTerreno_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+    Private Sub frmControTerra_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         If Not Visible Then Exit Sub
         ' IDpar is 1-based; 0 or any value past the end of prog.pareti falls back to a new
         ' clsParete.
@@ -158,7 +158,7 @@ Public Class frmControTerra
         Me.Dispose()
     End Sub
 
-    Private Sub frmTerreno_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmControTerra_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 

@@ -68,7 +68,7 @@ Public Class frmConvLambda
         ' 30-pixel margin.
         Dim h As Integer = picW.ClientSize.Width - 2 * dist
         Dim v As Integer = picW.ClientSize.Height - 2 * dist
-        Dim comboFont As New Font("MS Sans Serif", fEtich, FontStyle.Regular)
+        Dim fontEtich As New Font("MS Sans Serif", fEtich, FontStyle.Regular)
         Dim Format1 As StringFormat = StringFormat.GenericDefault.Clone()
         Dim bitmap As New Bitmap(picW.ClientSize.Width, picW.ClientSize.Height)
         Dim objGraphics As Graphics = Graphics.FromImage(bitmap)
@@ -85,16 +85,16 @@ Public Class frmConvLambda
             objGraphics.DrawLine(cPen, dist + xas * i, dist, dist + xas * i, dist + v)
             objGraphics.DrawLine(cPen, dist, dist + yas * i, dist + h, dist + yas * i)
             'Etichette in percentuale
-            objGraphics.DrawString((i * 20).ToString & "%", comboFont, Brushes.Black, dist / 2 + xas * i, dist + v, Format1)
+            objGraphics.DrawString((i * 20).ToString & "%", fontEtich, Brushes.Black, dist / 2 + xas * i, dist + v, Format1)
             'Etichette in assolute
-            objGraphics.DrawString((i * convLambda.w100 / 5).ToString("0.000"), comboFont, Brushes.Black, 0, dist / 2 + v - yas * i, Format1)
+            objGraphics.DrawString((i * convLambda.w100 / 5).ToString("0.000"), fontEtich, Brushes.Black, 0, dist / 2 + v - yas * i, Format1)
         Next i
         ' With w100 at zero the curve scale below would divide by zero, so only the grid is drawn
         ' and picW keeps its previous image.
         If convLambda.w100 = 0 Then
             objGraphics.Dispose()
             cPen.Dispose()
-            comboFont.Dispose()
+            fontEtich.Dispose()
             bitmap.Dispose()
             cBrush.Dispose()
             Exit Sub
@@ -134,12 +134,12 @@ Public Class frmConvLambda
         picW.Image = bitmap.Clone()
         objGraphics.Dispose()
         cPen.Dispose()
-        comboFont.Dispose()
+        fontEtich.Dispose()
         bitmap.Dispose()
         cBrush.Dispose()
     End Sub
 
-    Private Sub txtT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTprog.TextChanged
+    Private Sub txtTprog_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTprog.TextChanged
         convLambda.Tprog = Val(VirgPunto(txtTprog.Text))
         lblLambdaP.Text = convLambda.lambdaP.ToString("0.0000")
     End Sub

@@ -176,7 +176,7 @@ Public Class frmFattTemp
         bLoading = False
     End Sub
 
-    Private Sub cmdStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandard.Click
+    Private Sub btnStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandard.Click
         rbtDati0.Checked = True
         rbtClasse3.Checked = True
     End Sub

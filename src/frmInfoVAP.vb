@@ -13,18 +13,14 @@ Public Class frmInfoVAP
 
     Private Sub frmInfoVAP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles MyBase.Load
-        Dim cur As Drawing.Size
 
         With dgw
             .Rows.Clear()
-            cur = .ClientSize
             ' Fractions sum to 1, so the columns fill the grid; at 390 px wide that rounds to 176,
             ' 78 and 136.
-            .Columns(0).Width = 0.45 * cur.Width
-            cur = .ClientSize
-            .Columns(1).Width = 0.2 * cur.Width
-            cur = .ClientSize
-            .Columns(2).Width = 0.35 * cur.Width
+            .Columns(0).Width = 0.45 * .ClientSize.Width
+            .Columns(1).Width = 0.2 * .ClientSize.Width
+            .Columns(2).Width = 0.35 * .ClientSize.Width
 
             .Rows.Add(New Object() {"Laterizi", "600 - 2000", "< 500"})
             .Rows.Add(New Object() {"Calcestruzzi", "400 - 2400", "< 500"})

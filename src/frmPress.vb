@@ -18,7 +18,7 @@ Public Class frmPress
         Dim mese As Integer, intmesi As Integer
         Dim intprima As Integer
         Dim itf As clsInterfaccia
-        Dim i As Integer, j As Integer, k As Integer
+        Dim j As Integer
         With grdPress
             'visualizzazione delle pressioni nella prima e nella seconda riga di ogni ciclo
             For intmesi = 0 To 11
@@ -26,8 +26,7 @@ Public Class frmPress
                 ' gives 12 and 3 gives 1 (January). PressS and Press are indexed by this calendar
                 ' month.
                 mese = IIf(intmesi < 3, intmesi + 10, intmesi - 2)
-                k = 0
-                itf = VAP.interfacce(k)
+                itf = VAP.interfacce(0)
                 ' Each month takes two rows: saturation pressure, then actual pressure. Row
                 ' 2*intmesi must match the headers set in frmPress_Activated.
                 intprima = intmesi * 2
@@ -81,7 +80,7 @@ Public Class frmPress
         If Not Visible Then Exit Sub
         Dim i As Integer, j As Integer, k As Integer
         Dim x As Integer
-        Dim ris1 As Integer
+        Dim xStrato As Integer
         ' Activated fires every time the form regains focus. The calculation, legend bitmap and
         ' grid are all rebuilt each time.
         VAP = New clsGlaser(prog.pareti(IDpar - 1))
@@ -95,24 +94,23 @@ Public Class frmPress
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(Me.picLegendaStrati)
         Dim p As New System.Drawing.Pen(System.Drawing.Color.Black, 1)
         Dim pf As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
-        Dim sfMez As New System.Drawing.StringFormat
-        sfMez = System.Drawing.StringFormat.GenericTypographic.Clone()
+        Dim sfMez As System.Drawing.StringFormat = System.Drawing.StringFormat.GenericTypographic.Clone()
         sfMez.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
         sfMez.Alignment = StringAlignment.Center
         g.Clear(Color.LightGray)
         'strati
         For i = 1 To VAP.parete.materiali.Count
             pf.Color = modGraf.coloreCI(VAP.parete.materiali(i - 1).cat)
-            ris1 = 50 + (i - 1) * 50
+            xStrato = 50 + (i - 1) * 50
             ' Width 51 overlaps the next layer by one pixel so no gap shows.
-            g.FillRectangle(pf, ris1, 10, 51, 31)
-            g.DrawLine(p, ris1, 10, ris1, 40)
+            g.FillRectangle(pf, xStrato, 10, 51, 31)
+            g.DrawLine(p, xStrato, 10, xStrato, 40)
             g.DrawString(i & " - " & _
                          VAP.parete.materiali(i - 1).cat, _
-                         f1, System.Drawing.Brushes.Black, ris1 + 25, 10 + (30 - f1.Height) / 2, sfMez)
+                         f1, System.Drawing.Brushes.Black, xStrato + 25, 10 + (30 - f1.Height) / 2, sfMez)
             ' The boundary after the last layer is labelled Sup.Int. below, not Interf.
             If i = VAP.parete.materiali.Count Then Exit For
-            g.DrawString("Interf." & i, f1, System.Drawing.Brushes.Black, ris1 + 50, 42, sfMez)
+            g.DrawString("Interf." & i, f1, System.Drawing.Brushes.Black, xStrato + 50, 42, sfMez)
         Next i
         g.DrawString("Sup.Est.", f1, System.Drawing.Brushes.Black, 50, 42, sfMez)
         g.DrawString("Sup.Int.", f1, System.Drawing.Brushes.Black, 50 + VAP.parete.materiali.Count * 50, 42, sfMez)
