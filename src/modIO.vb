@@ -196,11 +196,11 @@ Module modIO
 
 #Region "salva su file"
     ''' <summary>
-    ''' Saves every wall of the project into the user archive; igg starts at 1, so the first
+    ''' Saves every wall of the project into the user archive; risp starts at 1, so the first
     ''' duplicate is asked through frmSalvaProgToArch.
     ''' </summary>
     Friend Function salvaArch() As Integer
-        Dim igg As Integer = 1
+        Dim risp As Integer = 1
         Dim p As Integer
         With frmMainThermophon
             .prbCalc.Visible = True
@@ -211,15 +211,15 @@ Module modIO
                 ' The value returned for one wall becomes bProg for the next one, so an answer
                 ' given in the overwrite dialog carries over to the following walls; -2 stops the
                 ' loop and is also what salvaArch returns.
-                igg = salvaParArch(p, igg)
-                If igg = -2 Then Exit For
+                risp = salvaParArch(p, risp)
+                If risp = -2 Then Exit For
             Next
 
             .prbCalc.Visible = False
             .lblIDpon.Visible = False
         End With
 
-        Return igg
+        Return risp
     End Function
     Friend Sub salva()
         ' An empty sFile means the project has not been saved or opened yet; a cancelled dialog
@@ -360,23 +360,23 @@ Module modIO
 
         '***THERMO
         Dim pa As clsParete
-        Dim igg As Integer = 0
+        Dim IDpar As Integer = 0
         With frmMainThermophon.prbCalc
             .Maximum = prog.pareti.Count
             For Each pa In prog.pareti
-                ' igg is the 1-based position in prog.pareti and is used as IDpar in every table;
+                ' IDpar is the wall's 1-based position in prog.pareti, written in every table;
                 ' apriProg maps IDpar back to index IDpar-1, so the numbers must stay contiguous
                 ' and in list order.
-                igg += 1
-                .Value = igg
-                frmMainThermophon.lblIDpon.Text = "Struttura " & igg & " su " & prog.pareti.Count
-                salvaParete(cnn, pa, igg)
+                IDpar += 1
+                .Value = IDpar
+                frmMainThermophon.lblIDpon.Text = "Struttura " & IDpar & " su " & prog.pareti.Count
+                salvaParete(cnn, pa, IDpar)
 
                 With pa.condSup
-                    cmd.CommandText = "INSERT INTO condInt (IDpar, bDefault, tipoCondInt, indClass, Tint, PhiI, prodVap, vol, nCost, ricAria, ricAria0, ricAria1) VALUES (" & igg & "," & .bDefault & "," & .tipoCalcSup & "," & .indClass & "," & anitUtil.VirgPunto(.Tint.ToString) & "," & anitUtil.VirgPunto(.PhiI.ToString) & "," & anitUtil.VirgPunto(.G.ToString) & "," & anitUtil.VirgPunto(.vol.ToString) & "," & .nConst & "," & anitUtil.VirgPunto(.ricAria.ToString) & "," & anitUtil.VirgPunto(.ricAria0.ToString) & "," & anitUtil.VirgPunto(.ricAria1.ToString) & ")"
+                    cmd.CommandText = "INSERT INTO condInt (IDpar, bDefault, tipoCondInt, indClass, Tint, PhiI, prodVap, vol, nCost, ricAria, ricAria0, ricAria1) VALUES (" & IDpar & "," & .bDefault & "," & .tipoCalcSup & "," & .indClass & "," & anitUtil.VirgPunto(.Tint.ToString) & "," & anitUtil.VirgPunto(.PhiI.ToString) & "," & anitUtil.VirgPunto(.G.ToString) & "," & anitUtil.VirgPunto(.vol.ToString) & "," & .nConst & "," & anitUtil.VirgPunto(.ricAria.ToString) & "," & anitUtil.VirgPunto(.ricAria0.ToString) & "," & anitUtil.VirgPunto(.ricAria1.ToString) & ")"
                     cmd.ExecuteNonQuery()
                     Try
-                        cmd.CommandText = "UPDATE condInt SET tipoAmbNrisc=" & .tipoAmbNrisc & ", btr=" & anitUtil.VirgPunto(.btr.ToString) & " WHERE IDpar=" & igg
+                        cmd.CommandText = "UPDATE condInt SET tipoAmbNrisc=" & .tipoAmbNrisc & ", btr=" & anitUtil.VirgPunto(.btr.ToString) & " WHERE IDpar=" & IDpar
                         cmd.ExecuteNonQuery()
                     Catch ex As Exception
                         cmd.CommandText = "ALTER TABLE condInt ADD tipoAmbNrisc TINYINT DEFAULT (0)"
@@ -387,7 +387,7 @@ Module modIO
                         ' own values, so walls saved earlier hold 0 and 1 rather than nothing.
                         cmd.CommandText = "UPDATE condInt SET tipoAmbNrisc=0, btr=1"
                         cmd.ExecuteNonQuery()
-                        cmd.CommandText = "UPDATE condInt SET tipoAmbNrisc=" & .tipoAmbNrisc & ", btr=" & anitUtil.VirgPunto(.btr.ToString) & " WHERE IDpar=" & igg
+                        cmd.CommandText = "UPDATE condInt SET tipoAmbNrisc=" & .tipoAmbNrisc & ", btr=" & anitUtil.VirgPunto(.btr.ToString) & " WHERE IDpar=" & IDpar
                         cmd.ExecuteNonQuery()
                     End Try
                 End With
@@ -438,8 +438,7 @@ Module modIO
                 Rdlg = MessageBox.Show("Elemento " & par.descr & " già presente, sovrascrivere?", "Salva", MessageBoxButtons.YesNo)
                 If Rdlg = Windows.Forms.DialogResult.No Then
                     rs.Close()
-                    R = 0
-                    Return R
+                    Return 0
                 Else
                     ' After a Yes, R becomes 1, so the next duplicate is asked through
                     ' frmSalvaProgToArch instead of the Yes/No box.
@@ -1171,8 +1170,8 @@ Module modIO
                     ' values stay. The order matters, since testing 1 first would turn 1 into 0
                     ' and then into 4.
                     .bSupE = rs.Item("supEst")
-                    If .bSupE = 0 Then .bSupE = 4
-                    If .bSupE = 1 Then .bSupE = 0
+                    If .bSupE = 0 Then .bSupE = SupEsposta.EstCopertura
+                    If .bSupE = 1 Then .bSupE = SupEsposta.IntParete
                     .bSupI = 0
                 Catch
                 End Try
