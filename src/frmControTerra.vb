@@ -38,7 +38,7 @@ Public Class frmControTerra
         grpAer.Visible = False
         imgTerra.Image = My.Resources.controterra
         Select Case parete.bSupE
-            Case 2
+            Case SupEsposta.Controterra
                 If parete.orient = 1 Then
                     pnlMuro.Visible = True
                     lblTrasmTerra.Text = "Trasmittanza sistema parete-terreno"
@@ -48,7 +48,7 @@ Public Class frmControTerra
                     lblTrasmTerra.Text = "Trasmittanza sistema solaio-terreno"
                     Me.Text = "Solaio controterra"
                 End If
-            Case 3
+            Case SupEsposta.Interrato
                 pnlPav.Visible = True
                 grpAer.Visible = True
                 lblTrasmTerra.Text = "Trasmittanza sistema solaio-vespaio aerato"

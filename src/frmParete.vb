@@ -543,7 +543,7 @@ Public Class frmParete
         ' In insert mode the position moves past the last layer so the next add appends.
         If rbtIns.Checked Then updNr.Value = parete.materiali.Count + 1
         ' Ground transmittance applies only to Terreno (2) and Vespaio aerato (3).
-        If parete.bSupE = 2 Or parete.bSupE = 3 Then lblUterra.Text = parete.condSup.controTerra.U(parete.orient).ToString("0.000")
+        If parete.bSupE = SupEsposta.Controterra Or parete.bSupE = SupEsposta.Interrato Then lblUterra.Text = parete.condSup.controTerra.U(parete.orient).ToString("0.000")
 
         frmMainThermophon.aggiornaNodo(parete, IDpar)
     End Sub
@@ -810,7 +810,7 @@ Public Class frmParete
                 ' Terreno is offered for every orientation except the roof (0), and Vespaio aerato
                 ' only for floors (-1). When the inner side is unheated, the Riscaldato and Non
                 ' riscaldato options are left out.
-                If parete.orient <> 0 Then
+                If parete.orient <> Orient.Orizz Then
                     item = New clsCboItem("Terreno", 2)
                     .Add(item)
                     If parete.orient = -1 Then
@@ -855,9 +855,9 @@ Public Class frmParete
 
         aggiornaDati()
 
-        If parete.bSupE = 2 Or parete.bSupE = 3 Then
+        If parete.bSupE = SupEsposta.Controterra Or parete.bSupE = SupEsposta.Interrato Then
             grpTerra.Visible = True
-            If parete.bSupE = 3 Then
+            If parete.bSupE = SupEsposta.Interrato Then
                 lblTrasmTerra.Text = "Trasmittanza sistema solaio-vespaio aerato"
             Else
                 If parete.orient > 0 Then

@@ -67,7 +67,7 @@ Public Class frmPareti
                     ' Orientation 0 gives a roof or a floor depending on the exposed side, -1 and
                     ' -2 give a floor, and any other value gives a wall.
                     Select Case pc.orient
-                        Case 0
+                        Case Orient.Orizz
                             If pc.bSupE = SupEsposta.EstCopertura Then
                                 txt = "Copertura"
                             Else

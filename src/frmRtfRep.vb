@@ -1121,7 +1121,7 @@ Public Class frmRtfRep
 
         ' For ground-contact walls (bSupE 2 or 3) the winter check uses the ground-contact U for
         ' this orient instead of parete.U.
-        If parete.bSupE = 2 Or parete.bSupE = 3 Then
+        If parete.bSupE = SupEsposta.Controterra Or parete.bSupE = SupEsposta.Interrato Then
             uinv = parete.condSup.controTerra.U(parete.orient)
         Else
             uinv = parete.U
@@ -1137,7 +1137,7 @@ Public Class frmRtfRep
         ' The column follows orient: 0 uses column 0, -1 uses column 2, and any other value uses
         ' column 1.
         Select Case parete.orient
-            Case 0
+            Case Orient.Orizz
                 uinvrif = Urif(bZona, 0)
             Case -1
                 uinvrif = Urif(bZona, 2)
@@ -1147,7 +1147,7 @@ Public Class frmRtfRep
         End Select
 
         Select Case parete.orient
-            Case 0
+            Case Orient.Orizz
                 uinvlim = Ulim(bZona, 0)
             Case -1
                 uinvlim = Ulim(bZona, 2)
@@ -1182,7 +1182,7 @@ Public Class frmRtfRep
         sezione.AddParagraph()
 
         ' The summer block appears only when orient is not -1 and bSupE is 4 or more.
-        If Not (parete.orient = -1 Or parete.bSupE < 4) Then
+        If Not (parete.orient = -1 Or parete.bSupE < SupEsposta.EstCopertura) Then
             tabella = sezione.AddTable
             tabella.AddColumn("5cm")
             tabella.AddColumn("5cm")
@@ -1611,7 +1611,7 @@ Public Class frmRtfRep
 
         ' For bSupE 2 or 3 the ground-contact transmittance for this orient is added. scriviTrasm
         ' uses the same value for the winter check.
-        If parete.bSupE = 2 Or parete.bSupE = 3 Then
+        If parete.bSupE = SupEsposta.Controterra Or parete.bSupE = SupEsposta.Interrato Then
             rig = tabella.AddRow
             rig.Cells(0).MergeRight = 2
             rig.Cells(0).AddParagraph("Trasmittanza struttura-terreno")

@@ -37,7 +37,7 @@ Public Class frmUlim
         defUlim(prog.clima.zc, prog.clima.regione)
 
         ' For ground-contact structures (bSupE 2 or 3) the ground U for this orient is checked.
-        If parete.bSupE = 2 Or parete.bSupE = 3 Then
+        If parete.bSupE = SupEsposta.Controterra Or parete.bSupE = SupEsposta.Interrato Then
             uinv = parete.condSup.controTerra.U(parete.orient)
         Else
             uinv = parete.U
@@ -48,7 +48,7 @@ Public Class frmUlim
 
         ' The column follows orient: 0 Coperture, -1 Pavimenti, any other value Pareti.
         Select Case parete.orient
-            Case 0
+            Case Orient.Orizz
                 col = 0
                 lblTipo.Text = "Coperture"
             Case -1

@@ -91,7 +91,7 @@ Public Class clsControTerra
     ''' </summary>
     Public ReadOnly Property U(ByVal orient As Integer) As Double
         Get
-            If cs.bSupE = 3 Then
+            If cs.bSupE = SupEsposta.Interrato Then
                 Dim Ux As Double = 2 * h * Upav / B + Hv / area
                 Return 1 / (1 / Upar + 1 / (Ubf(dtOr(orient) + 0.5 * z) + Ux))
             ElseIf orient = 1 Then
@@ -113,7 +113,7 @@ Public Class clsControTerra
     ''' has no Rse on the ground side (Rse 0.04 here).
     ''' </summary>
     Private Function dtOr(ByVal orient As Integer) As Double
-        If cs.bSupE = 3 Then Return spess + lambda * (0.17 + 0.04)
+        If cs.bSupE = SupEsposta.Interrato Then Return spess + lambda * (0.17 + 0.04)
         If orient = 1 Then Return spess + lambda / Upav
         Return spess + lambda * (1 / Upar + 0.04)
     End Function

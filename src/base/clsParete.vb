@@ -41,7 +41,7 @@ Public Class clsParete
     Public acu As New clsAcu
 
     Private m_orient As Integer = 1
-    Private m_bSupE As Byte = 4
+    Private m_bSupE As Byte = SupEsposta.EstCopertura
     Private m_bSupI As Byte
     Private m_Rsi As Double
     Private m_Rse As Double
@@ -177,9 +177,9 @@ Public Class clsParete
     ''' </summary>
     Private Function rseDef(ByVal rsi As Double) As Double
         Select Case m_bSupE
-            Case 4
+            Case SupEsposta.EstCopertura
                 Return 0.04
-            Case 2
+            Case SupEsposta.Controterra
                 Return 0
             Case Else
                 Return rsi
@@ -338,7 +338,7 @@ Public Class clsParete
         rseE = m_Rse
         If m_orient > 0 Then Exit Sub
         If m_orient = 0 Then rsiE = rsiDir(-1) Else rsiE = rsiDir(0)
-        If m_bSupE <> 4 And m_bSupE <> 2 Then rseE = rsiE
+        If m_bSupE <> SupEsposta.EstCopertura And m_bSupE <> SupEsposta.Controterra Then rseE = rsiE
     End Sub
 
     ''' <summary>
