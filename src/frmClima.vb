@@ -46,7 +46,7 @@ Public Class frmClima
         End With
         ' Centres the caption over the irradiance columns by skipping the row header and the
         ' temperature column: 276 + 100 + 60 = 436.
-        lblIrrOra.Left = grdIrr.Left + CInt(grdIrr.RowHeadersWidth) + grdIrr.Columns(0).Width
+        lblIrrOra.Left = grdIrr.Left + grdIrr.RowHeadersWidth + grdIrr.Columns(0).Width
         '
         ' Trasmittanze termiche di riferimento
         '
