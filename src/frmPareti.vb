@@ -1,6 +1,5 @@
 Imports System.ComponentModel
 Imports System.Windows.Forms
-Imports System.Data.SQLite
 Imports it.anit.base
 
 Public Class frmPareti
